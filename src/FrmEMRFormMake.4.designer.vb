@@ -1,0 +1,54 @@
+Partial Class FrmEMRFormMake
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents cmbInscribeAuth As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cmbPart As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cmbKind As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cmbSClass As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cmbMClass As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cmbLClass As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents LabelX12 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX11 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX10 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX9 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX8 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX7 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX6 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents sprForm As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprForm_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents pnlFormula As System.Windows.Forms.Panel
+    Friend WithEvents btnFormulaAdd As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnFormulaPointAdd As System.Windows.Forms.Button
+    Friend WithEvents txtFormulaPoint As System.Windows.Forms.TextBox
+    Friend WithEvents txtFormula As System.Windows.Forms.TextBox
+    Friend WithEvents cmbFormula As System.Windows.Forms.ComboBox
+    Friend WithEvents btnETC As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSkCode As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSkMyung As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnJinryo As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents LabelX41 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX40 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX39 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX42 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents chkNotAuto As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupPanel7 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LabelX49 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnPageBreak As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents chkCareClick As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents btnBaseLoad As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnJYILTO As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnJYHAESU As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnJYCHONGTO As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnJYILTOHAESUCHONGTO As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnExcel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdServerEMRManagement As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnComboBox As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 콤보박스설정 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents chkNotSmartPrint As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents btnJYYONGBUP As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnJYYONGBUPNAME As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnBOHONAME As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnBOHOTEL As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnBOHOKWANGE As DevComponents.DotNetBar.ButtonItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmEMRFormMake
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents dtpYmd As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmdSummit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents lblAttrName As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblRow As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmdExit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdPrint As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdPreview As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdDelete As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdLoad As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdEtc As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents 기초등록 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents txtMRFCode As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents 용어등록 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Attribute등록 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 사용자별서식 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents cmdForm As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents txtMRFName As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents sprAttr As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAttr_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents rtxtForm As DevComponents.DotNetBar.Controls.RichTextBoxEx
+    Friend WithEvents imgForm As PictureBox
+    Friend WithEvents rtxtXml As DevComponents.DotNetBar.Controls.RichTextBoxEx
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents sprAttribute As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAttribute_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Splitter4 As Splitter
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents sprProperty As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprProperty_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Splitter3 As Splitter
+    Friend WithEvents Splitter2 As Splitter
+    Friend WithEvents ItemPanel1 As DevComponents.DotNetBar.ItemPanel
+    Friend WithEvents btLeft As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btCenter As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btRight As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btTop As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btMiddle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btBottom As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btMerge As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btSplit As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btFont As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem10 As DevComponents.DotNetBar.ButtonItem
+End Class

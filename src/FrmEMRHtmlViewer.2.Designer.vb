@@ -1,0 +1,54 @@
+Partial Class FrmEMRHtmlViewer
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents cmdExit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdPrint As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdPreview As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdStart As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents dtpEymd As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents dtpSymd As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblYeonNO As DevComponents.DotNetBar.LabelX
+    Public WithEvents rtxtForm As DevComponents.DotNetBar.Controls.RichTextBoxEx
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents pnlSearch As Panel
+    Friend WithEvents sprFormList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprFormList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents txtMrfCode As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtMrfName As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Splitter1 As Splitter
+    Friend WithEvents tabViewer As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents sprList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabItem1 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel2 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents sprList1 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprList1_일자별 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprList1_서식별 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents txtSex As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX7 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtSuname As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX6 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtBsCode As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents cmdSeek As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtChart As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TabItem2 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents Splitter2 As Splitter
+    Friend WithEvents tabForms As DevComponents.DotNetBar.TabControl
+    Friend WithEvents sprForm As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprForm_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents btnAllSearch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Label1 As Label
+    Friend WithEvents cmbS As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cmbM As DevComponents.DotNetBar.Controls.ComboBoxEx
+End Class

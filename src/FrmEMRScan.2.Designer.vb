@@ -1,0 +1,56 @@
+Partial Class FrmEMRScan
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents cmdEquipMent As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents 장치선택 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents cmdDelete As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdImport As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdScan As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdExit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdPrint As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmbForms As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblBsCode As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX7 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblSuname As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblSex As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblNai As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblChild As DevComponents.DotNetBar.LabelX
+    Friend WithEvents 스캔시장치선택 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 스캔시장치선택안함 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents MenuBar As DevComponents.DotNetBar.ContextMenuBar
+    Friend WithEvents mnuPopup As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 전체이동 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 선택이동 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 이미지삭제 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RotateLeft As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RotateRight As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuScan As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 스캔삭제 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RotateLeft2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RotateRight2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Splitter3 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
+    Friend WithEvents PanelEx3 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sprHistory As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprHistory_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents LabelX9 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents sprFormList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprFormList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtName As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtCode As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX8 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents btnImgToList As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents pnlScans As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Splitter4 As System.Windows.Forms.Splitter
+    Friend WithEvents pnlForms As System.Windows.Forms.FlowLayoutPanel
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmImage
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents pnlBack01 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents pnlBack02 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents pnl_L02 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents pnl_L01 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents pnlBack03 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sp As DevComponents.DotNetBar.Controls.SlidePanel
+    Friend WithEvents pic As PictureBox
+    Public WithEvents btnRegToggle As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents sp_Top As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents cmbDoctor As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents lblSpJin As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtBundleName As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblBundleName As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtBundleCode As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblBundleCode As DevComponents.DotNetBar.LabelX
+    Friend WithEvents sp_001 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sp_002 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sprImageReg As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprImageReg_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cmbJinchal As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Public WithEvents btnExit As DevComponents.DotNetBar.ButtonX
+    Public WithEvents btnReg As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents sprBundle02 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBundle02_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprBundle01 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprBundle01_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents lblJin As DevComponents.DotNetBar.LabelX
+    Public WithEvents btnDel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents PIC_Reg As PictureBox
+    Friend WithEvents sprImageChoice As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprImageChoice_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents cms_del As ContextMenuStrip
+    Friend WithEvents 삭제ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 전체삭제ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents cms_add As ContextMenuStrip
+    Friend WithEvents 묶음이미지추가ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 묶음명칭수정ToolStripMenuItem As ToolStripMenuItem
+    Public WithEvents Btn_RR As DevComponents.DotNetBar.ButtonX
+    Public WithEvents Btn_R As DevComponents.DotNetBar.ButtonX
+    Public WithEvents Btn_LL As DevComponents.DotNetBar.ButtonX
+    Public WithEvents Btn_L As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents 묶음코드삭제ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents 순서ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents 순서ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents 순서ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents pnl_imageSet As DevComponents.DotNetBar.PanelEx
+End Class
