@@ -316,7 +316,6 @@ Partial Public Class FrmEMRScan
 
         ScanHistory()
     End Sub
-    Private Property scanChanged As Boolean
 
     ''' <summary>
     ''' Every value placed inside quoted SQL literals goes through this escape. Nothing becomes an

@@ -583,12 +583,4 @@ NextImageReg:
         Me.ScaleSet()
     End Sub
 
-    ''' <summary>
-    ''' Nothing becomes an empty string. Other values have quotes and backslashes escaped so they
-    ''' can sit inside single-quoted SQL literals.
-    ''' </summary>
-    Private Function EscapeSql(ByVal value As String) As String
-        If value Is Nothing Then Return ""
-        Return MySqlHelper.EscapeString(value)
-    End Function
 End Class

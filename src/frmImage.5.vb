@@ -4,14 +4,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class frmImage
     Inherits DevComponents.DotNetBar.OfficeForm
 
-    ''' <summary>
-    ''' This escapes a value for use inside single-quoted SQL literals. Nothing is sent as an empty
-    ''' literal.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As String) As String
-        If value Is Nothing Then Return ""
-        Return MySqlHelper.EscapeString(value)
-    End Function
 
     Private Sub sprBundle01_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprBundle01.CellClick
         With sprBundle01.ActiveSheet
