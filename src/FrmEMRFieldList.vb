@@ -203,9 +203,9 @@ Public Class FrmEMRFieldList
     Private Sub IbwonList(Ymd As String)
         ' The box shows "chart (name)" after a lookup, so only the first eight characters are the
         ' chart number.
-        Dim Chart As String = Trim(Left(txtChart.Text, 8))
+        Dim Chart As String = Trim(Microsoft.VisualBasic.Left(txtChart.Text, 8))
         ' Items read "code name". "전체" is not numeric, so choosing it applies no room filter.
-        Dim Jinchal As String = Left(cmbJinchal.Text, 2)
+        Dim Jinchal As String = Microsoft.VisualBasic.Left(cmbJinchal.Text, 2)
         If IsNumeric(Jinchal) = False Then Jinchal = ""
 
         sprField.Sheets(0).RowCount = 0
@@ -251,7 +251,7 @@ Public Class FrmEMRFieldList
                 it_ichRow.Sex = Trim(row("it_sex") & "")
                 it_ichRow.Birthday = Trim(row("it_birthday") & "")
                 ' Keeps only the leading number, up to three characters, of the calculated age.
-                it_ichRow.Age = Val(Left(AgeCalculate(Ymd, it_ichRow.Birthday), 3))
+                it_ichRow.Age = Val(Microsoft.VisualBasic.Left(AgeCalculate(Ymd, it_ichRow.Birthday), 3))
                 it_ichRow.Jinchal = Trim(row("it_jinchal") & "")
                 it_ichRow.IbYmd = Trim(row("it_ibymd") & "")
                 it_ichRow.Suname = Trim(row("it_suname") & "")
@@ -624,7 +624,7 @@ Public Class FrmEMRFieldList
 
     Private Sub txtChart_KeyDown(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
-            Dim search As String = Trim(Left(sender.Text, 8))
+            Dim search As String = Trim(Microsoft.VisualBasic.Left(sender.Text, 8))
             Dim Sql As String
             Sql = " SELECT wj_chart, wj_suname FROM wj"
             ' Numeric input is padded to eight digits, so "123" becomes "00000123". Other input is

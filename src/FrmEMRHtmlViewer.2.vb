@@ -58,7 +58,7 @@ Partial Public Class FrmEMRHtmlViewer
 
         Me.Refresh()
 
-        AddHandler sprFormList.ButtonClicked, AddressOf modComSpread.sNode_ButtonClickedEvent
+        AddHandler sprFormList.ButtonClicked, AddressOf sNode_ButtonClickedEvent
     End Sub
 
 
@@ -144,7 +144,7 @@ Partial Public Class FrmEMRHtmlViewer
         If Trim(Scode) <> "" Then
             ' The chart is the first eight characters of Scode. With the default empty Scode
             ' nothing is reloaded.
-            Call InjukLoad(Left(Scode, 8), Ymd)
+            Call InjukLoad(Microsoft.VisualBasic.Left(Scode, 8), Ymd)
             Call ListLoad()
         End If
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class FrmEMRHtmlViewer
         End Select
         ' Val reads the leading digits of the first three characters, and gives 0 when there are
         ' none.
-        Age = Val(Left(NaiGaesan(Ymd, Jumin), 3))
+        Age = Val(Microsoft.VisualBasic.Left(NaiGaesan(Ymd, Jumin), 3))
 
         BsCode = ""
         Try

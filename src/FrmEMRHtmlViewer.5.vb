@@ -97,7 +97,7 @@ Partial Public Class FrmEMRHtmlViewer
                         ' The first 3 characters of BsCode are the ward. If the 4th is "0", the
                         ' room is characters 5-7, otherwise characters 4-7. "1010305" gives ward
                         ' "101", room "305호"; "1011205" gives "1205호".
-                        CellX(Me.sprLogList.ActiveSheet, r, "병동").Value = Left(eml.BsCode, 3)
+                        CellX(Me.sprLogList.ActiveSheet, r, "병동").Value = Microsoft.VisualBasic.Left(eml.BsCode, 3)
                         If Mid(eml.BsCode, 4, 1) = "0" Then
                             CellX(Me.sprLogList.ActiveSheet, r, "병실").Value = Mid(eml.BsCode, 5, 3) & "호"
                         Else

@@ -86,7 +86,7 @@ Partial Public Class FrmEMRScan
         Dim i As Integer = 0
 
         ' A blank form code means no chart form is chosen, so nothing is moved.
-        If Trim(Left(cmbForms.Text, 10)) = "" Then
+        If Trim(Microsoft.VisualBasic.Left(cmbForms.Text, 10)) = "" Then
             Msg("서식을 선택하시고 이동하세요.!!")
             Exit Sub
         End If
@@ -139,7 +139,7 @@ Partial Public Class FrmEMRScan
 
         ' The first 10 characters of the combo text are the form code; it also names the per-form
         ' table "EMRF" + code.
-        as2 = Left(cmbForms.Text, 10)
+        as2 = Microsoft.VisualBasic.Left(cmbForms.Text, 10)
         If Trim(as2) = "" Then Exit Sub
 
         Dim iu As String

@@ -195,7 +195,7 @@ ORDER BY euf_seq ASC "
                     uname = EMRuserNameSeek(uid, uj, ubu, ujc)
                     ' An end date whose year is above 9000 counts as no end date. An empty value
                     ' gives 0 here and is kept.
-                    If Val(Left(uj, 4)) > 9000 Then
+                    If Val(Microsoft.VisualBasic.Left(uj, 4)) > 9000 Then
                         uj = ""
 
                     End If
@@ -362,7 +362,7 @@ ORDER BY euf_seq ASC "
                     End With
 
                     ' A year of 9999 stands for no end date, so it is shown blank.
-                    If Left(mRec.Jungji, 4) = "9999" Then mRec.Jungji = ""
+                    If Microsoft.VisualBasic.Left(mRec.Jungji, 4) = "9999" Then mRec.Jungji = ""
 
                     j = j + 1
                     ' Rows are grown in steps of 100 and trimmed to the last data row once the

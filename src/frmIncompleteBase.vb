@@ -130,7 +130,7 @@ Public Class frmIncompleteBase
         If _loaded Then _cont.LoadData(False)
     End Sub
 
-    Public Sub LoadList(uls As List(Of IncompleteUlModel))
+    Public Sub LoadList(uls As List(Of IncompleteUlModel)) Implements IIncompleteBase.LoadList
         Svl.RowCount = 0
         ' One header row per category plus one row per detail item. For example, two categories
         ' with 3 and 1 items give 2 + 4 = 6 rows.

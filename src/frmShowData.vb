@@ -215,7 +215,7 @@ Public Class frmShowData
         ' jy201810.
         Dim jyTable As String = If(isHanbang, "han", "jinryo") & Format(Val(iR.Saup), "00")
         Dim jyYmd = Format(dtiYmd.Value, "yyyyMMdd")
-        Dim jyTable2 As String = "jy" & Left(jyYmd, 6)
+        Dim jyTable2 As String = "jy" & Microsoft.VisualBasic.Left(jyYmd, 6)
         Dim jinryoTewonYakOnly = chkTewonYak.Checked
         sprDataList.Sheets(1).RowCount = 0
         Dim tdt As DataTable
@@ -237,7 +237,7 @@ Public Class frmShowData
             ' jyYmd comes from Format, so it holds only digits and is not escaped.
             sql &= " AND jy_ymd = '" & jyYmd & "' "
             sql &= " AND jy_dc <> '1' "
-            If UCase(Left(WSREC.Setup2, 1)) = "Y" Then
+            If UCase(Microsoft.VisualBasic.Left(WSREC.Setup2, 1)) = "Y" Then
                 sql &= " ORDER BY jy_hcode, jy_mcode ASC, jy_yscode ASC "
             Else
                 sql &= " ORDER BY jy_dup ASC "
