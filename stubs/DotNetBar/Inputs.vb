@@ -64,6 +64,7 @@ Namespace Global.DevComponents.Editors.DateTimeAdv
     ''' (Date.MinValue shows blank, a date past the picker's range shows as text).</summary>
     Public Class DateTimeInput
         Inherits DateTimePicker
+        Implements ISupportInitialize
         Private mValue As Date
         Private mSetting As Boolean
         Private mOpen As Boolean
@@ -122,6 +123,11 @@ Namespace Global.DevComponents.Editors.DateTimeAdv
             mValue = MyBase.Value
             ShowValue()
             MyBase.OnValueChanged(e)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Protected Overrides Sub OnDropDown(e As EventArgs)

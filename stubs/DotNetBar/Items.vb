@@ -143,6 +143,7 @@ Namespace Global.DevComponents.DotNetBar
     ''' <summary>Holds popup items and shows them as the context menu of other controls; hidden itself.</summary>
     Public Class ContextMenuBar
         Inherits Control
+        Implements ISupportInitialize
         Public ReadOnly Property Items As New SubItemsCollection
         Public Property AntiAlias As Boolean
         Public Property DockSide As eDockSide
@@ -169,6 +170,11 @@ Namespace Global.DevComponents.DotNetBar
             RemoveHandler menu.Opening, AddressOf MenuOpening
             AddHandler menu.Opening, AddressOf MenuOpening
             c.ContextMenuStrip = If(item Is Nothing, Nothing, menu)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Private Sub MenuOpening(sender As Object, e As CancelEventArgs)

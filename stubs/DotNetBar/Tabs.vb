@@ -64,6 +64,7 @@ Namespace Global.DevComponents.DotNetBar
     ''' takes the top of the control and the panels fill the rest; a strip is the header alone.</summary>
     Public MustInherit Class TabHostBase
         Inherits Control
+        Implements ISupportInitialize
         Private ReadOnly mWithPanels As Boolean
         Private mSelItem As BaseItem
         Private mSelIndex As Integer
@@ -154,6 +155,11 @@ Namespace Global.DevComponents.DotNetBar
             UpdatePanels()
             Dim now = SelectedTab
             If now IsNot old Then OnSelectedTabChanged(old, now)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Protected MustOverride Sub OnSelectedTabChanged(oldTab As TabItemBase, newTab As TabItemBase)
