@@ -91,7 +91,7 @@ Namespace Global.DevExpress.XtraEditors
         Implements ISupportInitialize
         Private mValue As Object
         Private mSetting As Boolean
-        Private ReadOnly mButtons As New List(Of Button)
+        Private ReadOnly mButtons As New List(Of Label)
         Public ReadOnly Property Properties As RepositoryItemDateEdit
         Public Event EditValueChanged As EventHandler
         Public Event ButtonClick As ButtonPressedEventHandler
@@ -152,7 +152,8 @@ Namespace Global.DevExpress.XtraEditors
             If Not mSetting Then EditValue = MyBase.Value
         End Sub
 
-        ''' <summary>A button inside the right edge, left of the drop-down arrow, for each glyph button.</summary>
+        ''' <summary>A small clickable box inside the right edge, left of the drop-down arrow, for each glyph button
+        ''' (a label, since a button this small shows no text).</summary>
         Private Sub MakeButtons()
             For Each b In mButtons
                 Controls.Remove(b)
@@ -160,8 +161,8 @@ Namespace Global.DevExpress.XtraEditors
             Next
             mButtons.Clear()
             For Each eb In Properties.Buttons.Where(Function(x) x.Kind = ButtonPredefines.Glyph AndAlso x.Visible)
-                Dim btn As New Button With {.Text = eb.Caption, .Enabled = eb.Enabled, .TabStop = False, .Cursor = Cursors.Default,
-                                            .Font = New Font(Font.FontFamily, 7.5!), .Anchor = AnchorStyles.Top Or AnchorStyles.Right Or AnchorStyles.Bottom}
+                Dim btn As New Label With {.Text = eb.Caption, .Enabled = eb.Enabled, .Cursor = Cursors.Default, .BackColor = SystemColors.Control,
+                                           .BorderStyle = BorderStyle.FixedSingle, .TextAlign = ContentAlignment.MiddleCenter, .Anchor = AnchorStyles.Top Or AnchorStyles.Right Or AnchorStyles.Bottom}
                 Dim target = eb
                 AddHandler btn.Click, Sub() RaiseEvent ButtonClick(Me, New ButtonPressedEventArgs(target))
                 mButtons.Add(btn)

@@ -167,6 +167,8 @@ Namespace Global.DevComponents.DotNetBar
         Public Property ContainerControlProcessDialogKey As Boolean
         Public Property DragDropSupport As Boolean
         Public Property LicenseKey As String = ""
+        ''' <summary>The list scrolls by itself; kept as set.</summary>
+        Public Property AutoScroll As Boolean
 
         Public Sub New()
             mItems = New ListBoxAdvItems(MyBase.Items)
@@ -221,8 +223,8 @@ Namespace Global.DevComponents.DotNetBar.Controls
     ''' <summary>A text box with up to two buttons of its own inside its right edge.</summary>
     Public Class TextBoxX
         Inherits TextBox
-        Private ReadOnly mButton1 As New Button With {.Visible = False, .Dock = DockStyle.Right, .Width = 28, .Cursor = Cursors.Default, .TabStop = False}
-        Private ReadOnly mButton2 As New Button With {.Visible = False, .Dock = DockStyle.Right, .Width = 22, .Cursor = Cursors.Default, .TabStop = False}
+        Private ReadOnly mButton1 As Label = MakeButton(30)
+        Private ReadOnly mButton2 As Label = MakeButton(22)
         Public ReadOnly Property Border As New ElementStyle
         Public ReadOnly Property ButtonCustom As New Editors.InputButtonSettings
         Public ReadOnly Property ButtonCustom2 As New Editors.InputButtonSettings
@@ -241,7 +243,13 @@ Namespace Global.DevComponents.DotNetBar.Controls
             AddHandler mButton2.Click, Sub() RaiseEvent ButtonCustom2Click(Me, EventArgs.Empty)
         End Sub
 
-        Private Shared Sub ShowButton(b As Button, s As Editors.InputButtonSettings)
+        ''' <summary>A small clickable box; a label, since a button this small shows no text.</summary>
+        Private Shared Function MakeButton(width As Integer) As Label
+            Return New Label With {.Visible = False, .Dock = DockStyle.Right, .Width = width, .Cursor = Cursors.Default,
+                                   .BorderStyle = BorderStyle.FixedSingle, .TextAlign = ContentAlignment.MiddleCenter, .BackColor = SystemColors.Control}
+        End Function
+
+        Private Shared Sub ShowButton(b As Label, s As Editors.InputButtonSettings)
             b.Text = If(s.Text <> "", s.Text, "…")
             b.Visible = s.Visible
             b.Enabled = s.Enabled
