@@ -115,6 +115,19 @@ Namespace Global.DevComponents.DotNetBar
                                If(value = StringAlignment.Far, ContentAlignment.MiddleRight, ContentAlignment.MiddleLeft))
             End Set
         End Property
+
+        ''' <summary>Draws the solid borders of BackgroundStyle.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim s = BackgroundStyle
+            If s.BorderColor.IsEmpty Then Return
+            Using b As New SolidBrush(s.BorderColor)
+                If s.BorderTop = eStyleBorderType.Solid Then e.Graphics.FillRectangle(b, 0, 0, Width, s.BorderTopWidth)
+                If s.BorderBottom = eStyleBorderType.Solid Then e.Graphics.FillRectangle(b, 0, Height - s.BorderBottomWidth, Width, s.BorderBottomWidth)
+                If s.BorderLeft = eStyleBorderType.Solid Then e.Graphics.FillRectangle(b, 0, 0, s.BorderLeftWidth, Height)
+                If s.BorderRight = eStyleBorderType.Solid Then e.Graphics.FillRectangle(b, Width - s.BorderRightWidth, 0, s.BorderRightWidth, Height)
+            End Using
+        End Sub
     End Class
 
     ''' <summary>A panel painted with its style colours, showing its text.</summary>
