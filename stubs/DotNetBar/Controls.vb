@@ -315,6 +315,19 @@ Namespace Global.DevComponents.DotNetBar.Controls
         Public Property ChunkColor2 As Color = Color.Empty
         Public Property Style As eDotNetBarStyle
         Public Property TextVisible As Boolean
+
+        ''' <summary>With TextVisible the text is drawn over the bar.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If TextVisible AndAlso Text <> "" Then
+                TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+            End If
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Invalidate()
+        End Sub
     End Class
 
     Public Class RichTextBoxEx
@@ -333,8 +346,22 @@ Namespace Global.DevComponents.DotNetBar.Controls
             End Get
             Set(value As Color)
                 If Not value.IsEmpty Then ForeColor = value
+                Invalidate()
             End Set
         End Property
+
+        ''' <summary>The text is drawn at the left, LabelWidth wide.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Text <> "" Then
+                TextRenderer.DrawText(e.Graphics, Text, Font, New Rectangle(0, 0, Math.Max(LabelWidth, 1), Height), ForeColor, TextFormatFlags.VerticalCenter)
+            End If
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Invalidate()
+        End Sub
     End Class
 
     ''' <summary>A panel that is shown at OpenBounds when opened and hidden when closed.</summary>
