@@ -21,7 +21,7 @@ Namespace Global.DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject With {.Changed = Sub(f) Font = f}
         Public ReadOnly Property ImageOptions As New ImageOptions With {.Changed = Sub(i) Image = i}
         Public Property ImageAlignToText As ImageAlignToText
-        Public Shadows Property AutoSizeMode As LabelAutoSizeMode
+        Public Property AutoSizeMode As LabelAutoSizeMode
         Public Sub New()
             TextAlign = ContentAlignment.MiddleLeft
         End Sub
@@ -31,6 +31,9 @@ Namespace Global.DevExpress.XtraEditors
         Inherits Button
         Public ReadOnly Property Appearance As New AppearanceObject With {.Changed = Sub(f) Font = f}
         Public ReadOnly Property ImageOptions As New ImageOptions With {.Changed = Sub(i) Image = i}
+        Public Sub New()
+            TextImageRelation = TextImageRelation.ImageBeforeText
+        End Sub
     End Class
 
     ''' <summary>A check box; boxes of one parent with the same RadioGroupIndex (0 or more) act as radio buttons.</summary>

@@ -66,18 +66,10 @@ Namespace Global.DevComponents.DotNetBar
             Dim onArrow = mDownX >= Width - SubItemsExpandWidth
             mDownX = -1
             If HasMenu AndAlso (AutoExpandOnClick OrElse onArrow) Then
-                ShowMenu()
+                BaseItem.ShowMenu(Me, New Point(0, Height), SubItems)
             Else
                 MyBase.OnClick(e)
             End If
-        End Sub
-
-        Private Sub ShowMenu()
-            Dim holder As New BaseItem
-            For Each it In SubItems
-                holder.SubItems.Add(it)
-            Next
-            holder.ShowSubItems(Me, New Point(0, Height))
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -308,12 +300,12 @@ Namespace Global.DevComponents.DotNetBar.Controls
         Inherits GroupBox
     End Class
 
-        Public Class ProgressBarX
+    Public Class ProgressBarX
         Inherits ProgressBar
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public Property ChunkColor As Color = Color.Empty
         Public Property ChunkColor2 As Color = Color.Empty
-        Public Property Style As eDotNetBarStyle
+        Public Shadows Property Style As eDotNetBarStyle
         Public Property TextVisible As Boolean
 
         ''' <summary>With TextVisible the text is drawn over the bar.</summary>

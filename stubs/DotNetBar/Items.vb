@@ -101,10 +101,10 @@ Namespace Global.DevComponents.DotNetBar
             Return mi
         End Function
 
-        ''' <summary>Shows the sub-items as a drop-down menu at a point of a control.</summary>
-        Friend Sub ShowSubItems(owner As Control, location As Point)
+        ''' <summary>Shows items as a drop-down menu at a point of a control.</summary>
+        Friend Shared Sub ShowMenu(owner As Control, location As Point, items As IEnumerable(Of BaseItem))
             Dim menu As New ContextMenuStrip
-            FillMenu(menu.Items, SubItems)
+            FillMenu(menu.Items, items)
             AddHandler menu.Closed, Sub() owner.BeginInvoke(New Action(AddressOf menu.Dispose))
             menu.Show(owner, location)
         End Sub
@@ -114,11 +114,6 @@ Namespace Global.DevComponents.DotNetBar
         Inherits BaseItem
         Public Property Checked As Boolean
         Public Property AutoExpandOnClick As Boolean
-        Public Sub New()
-        End Sub
-        Public Sub New(container As IContainer)
-            MyBase.New(container)
-        End Sub
     End Class
 
     ''' <summary>A combo box on a bar: its list and selection.</summary>
