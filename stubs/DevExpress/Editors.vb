@@ -291,26 +291,20 @@ Namespace Global.DevExpress.XtraEditors.Controls
     Public Class EditorButton
         Public Property Kind As ButtonPredefines
         Public Property Caption As String = ""
-        Public Property Width As Integer = -1
         Public Property Enabled As Boolean = True
         Public Property Visible As Boolean = True
-        Public Property IsLeft As Boolean
-        Public Property ImageOptions As EditorButtonImageOptions
-        Public Property Shortcut As KeyShortcut
-        Public Property ToolTip As String = ""
-        Public Property Tag As Object
 
         Public Sub New(kind As ButtonPredefines)
             Me.Kind = kind
         End Sub
 
+        ''' <summary>Width, side, image, shortcut, appearances and tips only style the button here.</summary>
         Public Sub New(kind As ButtonPredefines, caption As String, width As Integer, enabled As Boolean, visible As Boolean, isLeft As Boolean,
                        imageOptions As EditorButtonImageOptions, shortcut As KeyShortcut,
                        appearance As SerializableAppearanceObject, appearanceHovered As SerializableAppearanceObject,
                        appearancePressed As SerializableAppearanceObject, appearanceDisabled As SerializableAppearanceObject,
                        toolTip As String, tag As Object, superTip As Object, toolTipAnchor As ToolTipAnchor)
-            Me.Kind = kind : Me.Caption = If(caption, "") : Me.Width = width : Me.Enabled = enabled : Me.Visible = visible
-            Me.IsLeft = isLeft : Me.ImageOptions = imageOptions : Me.Shortcut = shortcut : Me.ToolTip = If(toolTip, "") : Me.Tag = tag
+            Me.Kind = kind : Me.Caption = If(caption, "") : Me.Enabled = enabled : Me.Visible = visible
         End Sub
     End Class
 

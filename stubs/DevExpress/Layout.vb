@@ -121,10 +121,6 @@ Namespace Global.DevExpress.Utils
             End If
         End Sub
 
-        Public Sub HideBeakForm()
-            mDrop?.Close()
-        End Sub
-
         Protected Overrides Sub Dispose(disposing As Boolean)
             If disposing Then mDrop?.Dispose()
             MyBase.Dispose(disposing)
