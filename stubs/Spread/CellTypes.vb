@@ -50,6 +50,8 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property NullDisplay As String = ""
         Public Property CharacterSet As CharacterSet = CharacterSet.Ascii
         Public Property ScrollBars As System.Windows.Forms.ScrollBars = System.Windows.Forms.ScrollBars.None
+        ''' <summary>A read-only text cell shows its text but opens no editor.</summary>
+        Public Property [ReadOnly] As Boolean
 
         Public Overrides Function FormatValue(value As Object) As String
             Dim s = MyBase.FormatValue(value)
@@ -164,6 +166,8 @@ Namespace FarPoint.Win.Spread.CellType
     ''' <summary>A cell with no content of its own.</summary>
     Public Class EmptyCellType
         Inherits CellTypeBase
+        ''' <summary>Picture drawn in the otherwise empty cell.</summary>
+        Public Property BackgroundImage As FarPoint.Win.Picture
         Public Overrides Function FormatValue(value As Object) As String
             Return ""
         End Function

@@ -520,7 +520,7 @@ Namespace FarPoint.Win.Spread
             Dim r = sv.ActiveRowIndex, c = sv.ActiveColumnIndex
             If Not EditAllowedMode(sv) OrElse IsLocked(sv, r, c) Then Return False
             Dim ct = sv.DataArea.CellTypeAt(r, c)
-            If TypeOf ct Is CheckBoxCellType OrElse TypeOf ct Is ButtonCellType OrElse TypeOf ct Is ImageCellType OrElse TypeOf ct Is EmptyCellType Then Return False
+            If TypeOf ct Is CheckBoxCellType OrElse TypeOf ct Is ButtonCellType OrElse TypeOf ct Is ImageCellType OrElse TypeOf ct Is EmptyCellType OrElse (TypeOf ct Is TextCellType AndAlso DirectCast(ct, TextCellType).ReadOnly) Then Return False
             Dim starting = New EditModeStartingEventArgs(GetRootWorkbook(), r, c)
             RaiseEvent EditModeStarting(Me, starting)
             If starting.Cancel Then Return False

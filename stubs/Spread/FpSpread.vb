@@ -280,6 +280,9 @@ Namespace FarPoint.Win.Spread
         Public Sub SetActiveViewport(rowViewport As Integer, columnViewport As Integer)
         End Sub
 
+        Public Sub SetActiveViewport(sheetIndex As Integer, rowViewport As Integer, columnViewport As Integer)
+        End Sub
+
         ''' <summary>Scrolls so that the active cell is in view.</summary>
         Public Sub ShowActiveCell(vertical As Object, horizontal As Object)
             EnsureVisible()

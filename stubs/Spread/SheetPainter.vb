@@ -156,6 +156,8 @@ Namespace FarPoint.Win.Spread
             Dim state = g.Save()
             g.SetClip(rect, CombineMode.Intersect)
             Try
+                Dim bgPic = If(TypeOf ct Is EmptyCellType, DirectCast(ct, EmptyCellType).BackgroundImage, If(TypeOf ct Is GrapeCity.Win.Spread.InputMan.CellType.GcTextBoxCellType, DirectCast(ct, GrapeCity.Win.Spread.InputMan.CellType.GcTextBoxCellType).BackgroundImage, Nothing))
+                If bgPic IsNot Nothing AndAlso bgPic.Image IsNot Nothing Then DrawImage(g, bgPic.Image, rect, bgPic.Style, ha, va)
                 If TypeOf ct Is ImageCellType OrElse (ct Is Nothing AndAlso TypeOf value Is Image) Then
                     Dim img = TryCast(value, Image)
                     If img IsNot Nothing Then DrawImage(g, img, rect, If(TypeOf ct Is ImageCellType, DirectCast(ct, ImageCellType).Style, FarPoint.Win.RenderStyle.Normal), ha, va)

@@ -19,7 +19,7 @@ Namespace FarPoint.Win.Spread
     End Enum
 
     Public Class SheetView
-        Implements ISupportInitialize
+        Implements ISupportInitialize, IDisposable
 
         Friend Shared ReadOnly General As New GeneralCellType
 
@@ -67,6 +67,11 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Public Property SheetName As String = "Sheet1"
+        Public Property Tag As Object
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If Owner IsNot Nothing AndAlso Owner.Sheets.Contains(Me) Then Owner.Sheets.Remove(Me)
+        End Sub
         Public Property Visible As Boolean = True
         Friend Property Owner As FpSpread
 
@@ -369,6 +374,56 @@ Namespace FarPoint.Win.Spread
 #End Region
 
 #Region "Data"
+        Public Function GetColumnWidth(column As Integer) As Single
+            Return Columns(column).Width
+        End Function
+        Public Sub SetColumnWidth(column As Integer, width As Single)
+            Columns(column).Width = width
+        End Sub
+        Public Function GetRowHeight(row As Integer) As Single
+            Return Rows(row).Height
+        End Function
+        Public Sub SetRowHeight(row As Integer, height As Single)
+            Rows(row).Height = height
+        End Sub
+
+        ''' <summary>Reorders whole rows (cells, row settings, row header) by the values of one column; empty values go last.</summary>
+        Public Sub SortRows(column As Integer, ascending As Boolean, showIndicator As Boolean)
+            Dim keys = Enumerable.Range(0, RowCount).Select(Function(r) New With {.Row = r, .Value = Cells(r, column).Value}).ToList()
+            Dim cmp = Function(a As Object, b As Object) As Integer
+                          If a Is Nothing AndAlso b Is Nothing Then Return 0
+                          If a Is Nothing Then Return 1
+                          If b Is Nothing Then Return -1
+                          Dim r As Integer
+                          If IsNumeric(a) AndAlso IsNumeric(b) AndAlso Not TypeOf a Is String Then
+                              r = Convert.ToDouble(a).CompareTo(Convert.ToDouble(b))
+                          Else
+                              r = String.Compare(Convert.ToString(a), Convert.ToString(b), StringComparison.CurrentCulture)
+                          End If
+                          Return If(ascending, r, -r)
+                      End Function
+            Dim order = keys.OrderBy(Function(k) k, Comparer(Of Object).Create(Function(a, b) cmp(a.Value, b.Value))).ThenBy(Function(k) k.Row).Select(Function(k) k.Row).ToList()
+            Dim newIndex As New Dictionary(Of Integer, Integer)
+            For i = 0 To order.Count - 1
+                newIndex(order(i)) = i
+            Next
+            For Each a In {DataArea, RowHeaderArea}
+                Dim cells = a.CellMap.ToList()
+                a.CellMap.Clear()
+                For Each kv In cells
+                    Dim r = CInt(kv.Key >> 32), c = CInt(CUInt(kv.Key And &HFFFFFFFFL))
+                    If newIndex.ContainsKey(r) Then r = newIndex(r)
+                    a.CellMap(SheetArea.Key(r, c)) = kv.Value
+                Next
+            Next
+            Dim rows = DataArea.RowMap.ToList()
+            DataArea.RowMap.Clear()
+            For Each kv In rows
+                DataArea.RowMap(If(newIndex.ContainsKey(kv.Key), newIndex(kv.Key), kv.Key)) = kv.Value
+            Next
+            Changed()
+        End Sub
+
         Public Function GetText(row As Integer, column As Integer) As String
             Return DataArea.TextAt(row, column)
         End Function

@@ -41,7 +41,7 @@ Namespace FarPoint.Win
         Public Sub New(left As ComplexBorderSide, top As ComplexBorderSide, right As ComplexBorderSide, bottom As ComplexBorderSide, inside As ComplexBorderSide)
             Me.New(left, top, right, bottom)
         End Sub
-        Public Sub New(left As ComplexBorderSide, top As ComplexBorderSide, right As ComplexBorderSide, bottom As ComplexBorderSide, insideHorizontal As ComplexBorderSide, insideVertical As ComplexBorderSide)
+        Public Sub New(left As ComplexBorderSide, top As ComplexBorderSide, right As ComplexBorderSide, bottom As ComplexBorderSide, diagonal As ComplexBorderSide, diagonalUp As Boolean, diagonalDown As Boolean)
             Me.New(left, top, right, bottom)
         End Sub
         Public ReadOnly Property Left As ComplexBorderSide
@@ -217,6 +217,14 @@ Namespace FarPoint.Win.Spread
 
     Public Class FlatFocusIndicatorRenderer
         Inherits EnhancedFocusIndicatorRenderer
+        Public Sub New()
+        End Sub
+        Public Sub New(thickness As Integer, color As Color, secondColor As Color)
+            MyBase.New(thickness)
+            Me.Color = color
+            Me.SecondColor = secondColor
+        End Sub
+        Public Property SecondColor As Color
     End Class
 
     Public Class EnhancedScrollBarRenderer
