@@ -692,14 +692,26 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        ''' <summary>Row header text of the row.</summary>
+        ''' <summary>Row header text of the row (the last row-header column's cell).</summary>
         Public Property Label As String
             Get
+                If Area Is Area.Sheet.DataArea AndAlso Not IsDefault Then
+                    Dim h = Area.Sheet.RowHeaderArea
+                    Return h.TextAt(I1, Math.Max(0, h.ColumnCount - 1))
+                End If
                 Dim d = Data
                 Return If(d Is Nothing OrElse d.Label Is Nothing, "", d.Label)
             End Get
             Set(v As String)
-                Apply(Sub(d) d.Label = v)
+                If Area Is Area.Sheet.DataArea AndAlso Not IsDefault Then
+                    Dim h = Area.Sheet.RowHeaderArea
+                    For i = I1 To I2
+                        h.EnsureCell(i, Math.Max(0, h.ColumnCount - 1)).Value = v
+                    Next
+                    Area.Sheet.Changed()
+                Else
+                    Apply(Sub(d) d.Label = v)
+                End If
             End Set
         End Property
 
@@ -736,14 +748,26 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        ''' <summary>Column header text of the column.</summary>
+        ''' <summary>Column header text of the column (the last column-header row's cell).</summary>
         Public Property Label As String
             Get
+                If Area Is Area.Sheet.DataArea AndAlso Not IsDefault Then
+                    Dim h = Area.Sheet.ColumnHeaderArea
+                    Return h.TextAt(Math.Max(0, h.RowCount - 1), I1)
+                End If
                 Dim d = Data
                 Return If(d Is Nothing OrElse d.Label Is Nothing, "", d.Label)
             End Get
             Set(v As String)
-                Apply(Sub(d) d.Label = v)
+                If Area Is Area.Sheet.DataArea AndAlso Not IsDefault Then
+                    Dim h = Area.Sheet.ColumnHeaderArea
+                    For i = I1 To I2
+                        h.EnsureCell(Math.Max(0, h.RowCount - 1), i).Value = v
+                    Next
+                    Area.Sheet.Changed()
+                Else
+                    Apply(Sub(d) d.Label = v)
+                End If
             End Set
         End Property
 
@@ -810,14 +834,14 @@ Namespace FarPoint.Win.Spread
                 Return New Column(_area, index, index2)
             End Get
         End Property
-        ''' <summary>The column whose tag (or else label) is the given name; Nothing when none.</summary>
+        ''' <summary>The column whose tag, or else header text, is the given name; Nothing when none.</summary>
         Default Public ReadOnly Property Item(name As String) As Column
             Get
                 For Each kv In _area.ColMap.OrderBy(Function(x) x.Key)
                     If kv.Value.Tag IsNot Nothing AndAlso Convert.ToString(kv.Value.Tag) = name Then Return New Column(_area, kv.Key, kv.Key)
                 Next
-                For Each kv In _area.ColMap.OrderBy(Function(x) x.Key)
-                    If kv.Value.Label = name Then Return New Column(_area, kv.Key, kv.Key)
+                For c = 0 To _area.ColumnCount - 1
+                    If Item(c).Label = name Then Return Item(c)
                 Next
                 Return Nothing
             End Get

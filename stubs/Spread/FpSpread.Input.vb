@@ -58,19 +58,14 @@ Namespace FarPoint.Win.Spread
             p.Paint(g)
             ' selection and active cell
             Using sel As New SolidBrush(Color.FromArgb(60, 51, 153, 255))
+                Dim activeBlock = CellBounds(sv, sv.ActiveRowIndex, sv.ActiveColumnIndex)
                 For i = 0 To sv.SelectionCount - 1
                     Dim s = sv.GetSelection(i)
                     Dim rc = Rectangle.FromLTRB(dr.X + ColLeft(sv, s.Column), dr.Y + RowTop(sv, s.Row), dr.X + ColLeft(sv, s.Column + s.ColumnCount), dr.Y + RowTop(sv, s.Row + s.RowCount))
-                    g.FillRectangle(sel, rc)
+                    If rc <> activeBlock Then g.FillRectangle(sel, rc)
                 Next
             End Using
             If sv.RowCount > 0 AndAlso sv.ColumnCount > 0 Then
-                If sv.OperationMode = OperationMode.RowMode OrElse sv.OperationMode = OperationMode.SingleSelect OrElse sv.OperationMode = OperationMode.ExtendedSelect OrElse sv.OperationMode = OperationMode.MultiSelect OrElse sv.SelectionUnit = SelectionUnit.Row Then
-                    Dim rr = Rectangle.FromLTRB(dr.X + ColLeft(sv, 0), dr.Y + RowTop(sv, sv.ActiveRowIndex), dr.X + ColLeft(sv, sv.ColumnCount), dr.Y + RowTop(sv, sv.ActiveRowIndex) + CInt(sv.DataArea.RowHeight(sv.ActiveRowIndex)))
-                    Using sel As New SolidBrush(Color.FromArgb(50, 51, 153, 255))
-                        g.FillRectangle(sel, rr)
-                    End Using
-                End If
                 Dim ac = CellBounds(sv, sv.ActiveRowIndex, sv.ActiveColumnIndex)
                 Using pen As New Pen(Color.FromArgb(33, 115, 70), 2)
                     g.DrawRectangle(pen, ac.X + 1, ac.Y + 1, ac.Width - 2, ac.Height - 2)
@@ -107,7 +102,7 @@ Namespace FarPoint.Win.Spread
             If ShowTabs Then PaintTabs(g)
         End Sub
 
-        ''' <summary>Header cells: their own text, else the column label or row label, else the automatic letter or number.</summary>
+        ''' <summary>Header cells: their own text (labels live there), else the automatic letter or number.</summary>
         Private Sub PaintHeader(g As Graphics, hp As SheetPainter, isColumnHeader As Boolean)
             Dim sv = hp.Sheet
             For Each b In hp.Blocks()
@@ -119,22 +114,14 @@ Namespace FarPoint.Win.Spread
                 Dim text = hp.Area.TextAt(r, c)
                 If text = "" Then
                     If isColumnHeader Then
-                        Dim lbl = sv.Columns(c).Label
-                        If lbl <> "" AndAlso r = hp.Area.RowCount - 1 Then
-                            text = lbl
-                        ElseIf r = If(sv.ColumnHeader.AutoTextIndex < 0, hp.Area.RowCount - 1, sv.ColumnHeader.AutoTextIndex) Then
+                        If r = If(sv.ColumnHeader.AutoTextIndex < 0, hp.Area.RowCount - 1, sv.ColumnHeader.AutoTextIndex) Then
                             Select Case sv.ColumnHeader.AutoText
                                 Case HeaderAutoText.Letters : text = If(sv.ReferenceStyle = ReferenceStyle.R1C1, CStr(c + 1), ColumnLetters(c))
                                 Case HeaderAutoText.Numbers : text = CStr(c + 1)
                             End Select
                         End If
-                    Else
-                        Dim lbl = sv.Rows(r).Label
-                        If lbl <> "" AndAlso c = hp.Area.ColumnCount - 1 Then
-                            text = lbl
-                        ElseIf c = If(sv.RowHeader.AutoTextIndex < 0, hp.Area.ColumnCount - 1, sv.RowHeader.AutoTextIndex) AndAlso sv.RowHeader.AutoText <> HeaderAutoText.Blank Then
-                            text = CStr(r + 1)
-                        End If
+                    ElseIf c = If(sv.RowHeader.AutoTextIndex < 0, hp.Area.ColumnCount - 1, sv.RowHeader.AutoTextIndex) AndAlso sv.RowHeader.AutoText <> HeaderAutoText.Blank Then
+                        text = CStr(r + 1)
                     End If
                 End If
                 Dim d = hp.Area.GetCell(r, c)
@@ -201,11 +188,10 @@ Namespace FarPoint.Win.Spread
                     If e.Button = MouseButtons.Left AndAlso (ModifierKeys And Keys.Shift) = Keys.Shift AndAlso sv.OperationMode <> OperationMode.SingleSelect Then
                         ExtendSelection(sv, r, c)
                     Else
-                        MoveActive(sv, r, c, (ModifierKeys And Keys.Control) <> Keys.Control)
+                        Dim adding = (ModifierKeys And Keys.Control) = Keys.Control AndAlso sv.SelectionPolicy = SelectionPolicy.MultiRange AndAlso sv.OperationMode <> OperationMode.SingleSelect
+                        MoveActive(sv, r, c, Not adding)
+                        If adding Then SelectAt(sv, r, c)
                         If e.Button = MouseButtons.Left Then _dragAnchor = New Point(c, r)
-                        If sv.SelectionUnit = SelectionUnit.Row OrElse sv.OperationMode = OperationMode.ExtendedSelect OrElse sv.OperationMode = OperationMode.MultiSelect Then
-                            If sv.SelectionUnit = SelectionUnit.Row OrElse sv.OperationMode <> OperationMode.Normal Then sv.AddSelection(r, 0, 1, sv.ColumnCount)
-                        End If
                     End If
                     Dim args = New CellClickEventArgs(GetRootWorkbook(), r, c, e.X, e.Y, e.Button, False, False)
                     RaiseEvent CellClick(Me, args)
@@ -317,6 +303,9 @@ Namespace FarPoint.Win.Spread
             If ct Is Nothing OrElse Not EditAllowedMode(sv) Then Return
             If TypeOf ct Is CheckBoxCellType Then
                 If IsLocked(sv, r, c) Then Return
+                Dim starting = New EditModeStartingEventArgs(GetRootWorkbook(), r, c)
+                RaiseEvent EditModeStarting(Me, starting)
+                If starting.Cancel Then Return
                 Dim cell = sv.Cells(r, c)
                 cell.Value = Not CheckBoxCellType.IsChecked(cell.Value)
                 RaiseEvent ButtonClicked(Me, New EditorNotifyEventArgs(GetRootWorkbook(), Nothing, r, c))
@@ -340,7 +329,10 @@ Namespace FarPoint.Win.Spread
             If r < 0 OrElse c < 0 OrElse r >= sv.RowCount OrElse c >= sv.ColumnCount Then Return
             Dim oldR = sv.ActiveRowIndex, oldC = sv.ActiveColumnIndex
             If r = oldR AndAlso c = oldC Then
-                If clearSelection Then sv.ClearSelection()
+                If clearSelection Then
+                    sv.ClearSelection()
+                    SelectAt(sv, r, c)
+                End If
                 Return
             End If
             Dim leave = New LeaveCellEventArgs(GetRootWorkbook(), oldR, oldC, r, c)
@@ -348,8 +340,20 @@ Namespace FarPoint.Win.Spread
             If leave.Cancel Then Return
             StopCellEditing()
             sv.SetActiveCell(r, c, clearSelection)
+            If clearSelection Then SelectAt(sv, r, c)
             EnsureVisible()
             RaiseEvent EnterCell(Me, New EnterCellEventArgs(GetRootWorkbook(), r, c))
+        End Sub
+
+        ''' <summary>Selects the cell (its span) or, for row-wise sheets, its whole row.</summary>
+        Private Sub SelectAt(sv As SheetView, r As Integer, c As Integer)
+            If sv.OperationMode = OperationMode.ReadOnly Then Return
+            If sv.SelectionUnit = SelectionUnit.Row OrElse sv.OperationMode = OperationMode.RowMode OrElse sv.OperationMode = OperationMode.SingleSelect OrElse sv.OperationMode = OperationMode.ExtendedSelect OrElse sv.OperationMode = OperationMode.MultiSelect Then
+                sv.AddSelection(r, 0, 1, sv.ColumnCount)
+            Else
+                Dim span = sv.DataArea.FindSpan(r, c)
+                If span IsNot Nothing Then sv.AddSelection(span.Row, span.Column, span.RowCount, span.ColumnCount) Else sv.AddSelection(r, c, 1, 1)
+            End If
         End Sub
 
         Private Sub ExtendSelection(sv As SheetView, r As Integer, c As Integer)
@@ -446,7 +450,7 @@ Namespace FarPoint.Win.Spread
                         MoveActive(sv, sv.ActiveRowIndex - 1, sv.ColumnCount - 1, True)
                     End If
                 Case SpreadActions.ExtendToPreviousRow, SpreadActions.ExtendToNextRow, SpreadActions.ExtendToPreviousColumnVisual, SpreadActions.ExtendToNextColumnVisual
-                    Dim s = If(sv.SelectionCount > 0, sv.GetSelection(sv.SelectionCount - 1), New CellRange(sv.ActiveRowIndex, sv.ActiveColumnIndex, 1, 1))
+                    Dim s = If(sv.SelectionCount > 0, sv.GetSelection(sv.SelectionCount - 1), sv.SelectionOrActive())
                     Dim r1 = s.Row, c1 = s.Column, r2 = s.Row + s.RowCount - 1, c2 = s.Column + s.ColumnCount - 1
                     Dim ar = sv.ActiveRowIndex, ac = sv.ActiveColumnIndex
                     Select Case action
@@ -471,7 +475,7 @@ Namespace FarPoint.Win.Spread
                 Case SpreadActions.ClipboardPasteAll : If EditAllowedMode(sv) Then sv.ClipboardPaste()
                 Case SpreadActions.ClearSelectedCellsData, SpreadActions.ClearCell
                     If Not EditAllowedMode(sv) Then Return False
-                    Dim s = sv.GetSelection(0)
+                    Dim s = sv.SelectionOrActive()
                     For rr = s.Row To s.Row + s.RowCount - 1
                         For cc = s.Column To s.Column + s.ColumnCount - 1
                             If Not IsLocked(sv, rr, cc) Then sv.Cells(rr, cc).Value = Nothing
@@ -546,8 +550,8 @@ Namespace FarPoint.Win.Spread
                     tb.WordWrap = tct.WordWrap OrElse tct.Multiline
                     If tct.MaxLength > 0 Then tb.MaxLength = tct.MaxLength
                 End If
-                tb.Text = If(EditModeReplace, "", If(cell.Formula <> "", "=" & cell.Formula, cell.Text))
-                tb.SelectionStart = tb.TextLength
+                tb.Text = If(cell.Formula <> "", "=" & cell.Formula, cell.Text)
+                If EditModeReplace Then tb.SelectAll() Else tb.SelectionStart = tb.TextLength
                 ed = tb
             End If
             ed.Font = If(cell.Font, Font)

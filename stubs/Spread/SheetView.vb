@@ -59,7 +59,7 @@ Namespace FarPoint.Win.Spread
             DataArea.DefaultCol = New CellData With {.Size = 60}
             ColumnHeaderArea.OwnRowCount = 1
             RowHeaderArea.OwnColCount = 1
-            DefaultStyle = New NamedStyle("DataAreaDefault") With {.Font = Control.DefaultFont}
+            DefaultStyle = New NamedStyle("DataAreaDefault")
             Protect = True
             _selections.Clear()
             _activeRow = 0 : _activeCol = 0
@@ -219,11 +219,17 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
-        ''' <summary>The selected block at index; the active cell when nothing is selected.</summary>
+        ''' <summary>The selected block at index; Nothing when there is none.</summary>
         Public Function GetSelection(index As Integer) As CellRange
             If index >= 0 AndAlso index < _selections.Count Then Return _selections(index)
-            If index = 0 Then Return New CellRange(_activeRow, _activeCol, 1, 1)
             Return Nothing
+        End Function
+
+        ''' <summary>The first selected block, or the active cell (its span) when nothing is selected.</summary>
+        Friend Function SelectionOrActive() As CellRange
+            If _selections.Count > 0 Then Return _selections(0)
+            Dim span = DataArea.FindSpan(_activeRow, _activeCol)
+            Return If(span, New CellRange(_activeRow, _activeCol, 1, 1))
         End Function
 
         Public Function GetSelections() As CellRange()
@@ -245,10 +251,10 @@ Namespace FarPoint.Win.Spread
             Return _selections.Any(Function(s) s.Contains(row, column))
         End Function
 
-        ''' <summary>True when a block of more than one cell is selected.</summary>
+        ''' <summary>True when more than one block, or a block of more than one cell, is selected.</summary>
         Public ReadOnly Property IsBlockSelected As Boolean
             Get
-                Return _selections.Any(Function(s) s.RowCount * s.ColumnCount > 1)
+                Return _selections.Count > 1 OrElse _selections.Any(Function(s) s.RowCount * s.ColumnCount > 1)
             End Get
         End Property
 #End Region
@@ -510,7 +516,7 @@ Namespace FarPoint.Win.Spread
                     For cc = c To If(span Is Nothing, c, span.Column + span.ColumnCount - 1)
                         w += DataArea.ColumnWidth(cc)
                     Next
-                    Dim f = Cells(row, c).Font
+                    Dim f = If(Cells(row, c).Font, If(Owner IsNot Nothing, Owner.Font, Control.DefaultFont))
                     Dim ct = TryCast(DataArea.CellTypeAt(row, c), TextCellType)
                     Dim sz = If(ct IsNot Nothing AndAlso (ct.Multiline OrElse ct.WordWrap), g.MeasureString(text, f, CInt(Math.Max(1, w - 4))), g.MeasureString(text, f))
                     best = Math.Max(best, sz.Height + 4)
@@ -526,7 +532,7 @@ Namespace FarPoint.Win.Spread
                     If CInt(CUInt(kv.Key And &HFFFFFFFFL)) <> column Then Continue For
                     Dim r = CInt(kv.Key >> 32)
                     Dim text = DataArea.TextAt(r, column)
-                    If text <> "" Then best = Math.Max(best, g.MeasureString(text, Cells(r, column).Font).Width + 6)
+                    If text <> "" Then best = Math.Max(best, g.MeasureString(text, If(Cells(r, column).Font, If(Owner IsNot Nothing, Owner.Font, Control.DefaultFont))).Width + 6)
                 Next
             End Using
             Return If(best = 0, DataArea.DefaultCol.Size, CSng(Math.Ceiling(best)))
@@ -545,11 +551,11 @@ Namespace FarPoint.Win.Spread
         End Class
 
         Public Sub ClipboardCopy()
-            ClipboardCopy(GetSelection(0), ClipboardCopyOptions.All)
+            ClipboardCopy(SelectionOrActive(), ClipboardCopyOptions.All)
         End Sub
 
         Public Sub ClipboardCopy(options As ClipboardCopyOptions)
-            ClipboardCopy(GetSelection(0), options)
+            ClipboardCopy(SelectionOrActive(), options)
         End Sub
 
         ''' <summary>Copies a block: its text, tab separated, to the clipboard and the cells themselves for a paste here.</summary>
@@ -584,7 +590,7 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Public Sub ClipboardCut()
-            Dim sel = GetSelection(0)
+            Dim sel = SelectionOrActive()
             ClipboardCopy(sel, ClipboardCopyOptions.All)
             ClearRange(sel.Row, sel.Column, sel.RowCount, sel.ColumnCount, True)
         End Sub
