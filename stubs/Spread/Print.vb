@@ -191,14 +191,19 @@ Namespace FarPoint.Win.Spread
             Return doc
         End Function
 
-        ''' <summary>Writes the pages to a PDF file (A4), each page drawn at 150 dpi.</summary>
+        ''' <summary>Writes the pages to a PDF file (A4), each page drawn at 150 dpi and stored as JPEG; streams stay uncompressed, since the deflate output is not read cleanly everywhere under Mono.</summary>
         Public Sub WritePdf(fileName As String)
             Dim land = Landscape
             Dim pageW = If(land, 1169.0F, 827.0F), pageH = If(land, 827.0F, 1169.0F)
             Dim m = _info.Margin
             Layout(New SizeF(pageW - m.Left - m.Right, pageH - m.Top - m.Bottom))
             Const dpi As Single = 150
+            Dim jpeg = Imaging.ImageCodecInfo.GetImageEncoders().First(Function(e) e.FormatID = Imaging.ImageFormat.Jpeg.Guid)
+            Dim quality As New Imaging.EncoderParameters(1)
+            quality.Param(0) = New Imaging.EncoderParameter(Imaging.Encoder.Quality, 92L)
             Using pdf As New PdfSharp.Pdf.PdfDocument
+                pdf.Options.NoCompression = True
+                pdf.Options.CompressContentStreams = False
                 For i = 0 To Math.Max(1, PageCount) - 1
                     Using bmp As New Bitmap(CInt(pageW * dpi / 100), CInt(pageH * dpi / 100))
                         bmp.SetResolution(dpi, dpi)
@@ -211,7 +216,7 @@ Namespace FarPoint.Win.Spread
                         page.Width = PdfSharp.Drawing.XUnit.FromPoint(pageW * 72 / 100)
                         page.Height = PdfSharp.Drawing.XUnit.FromPoint(pageH * 72 / 100)
                         Using ms As New MemoryStream
-                            bmp.Save(ms, Imaging.ImageFormat.Png)
+                            bmp.Save(ms, jpeg, quality)
                             ms.Position = 0
                             Using xg = PdfSharp.Drawing.XGraphics.FromPdfPage(page), img = PdfSharp.Drawing.XImage.FromStream(ms)
                                 xg.DrawImage(img, 0, 0, page.Width.Point, page.Height.Point)
