@@ -54,7 +54,7 @@ Namespace FarPoint.Win.Spread
             Dim p As New SheetPainter With {
                 .Sheet = sv, .Area = sv.DataArea, .Rows = rows, .Cols = cols,
                 .RowY = Function(r) dr.Y + RowTop(sv, r), .ColX = Function(c) dr.X + ColLeft(sv, c),
-                .ActiveRow = sv.ActiveRowIndex, .ActiveCol = sv.ActiveColumnIndex, .ButtonDrawMode = ButtonDrawMode, .DefaultFont = Font}
+                .ActiveRow = sv.ActiveRowIndex, .ActiveCol = sv.ActiveColumnIndex, .ButtonDrawMode = ButtonDrawMode, .DefaultFont = Font, .AllowOverflow = AllowCellOverflow}
             p.Paint(g)
             ' selection and active cell
             Using sel As New SolidBrush(Color.FromArgb(60, 51, 153, 255))
@@ -100,6 +100,7 @@ Namespace FarPoint.Win.Spread
                 g.DrawRectangle(SystemPens.ControlDark, 0, 0, hw - 1, hh - 1)
             End If
             If ShowTabs Then PaintTabs(g)
+            If BorderStyle <> BorderStyle.None Then ControlPaint.DrawBorder(g, ClientRectangle, SystemColors.ControlDark, ButtonBorderStyle.Solid)
         End Sub
 
         ''' <summary>Header cells: their own text (labels live there), else the automatic letter or number.</summary>

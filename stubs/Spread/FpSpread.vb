@@ -239,17 +239,6 @@ Namespace FarPoint.Win.Spread
             End While
             Return Math.Min(r, sv.RowCount - 1)
         End Function
-        Public Function GetViewportRightColumn(viewportIndex As Integer) As Integer
-            Dim sv = ActiveSheet
-            If sv Is Nothing Then Return -1
-            Dim w = DataRect.Width, x = 0, c = _left
-            While c < sv.ColumnCount
-                x += CInt(sv.DataArea.ColumnWidth(c))
-                If x >= w Then Exit While
-                c += 1
-            End While
-            Return Math.Min(c, sv.ColumnCount - 1)
-        End Function
 
         Public Sub SetViewportTopRow(viewportIndex As Integer, row As Integer)
             Dim sv = ActiveSheet
@@ -281,11 +270,6 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Public Sub SetActiveViewport(sheetIndex As Integer, rowViewport As Integer, columnViewport As Integer)
-        End Sub
-
-        ''' <summary>Scrolls so that the active cell is in view.</summary>
-        Public Sub ShowActiveCell(vertical As Object, horizontal As Object)
-            EnsureVisible()
         End Sub
 
         Private Sub EnsureVisible()

@@ -13,7 +13,10 @@ Namespace FarPoint.Win.Spread
         Private _scale As Single = 1
         Private _pageIndex As Integer
 
-        Public Sub New(sheet As SheetView, font As Font)
+        Private ReadOnly _overflow As Boolean
+
+        Public Sub New(sheet As SheetView, font As Font, allowOverflow As Boolean)
+            _overflow = allowOverflow
             _sheet = sheet
             _info = If(sheet.PrintInfo, New PrintInfo)
             _font = font
@@ -133,7 +136,7 @@ Namespace FarPoint.Win.Spread
             Next
             Dim painter As New SheetPainter With {
                 .Sheet = _sheet, .Area = _sheet.DataArea, .Rows = rows, .Cols = cols, .Printing = True,
-                .ShowGrid = _info.ShowGrid, .ShowColor = _info.ShowColor, .DefaultFont = _font,
+                .ShowGrid = _info.ShowGrid, .ShowColor = _info.ShowColor, .DefaultFont = _font, .AllowOverflow = _overflow,
                 .RowY = Function(r) If(rowY.ContainsKey(r), rowY(r), RelY(rows(0), r)),
                 .ColX = Function(c) If(colX.ContainsKey(c), colX(c), RelX(cols(0), c))}
             g.SetClip(New Rectangle(0, 0, x, y))
@@ -235,7 +238,7 @@ Namespace FarPoint.Win.Spread
             StopCellEditing()
             Dim targets = If(sheetIndex < 0, Sheets.ToList(), New List(Of SheetView) From {Sheets(sheetIndex)})
             For Each sv In targets
-                Dim printer As New SheetPrinter(sv, Font)
+                Dim printer As New SheetPrinter(sv, Font, AllowCellOverflow)
                 Dim info = If(sv.PrintInfo, New PrintInfo)
                 If info.PrintToPdf AndAlso info.PdfFileName <> "" Then
                     printer.WritePdf(info.PdfFileName)

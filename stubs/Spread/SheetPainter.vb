@@ -20,6 +20,8 @@ Namespace FarPoint.Win.Spread
         Public ButtonDrawMode As ButtonDrawModes = ButtonDrawModes.Always
         Public DefaultFont As Font = Control.DefaultFont
         Public HeaderBack As Color = Color.Empty
+        Public AllowOverflow As Boolean
+        Private ReadOnly _overflow As New List(Of Action(Of Graphics))
 
         Private Function Height(r As Integer) As Integer
             Return CInt(Area.RowHeight(r))
@@ -99,6 +101,10 @@ Namespace FarPoint.Win.Spread
                 End If
                 PaintContent(g, r, c, rect)
             Next
+            For Each draw In _overflow
+                draw(g)
+            Next
+            _overflow.Clear()
             If ShowBorders Then
                 For Each b In blocks
                     Dim d = Area.GetCell(b.Item1, b.Item2)
@@ -188,7 +194,18 @@ Namespace FarPoint.Win.Spread
                         ControlPaint.DrawComboButton(g, btn, ButtonState.Normal)
                         textRect.Width -= 17
                     End If
-                    DrawText(g, text, font, fore, textRect, ha, va, wrap, shrink)
+                    Dim over = If(AllowOverflow AndAlso Not wrap AndAlso Not shrink AndAlso text <> "" AndAlso (ha = CellHorizontalAlignment.General OrElse ha = CellHorizontalAlignment.Left), OverflowRect(g, r, c, rect, text, font), Rectangle.Empty)
+                    If over.IsEmpty Then
+                        DrawText(g, text, font, fore, textRect, ha, va, wrap, shrink)
+                    Else
+                        Dim inner2 = New Rectangle(textRect.X, textRect.Y, over.Right - textRect.X - 2, textRect.Height)
+                        _overflow.Add(Sub(g2)
+                                          Dim st = g2.Save()
+                                          g2.SetClip(over, CombineMode.Intersect)
+                                          DrawText(g2, text, font, fore, inner2, CellHorizontalAlignment.Left, va, False, False)
+                                          g2.Restore(st)
+                                      End Sub)
+                    End If
                 End If
                 If d IsNot Nothing AndAlso Not String.IsNullOrEmpty(d.Note) AndAlso Not Printing Then
                     g.FillPolygon(Brushes.Red, {New Point(rect.Right - 6, rect.Top), New Point(rect.Right, rect.Top), New Point(rect.Right, rect.Top + 6)})
@@ -197,6 +214,20 @@ Namespace FarPoint.Win.Spread
                 g.Restore(state)
             End Try
         End Sub
+
+        ''' <summary>For text wider than its cell: the cell widened over the empty cells to its right, else Empty.</summary>
+        Private Function OverflowRect(g As Graphics, r As Integer, c As Integer, rect As Rectangle, text As String, font As Font) As Rectangle
+            Dim need = g.MeasureString(text, font).Width + 4
+            If need <= rect.Width OrElse Area.FindSpan(r, c) IsNot Nothing Then Return Rectangle.Empty
+            Dim w = rect.Width, n = c + 1
+            While w < need AndAlso n < Area.ColumnCount
+                Dim d = Area.GetCell(r, n)
+                If (d IsNot Nothing AndAlso Not d.IsEmptyData) OrElse Area.FindSpan(r, n) IsNot Nothing Then Exit While
+                w += Width(n)
+                n += 1
+            End While
+            Return If(w > rect.Width, New Rectangle(rect.X, rect.Y, w, rect.Height), Rectangle.Empty)
+        End Function
 
         Friend Shared Sub DrawText(g As Graphics, text As String, font As Font, fore As Color, rect As Rectangle, ha As CellHorizontalAlignment, va As CellVerticalAlignment, wrap As Boolean, shrink As Boolean)
             If String.IsNullOrEmpty(text) Then Return

@@ -232,10 +232,6 @@ Namespace FarPoint.Win.Spread
             Return If(span, New CellRange(_activeRow, _activeCol, 1, 1))
         End Function
 
-        Public Function GetSelections() As CellRange()
-            Return _selections.ToArray()
-        End Function
-
         Public Sub AddSelection(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
             If SelectionPolicy = SelectionPolicy.Single OrElse SelectionPolicy = SelectionPolicy.Range Then _selections.Clear()
             _selections.Add(New CellRange(row, column, rowCount, columnCount))
@@ -269,14 +265,8 @@ Namespace FarPoint.Win.Spread
         Public Function GetSpanCell(row As Integer, column As Integer) As CellRange
             Return DataArea.FindSpan(row, column)
         End Function
-        Public Function GetSpanCells() As CellRange()
-            Return DataArea.Spans.ToArray()
-        End Function
         Public Sub AddColumnHeaderSpanCell(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
             ColumnHeaderArea.SetSpan(row, column, rowCount, columnCount)
-        End Sub
-        Public Sub AddRowHeaderSpanCell(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
-            RowHeaderArea.SetSpan(row, column, rowCount, columnCount)
         End Sub
 #End Region
 
@@ -441,18 +431,6 @@ Namespace FarPoint.Win.Spread
         End Function
         Public Sub SetValue(row As Integer, column As Integer, value As Object)
             Cells(row, column).Value = value
-        End Sub
-        Public Function GetTag(row As Integer, column As Integer) As Object
-            Return Cells(row, column).Tag
-        End Function
-        Public Sub SetTag(row As Integer, column As Integer, value As Object)
-            Cells(row, column).Tag = value
-        End Sub
-        Public Function GetFormula(row As Integer, column As Integer) As String
-            Return Cells(row, column).Formula
-        End Function
-        Public Sub SetFormula(row As Integer, column As Integer, value As String)
-            Cells(row, column).Formula = value
         End Sub
 
         ''' <summary>Empties a block: values and formulas only, or every setting of its cells too.</summary>
@@ -647,32 +625,6 @@ Namespace FarPoint.Win.Spread
             Changed()
         End Sub
 
-        ''' <summary>Copies a block of cells with their settings to another place on this sheet.</summary>
-        Public Sub CopyRange(fromRow As Integer, fromColumn As Integer, toRow As Integer, toColumn As Integer, rowCount As Integer, columnCount As Integer, dataOnly As Boolean)
-            Dim buf As New Dictionary(Of Long, CellData)
-            For r = 0 To rowCount - 1
-                For c = 0 To columnCount - 1
-                    Dim d = DataArea.GetCell(fromRow + r, fromColumn + c)
-                    If d IsNot Nothing Then buf(SheetArea.Key(r, c)) = d.Clone()
-                Next
-            Next
-            For r = 0 To rowCount - 1
-                For c = 0 To columnCount - 1
-                    Dim src As CellData = Nothing
-                    buf.TryGetValue(SheetArea.Key(r, c), src)
-                    If dataOnly Then
-                        Dim d = DataArea.EnsureCell(toRow + r, toColumn + c)
-                        d.Value = If(src Is Nothing, Nothing, src.Value)
-                        d.Formula = If(src Is Nothing, Nothing, src.Formula)
-                    ElseIf src Is Nothing Then
-                        DataArea.CellMap.Remove(SheetArea.Key(toRow + r, toColumn + c))
-                    Else
-                        DataArea.CellMap(SheetArea.Key(toRow + r, toColumn + c)) = src
-                    End If
-                Next
-            Next
-            Changed()
-        End Sub
 #End Region
 
     End Class

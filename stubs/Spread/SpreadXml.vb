@@ -381,14 +381,6 @@ Namespace FarPoint.Win.Spread
             SpreadXml.Save(Me, stream, dataOnly)
         End Sub
 
-        Public Sub SaveXml(fileName As String)
-            Save(fileName, False)
-        End Sub
-
-        Public Sub SaveXml(stream As Stream)
-            Save(stream, False)
-        End Sub
-
         ''' <summary>Replaces all sheets with those of a file written by Save.</summary>
         Public Sub Open(fileName As String)
             StopCellEditing()
