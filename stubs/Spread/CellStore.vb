@@ -481,6 +481,18 @@ Namespace FarPoint.Win.Spread
                 Return New Cell(_area, row, column, row2, column2)
             End Get
         End Property
+        ''' <summary>The first cell (in row, then column order) whose tag is the given text; Nothing when none.</summary>
+        Default Public ReadOnly Property Item(tag As String) As Cell
+            Get
+                For Each kv In _area.CellMap.OrderBy(Function(x) x.Key)
+                    If kv.Value.Tag IsNot Nothing AndAlso Convert.ToString(kv.Value.Tag) = tag Then
+                        Dim r = CInt(kv.Key >> 32), c = CInt(CUInt(kv.Key And &HFFFFFFFFL))
+                        Return New Cell(_area, r, c, r, c)
+                    End If
+                Next
+                Return Nothing
+            End Get
+        End Property
         Public Function [Get](row As Integer, column As Integer) As Cell
             Return Item(row, column)
         End Function
