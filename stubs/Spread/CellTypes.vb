@@ -126,7 +126,7 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property TextTrue As String = ""
         Public Property TextFalse As String = ""
         Public Property ThreeState As Boolean
-        Public Property Picture As FarPoint.Win.CheckBoxPicture
+        Public Property Picture As New FarPoint.Win.CheckBoxPicture
         Public Property FocusRectangle As FarPoint.Win.FocusRectangle
 
         ''' <summary>True when a cell value reads as checked (True, 1, "1", "True").</summary>
@@ -194,6 +194,7 @@ Namespace FarPoint.Win.Spread.CellType
     ''' <summary>Header renderers: style values the designer sets.</summary>
     Public Class EnhancedRowHeaderRenderer
         Public Property BackColor As Color
+        Public Property BackColor2 As Color
         Public Property ForeColor As Color
         Public Property DarkColor As Color
         Public Property LightColor As Color

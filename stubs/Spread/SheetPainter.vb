@@ -168,7 +168,8 @@ Namespace FarPoint.Win.Spread
                     Dim img = TryCast(value, Image)
                     If img IsNot Nothing Then DrawImage(g, img, rect, If(TypeOf ct Is ImageCellType, DirectCast(ct, ImageCellType).Style, FarPoint.Win.RenderStyle.Normal), ha, va)
                 ElseIf TypeOf ct Is CheckBoxCellType Then
-                    DrawCheck(g, DirectCast(ct, CheckBoxCellType), value, inner, font, fore, ha, va)
+                    Dim disabled = Sheet.Protect AndAlso Area.Resolve(Of Boolean?)(r, c, Function(x) x.Locked, Function(v) v.HasValue, Sheet.DefaultStyle.Locked).Value
+                    DrawCheck(g, DirectCast(ct, CheckBoxCellType), value, inner, font, fore, ha, va, disabled)
                 ElseIf TypeOf ct Is ButtonCellType Then
                     Dim bt = DirectCast(ct, ButtonCellType)
                     Dim br = Rectangle.Inflate(rect, -1, -1)
@@ -253,7 +254,7 @@ Namespace FarPoint.Win.Spread
             End Using
         End Sub
 
-        Private Shared Sub DrawCheck(g As Graphics, ct As CheckBoxCellType, value As Object, rect As Rectangle, font As Font, fore As Color, ha As CellHorizontalAlignment, va As CellVerticalAlignment)
+        Private Shared Sub DrawCheck(g As Graphics, ct As CheckBoxCellType, value As Object, rect As Rectangle, font As Font, fore As Color, ha As CellHorizontalAlignment, va As CellVerticalAlignment, disabled As Boolean)
             Dim isOn = CheckBoxCellType.IsChecked(value)
             Dim size = 13
             Dim caption = If(isOn AndAlso ct.TextTrue <> "", ct.TextTrue, If(Not isOn AndAlso ct.TextFalse <> "", ct.TextFalse, ct.Caption))
@@ -263,8 +264,12 @@ Namespace FarPoint.Win.Spread
             Dim y = If(va = CellVerticalAlignment.Top, rect.Y + 1, If(va = CellVerticalAlignment.Bottom, rect.Bottom - size - 1, rect.Y + (rect.Height - size) \ 2))
             Dim box = New Rectangle(x, y, size, size)
             Dim pic = ct.Picture
-            Dim img = If(pic Is Nothing, Nothing, If(isOn, If(pic.True, pic.TrueDisabled), If(pic.False, pic.FalseDisabled)))
-            If img IsNot Nothing AndAlso img.Width > 1 Then
+            Dim img As Image = Nothing
+            If pic IsNot Nothing Then
+                img = If(disabled, If(isOn, pic.TrueDisabled, pic.FalseDisabled), Nothing)
+                If img Is Nothing Then img = If(isOn, pic.True, pic.False)
+            End If
+            If img IsNot Nothing Then
                 g.DrawImage(img, box)
             Else
                 g.FillRectangle(Brushes.White, box)

@@ -66,8 +66,39 @@ Namespace FarPoint.Win
         Public Property AlignVert As VerticalAlignment
     End Class
 
-    ''' <summary>Own images for the states of a check box cell.</summary>
+    Public Enum CheckBoxPictureIndex
+        [True]
+        [False]
+        TruePressed
+        FalsePressed
+        TrueDisabled
+        FalseDisabled
+    End Enum
+
+    ''' <summary>Own images for the states of a check box cell, also by state index.</summary>
     Public Class CheckBoxPicture
+        Default Public Property Item(index As CheckBoxPictureIndex) As Image
+            Get
+                Select Case index
+                    Case CheckBoxPictureIndex.True : Return [True]
+                    Case CheckBoxPictureIndex.False : Return [False]
+                    Case CheckBoxPictureIndex.TruePressed : Return TruePressed
+                    Case CheckBoxPictureIndex.FalsePressed : Return FalsePressed
+                    Case CheckBoxPictureIndex.TrueDisabled : Return TrueDisabled
+                    Case Else : Return FalseDisabled
+                End Select
+            End Get
+            Set(value As Image)
+                Select Case index
+                    Case CheckBoxPictureIndex.True : [True] = value
+                    Case CheckBoxPictureIndex.False : [False] = value
+                    Case CheckBoxPictureIndex.TruePressed : TruePressed = value
+                    Case CheckBoxPictureIndex.FalsePressed : FalsePressed = value
+                    Case CheckBoxPictureIndex.TrueDisabled : TrueDisabled = value
+                    Case Else : FalseDisabled = value
+                End Select
+            End Set
+        End Property
         Public Property [True] As Image
         Public Property [False] As Image
         Public Property TrueDisabled As Image
