@@ -342,14 +342,18 @@ Namespace FarPoint.Win.Spread
         Friend Sub Save(spread As FpSpread, stream As Stream, dataOnly As Boolean)
             Dim doc As New XDocument(New XElement("spread", New XAttribute("format", "spread-standin-1"), New XAttribute("activeSheet", spread.ActiveSheetIndex), New XAttribute("allowOverflow", If(spread.AllowCellOverflow, "1", "0")),
                                                 spread.Sheets.Select(Function(s) SheetElement(s, dataOnly))))
-            doc.Save(stream)
+            Using w = Xml.XmlWriter.Create(stream, New Xml.XmlWriterSettings With {.CheckCharacters = False, .Indent = True, .CloseOutput = False})
+                doc.Save(w)
+            End Using
         End Sub
 
         ''' <summary>Reads a file written by Save; anything else is refused.</summary>
         Friend Sub Open(spread As FpSpread, stream As Stream)
             Dim doc As XDocument
             Try
-                doc = XDocument.Load(stream)
+                Using r = Xml.XmlReader.Create(stream, New Xml.XmlReaderSettings With {.CheckCharacters = False, .CloseInput = False})
+                    doc = XDocument.Load(r)
+                End Using
             Catch ex As Xml.XmlException
                 Throw New InvalidDataException("Not a spread file of this stand-in.", ex)
             End Try
