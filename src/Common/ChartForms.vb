@@ -66,7 +66,18 @@ Namespace Global.pelnodexModCommon
         Public Property SignDate As String = ""
         Public Property XmlPath As String = ""
         Public Property Xml As String = ""
-        Public Property Format As String = ""
+        ''' <summary>The record's format mark. Shared, and with optional arguments, because files that import this class
+        ''' still call VB's Format(value, style) by that name: with a value it formats it like Strings.Format.</summary>
+        Public Shared Property Format(Optional expression As Object = Nothing, Optional style As String = "") As String
+            Get
+                If expression Is Nothing Then Return _format
+                Return Strings.Format(expression, style)
+            End Get
+            Set(v As String)
+                _format = v
+            End Set
+        End Property
+        Private Shared _format As String = ""
         Public Property Computer As String = ""
         Public Property Etc1 As String = ""
         Public Property Etc2 As String = ""
@@ -126,6 +137,13 @@ Namespace Global.pelnodexModCommon
             mrfKind = Etc2
             mrfScanType = Etc1
         End Sub
+
+        ''' <summary>A record model made by the data classes. It is made as the cspModCommon twin of this class, so that
+        ''' it can be handed back through a variable of either name.</summary>
+        Friend Shared Function FromRow(row As DataRow) As EMRChartFormsModel
+            If row Is Nothing Then Return New Global.cspModCommon.EMRChartFormsModel
+            Return New Global.cspModCommon.EMRChartFormsModel(row)
+        End Function
     End Class
 
     ''' <summary>Reads and removes chart form records.</summary>
@@ -167,8 +185,8 @@ Namespace Global.pelnodexModCommon
             If readLog AndAlso logAuto <> 0 Then sql &= "AND ecf_logauto = @logauto " : prms.AddRange({"@logauto", logAuto})
             sql &= If(condition, "") & " LIMIT 1"
             Dim dt = ModelDb.Query("emr", sql, prms.ToArray())
-            If dt.Rows.Count = 0 Then Return New EMRChartFormsModel
-            Dim m As New EMRChartFormsModel(dt.Rows(0))
+            If dt.Rows.Count = 0 Then Return EMRChartFormsModel.FromRow(Nothing)
+            Dim m = EMRChartFormsModel.FromRow(dt.Rows(0))
             If readLog Then
                 If dt.Columns.Contains("ecf_logauto") Then m.LogAuto = ModelDb.ConvertTo(dt.Rows(0)("ecf_logauto"), GetType(Double))
                 If dt.Columns.Contains("ecf_logdatetime") Then m.LogDatetime = ModelDb.ConvertTo(dt.Rows(0)("ecf_logdatetime"), GetType(Date))
@@ -218,13 +236,18 @@ Namespace Global.pelnodexModCommon
         ''' <summary>The pages of a record (all when <paramref name="dup"/> is 0); from the log table, the pages logged at or after the given time.</summary>
         Public Shared Function GetList(mrfCode As String, ecfAuto As Double, dup As Integer, chart As String, columns As String, orderBy As String,
                                        readLog As Boolean, logDatetime As Date) As List(Of EMRF_Model)
+            Return GetListOf(Of EMRF_Model)(mrfCode, ecfAuto, dup, chart, columns, orderBy, readLog, logDatetime)
+        End Function
+
+        Friend Shared Function GetListOf(Of T As {EMRF_Model, New})(mrfCode As String, ecfAuto As Double, dup As Integer, chart As String, columns As String, orderBy As String,
+                                       readLog As Boolean, logDatetime As Date) As List(Of T)
             Dim sql = "SELECT " & ModelDb.Cols(columns) & " FROM " & Table(mrfCode, readLog) & " WHERE emrf_ecfauto = @auto "
             Dim prms As New List(Of Object) From {"@auto", ecfAuto}
             If dup > 0 Then sql &= "AND emrf_dup = @dup " : prms.AddRange({"@dup", dup})
             If Not String.IsNullOrEmpty(chart) Then sql &= "AND emrf_chart = @chart " : prms.AddRange({"@chart", chart})
             If readLog AndAlso logDatetime <> Date.MinValue Then sql &= "AND emrf_logdatetime >= @logtime " : prms.AddRange({"@logtime", logDatetime})
             sql &= If(orderBy, "")
-            Dim list = ModelDb.MapList(Of EMRF_Model)(ModelDb.Query("emr", sql, prms.ToArray()))
+            Dim list = ModelDb.MapList(Of T)(ModelDb.Query("emr", sql, prms.ToArray()))
             list.ForEach(Sub(x) x.hasData = True)
             Return list
         End Function

@@ -14,14 +14,14 @@ Namespace Global.pelnodexVarSetup
         End Structure
 
         ''' <summary>The module's environment record: database names, folders and setup values.</summary>
-        Public Structure SuRec
-            Public DBDir As String
-            Public DBEtc As String
-            Public MisDir As String
-            Public JinryoDir As String
-            Public Setup2 As String
-            Public Setup56 As String
-        End Structure
+        Public Class SuRec
+            Public DBDir As String = ""
+            Public DBEtc As String = ""
+            Public MisDir As String = ""
+            Public JinryoDir As String = ""
+            Public Setup2 As String = ""
+            Public Setup56 As String = ""
+        End Class
 
         ''' <summary>Setup values of one business unit (사업장).</summary>
         Public Structure KwaSuRec

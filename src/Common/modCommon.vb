@@ -12,7 +12,7 @@ Namespace Global.pelnodexModCommon
         ''' <summary>The open connection to the hospital's database server (set by the host).</summary>
         Public myCon As MySqlConnection
         ''' <summary>Environment record of the module (database names, folders, setup values).</summary>
-        Public WSREC As SuRec
+        Public WSREC As New SuRec
         ''' <summary>Per-business-unit (사업장) records, indexed by unit number.</summary>
         Public WKSREC(9) As KwaSuRec
         ''' <summary>Name of the user working through the host (set on a load call).</summary>
@@ -60,12 +60,15 @@ Namespace Global.pelnodexModCommon
         End Function
 
         ''' <summary>Runs a statement on database <paramref name="db"/> and returns the rows it touched
-        ''' (-1 when it fails; the failure goes to the error log).</summary>
-        Public Function My_EXECUTE(con As MySqlConnection, sql As String, db As String) As Integer
+        ''' (-1 when it fails; the failure goes to the error log). <paramref name="lastId"/> receives the
+        ''' key an INSERT gave its new row.</summary>
+        Public Function My_EXECUTE(con As MySqlConnection, sql As String, db As String, Optional ByRef lastId As Double = 0) As Integer
             Try
                 UseDatabase(con, db)
                 Using cmd As New MySqlCommand(sql, con)
-                    Return cmd.ExecuteNonQuery()
+                    Dim n = cmd.ExecuteNonQuery()
+                    If cmd.LastInsertedId > 0 Then lastId = cmd.LastInsertedId
+                    Return n
                 End Using
             Catch ex As Exception
                 ErrLog2(ex.Message & " : " & sql, False)
@@ -345,7 +348,7 @@ Namespace Global.pelnodexModCommon
 #Region " Values and text "
 
         ''' <summary>A date from a yyyyMMdd / yyyy-MM-dd (with time) text or a Date; the default otherwise.</summary>
-        Public Function getDate(value As Object, defaultValue As Date) As Date
+        Public Function getDate(value As Object, Optional defaultValue As Date = Nothing) As Date
             If value Is Nothing OrElse IsDBNull(value) Then Return defaultValue
             If TypeOf value Is Date Then Return CDate(value)
             Dim s = Trim(CStr(value))
