@@ -208,7 +208,7 @@ Namespace Global.pelnodexModCommon
     ''' <summary>One page of a written chart form (a row of emrf&lt;code&gt;).</summary>
     Public Class EMRF_Model
         Public Property ecfauto As Double
-        Public Property dup As Integer
+        Public Property dup As String = ""
         Public Property chart As String = ""
         Public Property ymd As String = ""
         Public Property saup As String = ""

@@ -44,6 +44,25 @@ Namespace Global.pelnodexModCommon
             End If
         End Sub
 
+        ''' <summary>Opens the shared connection again when it is closed (the host made it; its settings stay as they were).
+        ''' Returns whether it is open.</summary>
+        Public Function DbConLoad(Optional reopen As Boolean = False) As Boolean
+            If myCon Is Nothing Then
+                ErrLog2("DbConLoad: the host has not given a connection", reopen)
+                Return False
+            End If
+            Try
+                If myCon.State <> ConnectionState.Open Then
+                    If myCon.State <> ConnectionState.Closed Then myCon.Close()
+                    myCon.Open()
+                End If
+                Return True
+            Catch ex As Exception
+                ErrLog2("DbConLoad: " & ex.Message, reopen)
+                Return False
+            End Try
+        End Function
+
         ''' <summary>Runs a query on database <paramref name="db"/> of the connection and returns its rows
         ''' (an empty table when the query fails; the failure goes to the error log).</summary>
         Public Function My_SELECT(con As MySqlConnection, sql As String, db As String) As DataTable
