@@ -346,6 +346,7 @@ Namespace Global.pelnodexModCommon
     Public Class SkModel
         Public Property code As String = ""
         Public Property kormyung As String = ""
+        Public Property engmyung As String = ""
         Public Property ymd As String = ""
     End Class
 
