@@ -145,7 +145,18 @@ Namespace Global.pelnodexModCommon
         ''' <summary>Writes a template's attribute XML to temp\F&lt;code&gt;.xml and returns that path.</summary>
         Public Shared Function XmlFileCreate(mrfCode As String, xmlText As String) As String
             Dim fileName = Path.Combine(TempFolder, "F" & mrfCode & ".xml")
-            File.WriteAllText(fileName, If(xmlText, ""), Text.Encoding.UTF8)
+            Dim textOut = If(xmlText, "")
+            ' The file is written in the encoding its XML declaration names, so that it loads back as written.
+            Dim enc As Text.Encoding = New Text.UTF8Encoding(False)
+            Dim m = Text.RegularExpressions.Regex.Match(textOut, "^\s*<\?xml[^>]*encoding\s*=\s*[""']([^""']+)[""']")
+            If m.Success Then
+                Try
+                    enc = Text.Encoding.GetEncoding(m.Groups(1).Value)
+                Catch ex As Exception
+                    textOut = textOut.Substring(0, m.Groups(1).Index) & "utf-8" & textOut.Substring(m.Groups(1).Index + m.Groups(1).Length)
+                End Try
+            End If
+            File.WriteAllText(fileName, textOut, enc)
             Return fileName
         End Function
 

@@ -280,11 +280,36 @@ Namespace Global.pelnodexModCommon
 
         Private Function FindModuleType(fileName As String, className As String) As Type
             Dim full = If(Path.IsPathRooted(fileName), fileName, Path.Combine(BasePath, fileName))
-            Dim asm = Assembly.LoadFrom(full)
-            Dim t = asm.GetTypes().FirstOrDefault(Function(x) String.Equals(x.Name, className, StringComparison.OrdinalIgnoreCase) OrElse
-                                                               String.Equals(x.FullName, className, StringComparison.OrdinalIgnoreCase))
+            Dim baseName = Path.GetFileNameWithoutExtension(fileName)
+            Dim asm As Assembly = Nothing
+            If File.Exists(full) Then
+                asm = Assembly.LoadFrom(full)
+            Else
+                ' a module already loaded into the process (e.g. by the host) under the file's name
+                asm = AppDomain.CurrentDomain.GetAssemblies().FirstOrDefault(Function(a) String.Equals(a.GetName().Name, baseName, StringComparison.OrdinalIgnoreCase))
+            End If
+            Dim candidates As IEnumerable(Of Type)
+            If asm IsNot Nothing Then
+                candidates = asm.GetTypes()
+            Else
+                ' or a loaded type of that name in a namespace named after the file
+                candidates = AppDomain.CurrentDomain.GetAssemblies().SelectMany(Function(a) SafeTypes(a)).
+                    Where(Function(x) String.Equals(x.Namespace, baseName, StringComparison.OrdinalIgnoreCase))
+            End If
+            Dim t = candidates.FirstOrDefault(Function(x) String.Equals(x.Name, className, StringComparison.OrdinalIgnoreCase) OrElse
+                                                          String.Equals(x.FullName, className, StringComparison.OrdinalIgnoreCase))
             If t Is Nothing Then Throw New TypeLoadException(className & " (" & fileName & ")")
             Return t
+        End Function
+
+        Private Function SafeTypes(a As Assembly) As Type()
+            Try
+                Return a.GetTypes()
+            Catch ex As ReflectionTypeLoadException
+                Return ex.Types.Where(Function(x) x IsNot Nothing).ToArray()
+            Catch
+                Return New Type() {}
+            End Try
         End Function
 
         ''' <summary>Creates an instance of class <paramref name="className"/> of the module file (beside this module).</summary>
