@@ -49,7 +49,7 @@ Namespace Global.pelnodexModCommon
         Public Function bsBaseNameSeek(kind As String, code As String) As String
             Dim sql = If(kind = "1",
                          "SELECT bsb_stationname FROM bsbase WHERE bsb_index = '1' AND bsb_station = @code LIMIT 1",
-                         "SELECT bsb_wardname FROM bsbase WHERE bsb_index = '2' AND bsb_ward = @code LIMIT 1")
+                         "SELECT bsb_stationname FROM bsbase WHERE bsb_index = '2' AND bsb_ward = @code LIMIT 1")
             Dim v = ModelDb.Scalar(HospitalDb, sql, "@code", If(code, ""))
             Return If(v Is Nothing, "", Trim(CStr(v)))
         End Function
@@ -123,8 +123,8 @@ Namespace Global.pelnodexModCommon
 
         ''' <summary>Fills a combo with the wards as "code name" (with "00 전체" first when asked).</summary>
         Public Sub ComboSet_Ward(cmb As ComboBox, addAll As Boolean)
-            Dim dt = ModelDb.Query(HospitalDb, "SELECT bsb_ward, bsb_wardname FROM bsbase WHERE bsb_index = '2' ORDER BY bsb_ward")
-            FillCombo(cmb, dt.Rows.Cast(Of DataRow).Select(Function(r) Trim(r("bsb_ward") & "") & " " & Trim(r("bsb_wardname") & "")), addAll, "00 전체")
+            Dim dt = ModelDb.Query(HospitalDb, "SELECT bsb_ward, bsb_stationname FROM bsbase WHERE bsb_index = '2' ORDER BY bsb_ward")
+            FillCombo(cmb, dt.Rows.Cast(Of DataRow).Select(Function(r) Trim(r("bsb_ward") & "") & " " & Trim(r("bsb_stationname") & "")), addAll, "00 전체")
         End Sub
 
         ''' <summary>Fills a combo with the business units (사업장) in use on <paramref name="day"/>, "code name".</summary>
@@ -297,6 +297,7 @@ Namespace Global.pelnodexModCommon
         Public Property id As String = ""
         Public Property name As String = ""
         Public Property bu As String = ""
+        Public Property part As String = ""
         Public Property jinchal As String = ""
         Public Property jungji As String = ""
     End Class
@@ -324,12 +325,8 @@ Namespace Global.pelnodexModCommon
         Public Property chart As String = ""
         Public Property ibymd As String = ""
         Public Property ymd As String = ""
-        Public Property state1 As String = ""
-        Public Property state2 As String = ""
-        Public Property state3 As String = ""
-        Public Property state4 As String = ""
-        Public Property state5 As String = ""
-        Public Property state6 As String = ""
+        ''' <summary>One "1"/"0" mark per patient-state label (BaseListR.PStateArr), by position.</summary>
+        Public Property value As String = ""
         Public Property hasData As Boolean
     End Class
 
@@ -346,7 +343,8 @@ Namespace Global.pelnodexModCommon
     Public Class SkModel
         Public Property code As String = ""
         Public Property kormyung As String = ""
-        Public Property engmyung As String = ""
+        ''' <summary>The other (English) name.</summary>
+        Public Property myung As String = ""
         Public Property ymd As String = ""
     End Class
 
@@ -418,14 +416,14 @@ Namespace Global.pelnodexModCommon
         End Function
 
         Friend Shared Function GetListOf(Of T As {TabletPatientModel, New})(columns As String, condition As String) As List(Of T)
-            Return ModelDb.MapList(Of T)(ModelDb.Query("emr", "SELECT " & ModelDb.Cols(columns) & " FROM tabletpatient WHERE 1 = 1 " & If(condition, "") & " ORDER BY tp_ymd DESC, tp_auto"))
+            Return ModelDb.MapList(Of T)(ModelDb.Query(modCommon.WSREC.DBDir, "SELECT " & ModelDb.Cols(columns) & " FROM tabletpatient WHERE 1 = 1 " & If(condition, "") & " ORDER BY tp_ymd DESC, tp_auto"))
         End Function
     End Class
 
     Public Class TabletImageData
         ''' <summary>The page images of a tablet record, in page order.</summary>
         Public Shared Function GetImagesByTpAuto(tpAuto As Double) As List(Of Image)
-            Dim dt = ModelDb.Query("emr", "SELECT ti_image FROM tabletimage WHERE ti_tpauto = @auto ORDER BY ti_dup", "@auto", tpAuto)
+            Dim dt = ModelDb.Query(modCommon.WSREC.DBDir, "SELECT ti_image FROM tabletimage WHERE ti_tpauto = @auto ORDER BY ti_dup", "@auto", tpAuto)
             Return dt.Rows.Cast(Of DataRow).Select(Function(r) modCommon.ImgLoad(TryCast(r("ti_image"), Byte()))).Where(Function(i) i IsNot Nothing).ToList()
         End Function
     End Class

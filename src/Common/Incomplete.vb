@@ -4,14 +4,13 @@ Namespace Global.pelnodexModCommon
 
     ''' <summary>A deficiency form kind (a row of incompleteul) with its items.</summary>
     Public Class IncompleteUlModel
-        Public Property Auto As Long
         Public Property Title As String = ""
         Public Property Auth As Integer
         Public Property Dup As Integer
         Public Property LiList As New List(Of IncompleteLiModel)
 
         Public Sub Save()
-            Auto = ModelDb.Insert("emr", "INSERT INTO incompleteul (ul_title, ul_auth, ul_dup) VALUES (@t, @a, @d)", "@t", If(Title, ""), "@a", Auth, "@d", Dup)
+            ModelDb.Execute("emr", "REPLACE INTO incompleteul (iu_title, iu_auth, iu_dup) VALUES (@t, @a, @d)", "@t", If(Title, ""), "@a", Auth, "@d", Dup)
         End Sub
 
         Public Shared Sub DeleteAll()
@@ -19,13 +18,13 @@ Namespace Global.pelnodexModCommon
         End Sub
 
         Public Shared Function GetTitles() As List(Of String)
-            Return ModelDb.Query("emr", "SELECT ul_title FROM incompleteul ORDER BY ul_dup, ul_auto").Rows.Cast(Of DataRow).Select(Function(r) Trim(r(0) & "")).ToList()
+            Return ModelDb.Query("emr", "SELECT iu_title FROM incompleteul ORDER BY iu_dup, iu_title").Rows.Cast(Of DataRow).Select(Function(r) Trim(r(0) & "")).ToList()
         End Function
 
         ''' <summary>All kinds in order, each with its items.</summary>
         Public Shared Function GetList() As List(Of IncompleteUlModel)
-            Dim uls = ModelDb.MapList(Of IncompleteUlModel)(ModelDb.Query("emr", "SELECT ul_auto, ul_title, ul_auth, ul_dup FROM incompleteul ORDER BY ul_dup, ul_auto"))
-            Dim lis = ModelDb.MapList(Of IncompleteLiModel)(ModelDb.Query("emr", "SELECT li_auto, li_ultitle, li_kind, li_dup FROM incompleteli ORDER BY li_dup, li_auto")).ToLookup(Function(x) x.UlTitle)
+            Dim uls = ModelDb.MapList(Of IncompleteUlModel)(ModelDb.Query("emr", "SELECT iu_title, iu_auth, iu_dup FROM incompleteul ORDER BY iu_dup, iu_title"))
+            Dim lis = ModelDb.MapList(Of IncompleteLiModel)(ModelDb.Query("emr", "SELECT il_ultitle, il_kind, il_dup FROM incompleteli ORDER BY il_dup, il_kind")).ToLookup(Function(x) x.UlTitle)
             For Each ul In uls
                 ul.LiList = lis(ul.Title).ToList()
             Next
@@ -35,21 +34,20 @@ Namespace Global.pelnodexModCommon
 
     ''' <summary>An item of a deficiency form kind (a row of incompleteli).</summary>
     Public Class IncompleteLiModel
-        Public Property Auto As Long
         Public Property UlTitle As String = ""
         Public Property Kind As String = ""
         Public Property Dup As Integer
 
         Public Sub Save()
-            Auto = ModelDb.Insert("emr", "INSERT INTO incompleteli (li_ultitle, li_kind, li_dup) VALUES (@t, @k, @d)", "@t", If(UlTitle, ""), "@k", If(Kind, ""), "@d", Dup)
+            ModelDb.Execute("emr", "REPLACE INTO incompleteli (il_ultitle, il_kind, il_dup) VALUES (@t, @k, @d)", "@t", If(UlTitle, ""), "@k", If(Kind, ""), "@d", Dup)
         End Sub
 
         Public Shared Sub Delete(ulTitle As String)
-            ModelDb.Execute("emr", "DELETE FROM incompleteli WHERE li_ultitle = @t", "@t", If(ulTitle, ""))
+            ModelDb.Execute("emr", "DELETE FROM incompleteli WHERE il_ultitle = @t", "@t", If(ulTitle, ""))
         End Sub
 
         Public Shared Function GetKinds(ulTitle As String) As List(Of String)
-            Return ModelDb.Query("emr", "SELECT li_kind FROM incompleteli WHERE li_ultitle = @t ORDER BY li_dup, li_auto", "@t", If(ulTitle, "")).
+            Return ModelDb.Query("emr", "SELECT il_kind FROM incompleteli WHERE il_ultitle = @t ORDER BY il_dup, il_kind", "@t", If(ulTitle, "")).
                 Rows.Cast(Of DataRow).Select(Function(r) Trim(r(0) & "")).ToList()
         End Function
     End Class
@@ -65,7 +63,7 @@ Namespace Global.pelnodexModCommon
 
         ''' <summary>The key of the record with this chart, date, kind and form (0 when none).</summary>
         Public Function GetAuto() As Long
-            Dim v = ModelDb.Scalar("emr", "SELECT dul_auto FROM incompletedtul WHERE dul_chart = @c AND dul_ymd = @y AND dul_title = @t AND dul_mrfcode = @m LIMIT 1",
+            Dim v = ModelDb.Scalar("emr", "SELECT idu_auto FROM incompletedtul WHERE idu_chart = @c AND idu_ymd = @y AND idu_title = @t AND idu_mrfcode = @m LIMIT 1",
                                    "@c", If(Chart, ""), "@y", If(Ymd, ""), "@t", If(Title, ""), "@m", If(Mrfcode, ""))
             Return If(v Is Nothing, 0, CLng(v))
         End Function
@@ -74,18 +72,18 @@ Namespace Global.pelnodexModCommon
         Public Sub Save()
             Auto = GetAuto()
             If Auto <> 0 Then Return
-            Auto = ModelDb.Insert("emr", "INSERT INTO incompletedtul (dul_chart, dul_ymd, dul_title, dul_mrfcode) VALUES (@c, @y, @t, @m)",
+            Auto = ModelDb.Insert("emr", "INSERT INTO incompletedtul (idu_chart, idu_ymd, idu_title, idu_mrfcode) VALUES (@c, @y, @t, @m)",
                                   "@c", If(Chart, ""), "@y", If(Ymd, ""), "@t", If(Title, ""), "@m", If(Mrfcode, ""))
         End Sub
 
         Public Shared Sub Delete(auto As Long)
-            ModelDb.Execute("emr", "DELETE FROM incompletedtul WHERE dul_auto = @a", "@a", auto)
+            ModelDb.Execute("emr", "DELETE FROM incompletedtul WHERE idu_auto = @a", "@a", auto)
         End Sub
 
         ''' <summary>The records of a chart written from the admission to the discharge (to today when still admitted).</summary>
         Public Shared Function GetList(chart As String, ibymd As String, teymd As String) As List(Of IncompleteDtUlModel)
             Return ModelDb.MapList(Of IncompleteDtUlModel)(ModelDb.Query("emr",
-                "SELECT dul_auto, dul_chart, dul_ymd, dul_title, dul_mrfcode FROM incompletedtul WHERE dul_chart = @c AND dul_ymd >= @s AND dul_ymd <= @e ORDER BY dul_ymd, dul_auto",
+                "SELECT idu_auto, idu_chart, idu_ymd, idu_title, idu_mrfcode FROM incompletedtul WHERE idu_chart = @c AND idu_ymd >= @s AND idu_ymd <= @e ORDER BY idu_ymd, idu_auto",
                 "@c", If(chart, ""), "@s", If(ibymd, ""), "@e", If(String.IsNullOrEmpty(teymd), "99999999", teymd)))
         End Function
     End Class
@@ -99,12 +97,12 @@ Namespace Global.pelnodexModCommon
         Public Property Blob As Byte()
 
         Public Sub Save()
-            Auto = ModelDb.Insert("emr", "INSERT INTO incompletedtli (dli_dulauto, dli_kind, dli_text, dli_blob) VALUES (@d, @k, @t, @b)",
+            Auto = ModelDb.Insert("emr", "INSERT INTO incompletedtli (idl_dulauto, idl_kind, idl_text, idl_blob) VALUES (@d, @k, @t, @b)",
                                   "@d", Dulauto, "@k", If(Kind, ""), "@t", Text, "@b", Blob)
         End Sub
 
         Public Shared Sub Delete(dulAuto As Long)
-            ModelDb.Execute("emr", "DELETE FROM incompletedtli WHERE dli_dulauto = @d", "@d", dulAuto)
+            ModelDb.Execute("emr", "DELETE FROM incompletedtli WHERE idl_dulauto = @d", "@d", dulAuto)
         End Sub
 
         Public Shared Function GetList(dulAutoes As IEnumerable(Of Long)) As List(Of IncompleteDtLiModel)
@@ -113,7 +111,7 @@ Namespace Global.pelnodexModCommon
             Dim names = keys.Select(Function(k, i) "@k" & i).ToList()
             Dim prms = keys.SelectMany(Function(k, i) New Object() {"@k" & i, k}).ToArray()
             Return ModelDb.MapList(Of IncompleteDtLiModel)(ModelDb.Query("emr",
-                "SELECT dli_auto, dli_dulauto, dli_kind, dli_text, dli_blob FROM incompletedtli WHERE dli_dulauto IN (" & String.Join(", ", names) & ") ORDER BY dli_auto", prms))
+                "SELECT idl_auto, idl_dulauto, idl_kind, idl_text, idl_blob FROM incompletedtli WHERE idl_dulauto IN (" & String.Join(", ", names) & ") ORDER BY idl_auto", prms))
         End Function
     End Class
 
@@ -206,11 +204,11 @@ Namespace Global.welneLor
         ''' <summary>Writes the check (a new row when Auto is 0).</summary>
         Public Sub Save()
             If Auto = 0 Then
-                Auto = pelnodexModCommon.ModelDb.Insert("emr", "INSERT INTO incomplete (ic_chart, ic_ibymd, ic_user, ic_chk, ic_docuser, ic_docchk, ic_memo) VALUES (@c, @i, @u, @k, @du, @dk, @m)",
-                    "@c", Chart, "@i", Ibymd, "@u", User, "@k", Chk, "@du", Docuser, "@dk", Docchk, "@m", Memo)
+                Auto = pelnodexModCommon.ModelDb.Insert("emr", "INSERT INTO incomplete (ic_chart, ic_ibymd, ic_user, ic_chk, ic_docuser, ic_docchk, ic_memo, ic_updatedate) VALUES (@c, @i, @u, @k, @du, @dk, @m, @t)",
+                    "@c", Chart, "@i", Ibymd, "@u", User, "@k", Chk, "@du", Docuser, "@dk", Docchk, "@m", Memo, "@t", Format(Now, "yyyyMMddHHmmss"))
             Else
-                pelnodexModCommon.ModelDb.Execute("emr", "UPDATE incomplete SET ic_user = @u, ic_chk = @k, ic_docuser = @du, ic_docchk = @dk, ic_memo = @m WHERE ic_auto = @a",
-                    "@u", User, "@k", Chk, "@du", Docuser, "@dk", Docchk, "@m", Memo, "@a", Auto)
+                pelnodexModCommon.ModelDb.Execute("emr", "UPDATE incomplete SET ic_user = @u, ic_chk = @k, ic_docuser = @du, ic_docchk = @dk, ic_memo = @m, ic_updatedate = @t WHERE ic_auto = @a",
+                    "@u", User, "@k", Chk, "@du", Docuser, "@dk", Docchk, "@m", Memo, "@t", Format(Now, "yyyyMMddHHmmss"), "@a", Auto)
             End If
         End Sub
     End Class

@@ -3,12 +3,12 @@ Imports pelnodexVarSetup.clsVarSetup
 
 Namespace Global.pelnodexModCommon
 
-    ''' <summary>The hospital's settings in baselist: a row per item, bl_gubun the group, bl_code the item, bl_etc2 the value.</summary>
+    ''' <summary>The hospital's settings in baselist: a row per item, bl_gubun the group, bl_code the item, bl_myung the value.</summary>
     Public Class BaseListR
 
         Friend Shared Function Value(group As String, item As String) As String
             Try
-                Dim v = ModelDb.Scalar(modCommon.WSREC.DBDir, "SELECT bl_etc2 FROM baselist WHERE bl_gubun = @g AND bl_code = @c LIMIT 1", "@g", group, "@c", item)
+                Dim v = ModelDb.Scalar(modCommon.WSREC.DBDir, "SELECT bl_myung FROM baselist WHERE bl_gubun = @g AND bl_code = @c LIMIT 1", "@g", group, "@c", item)
                 Return If(v Is Nothing, "", Trim(CStr(v)))
             Catch ex As Exception
                 modCommon.ErrLog2("baselist " & group & "/" & item & ": " & ex.Message)
@@ -157,7 +157,7 @@ Namespace Global.pelnodexModCommon
             End Select
             Dim ok = False
             Try
-                Dim v = ModelDb.Scalar(WSREC.DBDir, "SELECT " & col & " FROM authnew WHERE auth_user = @id AND auth_promyung = @prog AND auth_type <> 'E' LIMIT 1",
+                Dim v = ModelDb.Scalar(WSREC.DBDir, "SELECT " & col & " FROM authnew WHERE auth_user = @id AND auth_promyung = @prog AND auth_gubun <> 'E' LIMIT 1",
                                        "@id", If(user.ID, ""), "@prog", If(programName, ""))
                 ok = v IsNot Nothing AndAlso (Trim(CStr(v)) = "1" OrElse UCase(Trim(CStr(v))) = "YES")
             Catch ex As Exception
@@ -236,12 +236,12 @@ Namespace Global.welneLor
     ''' <summary>Per-user permissions in authnew (type "E": the forms a user may write).</summary>
     Public Module AuthNewRepository
 
-        Private Const AuthCols As String = "auth_index, auth_user, auth_procode, auth_promyung, auth_type, auth_proseq, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print, auth_inuser, auth_etc1, auth_etc2, auth_etc3"
+        Private Const AuthCols As String = "auth_index, auth_user, auth_procode, auth_promyung, auth_gubun, auth_proseq, auth_auth, auth_select, auth_insert, auth_update, auth_delete, auth_print, auth_inuser, auth_etc1, auth_etc2, auth_etc3"
 
         ''' <summary>Replaces the user's rows of type E by the given value tuples (each "( … )" in the column order above).</summary>
         Public Sub authNewTableInsertE(valueTuples As List(Of String), userId As String)
             Dim db = pelnodexModCommon.modCommon.WSREC.DBDir
-            Using cmd As New MySql.Data.MySqlClient.MySqlCommand("DELETE FROM authnew WHERE auth_user = @id AND auth_type = 'E'", OpenOn(db))
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand("DELETE FROM authnew WHERE auth_user = @id AND auth_gubun = 'E'", OpenOn(db))
                 cmd.Parameters.AddWithValue("@id", If(userId, ""))
                 cmd.ExecuteNonQuery()
             End Using
@@ -269,7 +269,7 @@ Namespace Global.welneLor
                         m.User = Trim(dr("auth_user") & "")
                         m.ProCode = Trim(dr("auth_procode") & "")
                         m.ProMyung = Trim(dr("auth_promyung") & "")
-                        m.Gubun = Trim(dr("auth_type") & "")
+                        m.Gubun = Trim(dr("auth_gubun") & "")
                         m.ProSeq = Trim(dr("auth_proseq") & "")
                         m.Auth = Trim(dr("auth_auth") & "")
                         m.Search = Trim(dr("auth_select") & "")
@@ -291,11 +291,11 @@ Namespace Global.welneLor
 
         ''' <summary>The user's rows of a type, to be deleted (and logged) by the caller.</summary>
         Public Function GetauthNewDelete(userId As String, type As String) As List(Of UserAuthModel)
-            Return Read("SELECT * FROM authnew WHERE auth_user = @id AND auth_type = @type ORDER BY auth_proseq", "@id", If(userId, ""), "@type", If(type, ""))
+            Return Read("SELECT * FROM authnew WHERE auth_user = @id AND auth_gubun = @type ORDER BY auth_proseq", "@id", If(userId, ""), "@type", If(type, ""))
         End Function
 
         Public Sub authTableDelete(auth As UserAuthModel, type As String)
-            Using cmd As New MySql.Data.MySqlClient.MySqlCommand("DELETE FROM authnew WHERE auth_user = @id AND auth_procode = @code AND auth_type = @type", OpenOn(pelnodexModCommon.modCommon.WSREC.DBDir))
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand("DELETE FROM authnew WHERE auth_user = @id AND auth_procode = @code AND auth_gubun = @type", OpenOn(pelnodexModCommon.modCommon.WSREC.DBDir))
                 cmd.Parameters.AddWithValue("@id", If(auth.User, ""))
                 cmd.Parameters.AddWithValue("@code", If(auth.ProCode, ""))
                 cmd.Parameters.AddWithValue("@type", If(type, ""))
@@ -322,9 +322,10 @@ Namespace Global.welneLor
         Public Sub authReadFromID(ByRef user As pelnodexVarSetup.clsVarSetup.userRecord, programName As String)
             If String.IsNullOrEmpty(user.ID) Then Return
             Try
-                Dim m = pelnodexModCommon.MemberData.GetModel(user.ID, "user_id, user_name, user_bu, user_jinchal", Nothing)
+                Dim m = pelnodexModCommon.MemberData.GetModel(user.ID, "user_id, user_name, user_bu, user_part, user_jinchal", Nothing)
                 If String.IsNullOrEmpty(user.Name) Then user.Name = m.name
                 If String.IsNullOrEmpty(user.Bu) Then user.Bu = m.bu
+                If String.IsNullOrEmpty(user.Part) Then user.Part = m.part
                 If String.IsNullOrEmpty(user.Jinchal) Then user.Jinchal = m.jinchal
             Catch ex As Exception
                 pelnodexModCommon.modCommon.ErrLog2("authReadFromID " & programName & ": " & ex.Message)

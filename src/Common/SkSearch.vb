@@ -33,12 +33,12 @@ Namespace Global.welneLor
         Private Shared Function GetAll(info As InfoDto) As List(Of SkSearchModel)
             Dim t = info.SkTable
             Dim dt = pelnodexModCommon.ModelDb.Query(Db(),
-                "SELECT a.sk_code, a.sk_kormyung, a.sk_engmyung, a.sk_ymd FROM " & t & " a " &
+                "SELECT a.sk_code, a.sk_kormyung, a.sk_myung, a.sk_ymd FROM " & t & " a " &
                 "INNER JOIN (SELECT sk_code, IFNULL(MAX(sk_ymd), '') sk_ymd FROM " & t & " WHERE sk_ymd <= @ymd GROUP BY sk_code) b " &
                 "ON a.sk_code = b.sk_code AND a.sk_ymd = b.sk_ymd ORDER BY a.sk_code", "@ymd", If(info.Ymd, "99999999"))
             Return dt.Rows.Cast(Of DataRow).Select(Function(r) New SkSearchModel With {
                 .Code = Trim(r("sk_code") & ""), .KorMyung = Trim(r("sk_kormyung") & ""),
-                .EngMyung = Trim(r("sk_engmyung") & ""), .Ymd = Trim(r("sk_ymd") & "")}).ToList()
+                .EngMyung = Trim(r("sk_myung") & ""), .Ymd = Trim(r("sk_ymd") & "")}).ToList()
         End Function
 
         Private Shared Function GetPatients(info As InfoDto) As List(Of SkSearchModel)
@@ -51,10 +51,10 @@ Namespace Global.welneLor
             Dim list As New List(Of SkSearchModel)
             For Each r As DataRow In dt.Rows
                 Dim m As New SkSearchModel With {.Code = Trim(r("dd_code") & ""), .KorMyung = Trim(r("dd_myung") & ""), .Ymd = Trim(r("dd_ymd") & "")}
-                Dim sk = pelnodexModCommon.SkData.GetModel(info.SkTable, "sk_kormyung, sk_engmyung",
+                Dim sk = pelnodexModCommon.SkData.GetModel(info.SkTable, "sk_kormyung, sk_myung",
                                                            "AND sk_code = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(m.Code) & "' ORDER BY sk_ymd DESC")
                 If m.KorMyung = "" Then m.KorMyung = sk.kormyung
-                m.EngMyung = If(sk.engmyung = "", m.KorMyung, sk.engmyung)
+                m.EngMyung = If(sk.myung = "", m.KorMyung, sk.myung)
                 list.Add(m)
             Next
             Return list
