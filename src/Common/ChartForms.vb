@@ -20,13 +20,15 @@ Namespace Global.pelnodexModCommon
             End Select
         End Function
 
-        ''' <summary>Copies the rows of <paramref name="table"/> matched by the caller's condition into the log table, with mark, time and user.</summary>
+        ''' <summary>Copies the rows of <paramref name="table"/> matched by the caller's condition into the log table, with mark, time and user
+        ''' (a second copy of a row in the same second, where the log's key holds the time, replaces the mark and user).</summary>
         Public Sub CopyToLog(table As String, logTable As String, prefix As String, kind As SaveLogKind, userId As String, condition As String)
             Dim cols = ModelDb.Query("emr", "SELECT * FROM " & table & " LIMIT 0").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).
                 Where(Function(n) Not n.StartsWith(prefix & "_log", StringComparison.OrdinalIgnoreCase)).ToList()
             Dim list = String.Join(", ", cols)
             ModelDb.Execute("emrlog", "INSERT INTO emrlog." & logTable & " (" & list & ", " & prefix & "_loggubun, " & prefix & "_logdatetime, " & prefix & "_loguser) " &
-                                      "SELECT " & list & ", @mark, NOW(), @user FROM emr." & table & " WHERE 1 = 1 " & condition,
+                                      "SELECT " & list & ", @mark, NOW(), @user FROM emr." & table & " WHERE 1 = 1 " & condition &
+                                      " ON DUPLICATE KEY UPDATE " & prefix & "_loggubun = VALUES(" & prefix & "_loggubun), " & prefix & "_loguser = VALUES(" & prefix & "_loguser)",
                             "@mark", LogMark(kind), "@user", If(userId, ""))
         End Sub
     End Module
