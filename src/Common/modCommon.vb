@@ -380,11 +380,19 @@ Namespace Global.pelnodexModCommon
             End Using
         End Function
 
-        ''' <summary>A colour from its stored ARGB number text (empty gives Color.Empty).</summary>
-        Public Function ColorFromArgb_Str(argb As String) As Color
-            Dim v As Long
-            If Not Long.TryParse(Trim(argb), v) Then Return Color.Empty
-            Return Color.FromArgb(CInt(If(v > Integer.MaxValue, v - 4294967296L, v)))
+        ''' <summary>A colour from its stored text: "R,G,B", "A,R,G,B" or one ARGB number (Color.Empty when blank or unreadable).</summary>
+        Public Function ColorFromArgb_Str(text As String) As Color
+            Dim parts = Trim(If(text, "")).Split(","c).Select(Function(p) p.Trim()).ToArray()
+            Dim n(parts.Length - 1) As Integer
+            For i = 0 To parts.Length - 1
+                If Not Integer.TryParse(parts(i), n(i)) Then Return Color.Empty
+            Next
+            Select Case parts.Length
+                Case 3 : Return Color.FromArgb(Clamp(n(0), 0, 255), Clamp(n(1), 0, 255), Clamp(n(2), 0, 255))
+                Case 4 : Return Color.FromArgb(Clamp(n(0), 0, 255), Clamp(n(1), 0, 255), Clamp(n(2), 0, 255), Clamp(n(3), 0, 255))
+                Case 1 : Return Color.FromArgb(n(0))
+                Case Else : Return Color.Empty
+            End Select
         End Function
 
 #End Region
