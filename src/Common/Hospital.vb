@@ -127,11 +127,15 @@ Namespace Global.pelnodexModCommon
             FillCombo(cmb, dt.Rows.Cast(Of DataRow).Select(Function(r) Trim(r("bsb_ward") & "") & " " & Trim(r("bsb_stationname") & "")), addAll, "00 전체")
         End Sub
 
-        ''' <summary>Fills a combo with the business units (사업장) in use on <paramref name="day"/>, "code name".</summary>
-        Public Sub ComboSet_Saup(cmb As ComboBox, day As Date, addAll As Boolean, withCode As Boolean, hanbang As Boolean)
-            Dim dt = ModelDb.Query(HospitalDb, "SELECT kt_code, kt_myung FROM kt WHERE kt_code LIKE '17%' ORDER BY kt_code")
-            Dim items = dt.Rows.Cast(Of DataRow).Select(Function(r) Mid(Trim(r("kt_code") & ""), 3) & If(withCode, " ", "") & Trim(r("kt_myung") & "")).ToList()
-            FillCombo(cmb, items, addAll, "0 전체")
+        ''' <summary>Fills a combo with the business units 1 to 4 as "NN 사업자" (only the oriental medicine units, kSetup11 "Y",
+        ''' when <paramref name="hanbangOnly"/>); "00 전체" first when asked.</summary>
+        Public Sub ComboSet_Saup(cmb As ComboBox, day As Date, addAll As Boolean, withName As Boolean, hanbangOnly As Boolean)
+            Dim items As New List(Of String)
+            For s = 1 To Math.Min(4, WKSREC.Length - 1)
+                If hanbangOnly AndAlso UCase(WKSREC(s).kSetup11) <> "Y" Then Continue For
+                items.Add(Format(s, "00") & If(withName, " 사업자", ""))
+            Next
+            FillCombo(cmb, items, addAll, "00 전체")
         End Sub
 
     End Module
