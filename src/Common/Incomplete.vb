@@ -143,9 +143,9 @@ Namespace Global.pelnodexModCommon
         ''' <summary>One admission row of it (the caller's columns and "AND …" condition).</summary>
         Public Shared Function GetModel(columns As String, condition As String) As Global.welneLor.ItModel
             Dim dt = ModelDb.Query(modCommon.WSREC.DBDir, "SELECT " & ModelDb.Cols(columns) & " FROM it WHERE 1 = 1 " & If(condition, "") & " LIMIT 1")
-            Dim m As New Global.welneLor.ItModel
+            Dim m As Object = New Global.welneLor.ItModel
             If dt.Rows.Count > 0 Then ModelDb.Fill(m, dt.Rows(0))
-            Return m
+            Return CType(m, Global.welneLor.ItModel)
         End Function
     End Class
 
@@ -159,14 +159,14 @@ Namespace Global.welneLor
         세부항목
     End Enum
 
-    ''' <summary>An admission of a patient (it).</summary>
-    Public Class ItModel
+    ''' <summary>An admission of a patient (it). A structure: "no patient chosen" is its empty value, whose chart is Nothing.</summary>
+    Public Structure ItModel
         Public Property chart As String
-        Public Property suname As String = ""
-        Public Property sex As String = ""
-        Public Property birthday As String = ""
-        Public Property ibymd As String = ""
-        Public Property teymd As String = ""
+        Public Property suname As String
+        Public Property sex As String
+        Public Property birthday As String
+        Public Property ibymd As String
+        Public Property teymd As String
 
         ''' <summary>The patients discharged between the two dates, each with its deficiency check (an empty one when none).</summary>
         Public Shared Function GetTewonList(fromYmd As String, toYmd As String) As List(Of (it As ItModel, ic As IncompleteModel))
@@ -180,7 +180,7 @@ Namespace Global.welneLor
             Next
             Return result
         End Function
-    End Class
+    End Structure
 
     ''' <summary>The deficiency check of an admission (a row of incomplete): staff and doctor confirmations.</summary>
     Public Class IncompleteModel

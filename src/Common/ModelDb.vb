@@ -59,9 +59,9 @@ Namespace Global.pelnodexModCommon
         Public Shared Function MapList(Of T As New)(dt As DataTable) As List(Of T)
             Dim list As New List(Of T)
             For Each r As DataRow In dt.Rows
-                Dim m As New T
+                Dim m As Object = New T   ' boxed once, so a structure keeps what Fill sets
                 Fill(m, r)
-                list.Add(m)
+                list.Add(CType(m, T))
             Next
             Return list
         End Function
