@@ -143,9 +143,8 @@ Namespace Global.pelnodexModCommon
         ''' <summary>One admission row of it (the caller's columns and "AND …" condition).</summary>
         Public Shared Function GetModel(columns As String, condition As String) As Global.welneLor.ItModel
             Dim dt = ModelDb.Query(modCommon.WSREC.DBDir, "SELECT " & ModelDb.Cols(columns) & " FROM it WHERE 1 = 1 " & If(condition, "") & " LIMIT 1")
-            Dim m As Object = New Global.welneLor.ItModel
-            If dt.Rows.Count > 0 Then ModelDb.Fill(m, dt.Rows(0))
-            Return CType(m, Global.welneLor.ItModel)
+            If dt.Rows.Count = 0 Then Return New Global.welneLor.ItModel
+            Return Global.welneLor.ItModel.FromRow(dt.Rows(0))
         End Function
     End Class
 
@@ -168,12 +167,19 @@ Namespace Global.welneLor
         Public Property ibymd As String
         Public Property teymd As String
 
+        ''' <summary>An admission from a row of it (the it_ columns it holds).</summary>
+        Friend Shared Function FromRow(row As DataRow) As ItModel
+            Dim text = Function(col As String) If(row.Table.Columns.Contains(col), Trim(row(col) & ""), Nothing)
+            Return New ItModel With {.chart = text("it_chart"), .suname = text("it_suname"), .sex = text("it_sex"),
+                                     .birthday = text("it_birthday"), .ibymd = text("it_ibymd"), .teymd = text("it_teymd")}
+        End Function
+
         ''' <summary>The patients discharged between the two dates, each with its deficiency check (an empty one when none).</summary>
         Public Shared Function GetTewonList(fromYmd As String, toYmd As String) As List(Of (it As ItModel, ic As IncompleteModel))
             Dim db = pelnodexModCommon.modCommon.WSREC.DBDir
-            Dim its = pelnodexModCommon.ModelDb.MapList(Of ItModel)(pelnodexModCommon.ModelDb.Query(db,
+            Dim its = pelnodexModCommon.ModelDb.Query(db,
                 "SELECT it_chart, it_suname, it_sex, it_birthday, it_ibymd, it_teymd FROM it WHERE it_teymd <> '' AND it_teymd >= @s AND it_teymd <= @e ORDER BY it_teymd, it_chart",
-                "@s", If(fromYmd, ""), "@e", If(toYmd, "")))
+                "@s", If(fromYmd, ""), "@e", If(toYmd, "")).Rows.Cast(Of DataRow).Select(Function(r) FromRow(r)).ToList()
             Dim result As New List(Of (it As ItModel, ic As IncompleteModel))
             For Each it In its
                 result.Add((it, IncompleteModel.GetModel(it.chart, it.ibymd)))

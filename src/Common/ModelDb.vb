@@ -56,12 +56,13 @@ Namespace Global.pelnodexModCommon
             Return If(String.IsNullOrWhiteSpace(columns), "*", columns)
         End Function
 
-        Public Shared Function MapList(Of T As New)(dt As DataTable) As List(Of T)
+        ''' <summary>The rows as models (classes: a structure would be filled through a copy).</summary>
+        Public Shared Function MapList(Of T As {Class, New})(dt As DataTable) As List(Of T)
             Dim list As New List(Of T)
             For Each r As DataRow In dt.Rows
-                Dim m As Object = New T   ' boxed once, so a structure keeps what Fill sets
+                Dim m As New T
                 Fill(m, r)
-                list.Add(CType(m, T))
+                list.Add(m)
             Next
             Return list
         End Function
