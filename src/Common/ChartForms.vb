@@ -157,12 +157,11 @@ Namespace Global.pelnodexModCommon
         Public Shared Function GetAuto(saup As String, chart As String, ymd As String, mrfCode As String, yuhyung As String, jinchal As String,
                                        Optional ecfKey As EMRChartFormsModel = Nothing) As Double
             Dim sql = "SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = @chart AND ecf_mrfcode = @code "
+            If Not String.IsNullOrEmpty(saup) Then sql &= "AND ecf_saup = @saup "
             Dim fromYmd = ymd, toYmd = ymd
             If ecfKey IsNot Nothing AndAlso Val(ecfKey.YuhyoGubun) > 0 AndAlso ecfKey.YuhyoSDate <> Date.MinValue Then
                 fromYmd = ecfKey.YuhyoSDate.ToString("yyyyMMdd")
                 toYmd = ecfKey.YuhyoEDate.ToString("yyyyMMdd")
-            Else
-                sql &= "AND ecf_saup = @saup "
             End If
             sql &= "AND ecf_ymd >= @from AND ecf_ymd <= @to ORDER BY ecf_ymd DESC, ecf_auto DESC LIMIT 1"
             Dim v = ModelDb.Scalar("emr", sql, "@chart", If(chart, ""), "@code", If(mrfCode, ""), "@saup", If(saup, ""), "@from", If(fromYmd, ""), "@to", If(toYmd, ""))
