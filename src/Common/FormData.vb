@@ -273,9 +273,10 @@ Namespace Global.pelnodexModCommon
                 Return CStr(CLng(If(v, 0)) + 1)
             End Function
 
-            ''' <summary>An attribute value of element <paramref name="element"/> in the template XML written beside the form file.</summary>
-            Public Shared Function GetXmlAttribute(fssFile As String, mrfCode As String, element As String, attribute As String) As String
-                Dim xmlFile = Path.Combine(TempFolder, "F" & mrfCode & ".xml")
+            ''' <summary>An attribute value of element <paramref name="element"/> in the template XML <paramref name="fileName"/>
+            ''' (the one XmlFileCreate wrote for the code when that file is not there).</summary>
+            Public Shared Function GetXmlAttribute(fileName As String, mrfCode As String, element As String, attribute As String) As String
+                Dim xmlFile = If(Not String.IsNullOrEmpty(fileName) AndAlso File.Exists(fileName), fileName, Path.Combine(TempFolder, "F" & mrfCode & ".xml"))
                 If Not File.Exists(xmlFile) Then Return ""
                 Dim doc As New XmlDocument
                 doc.Load(xmlFile)
