@@ -168,19 +168,6 @@ Namespace Global.pelnodexModComSpread
             Return CInt(Col)
         End Function
 
-        ''' <summary>The reference of a cell as a formula writes it, e.g. row 2, column 27 gives "AB3".</summary>
-        Public Function CellFormulaStr(ByVal Row As Integer, ByVal Col As Integer) As String
-            If Row < 0 OrElse Col < 0 Then Return ""
-            Dim letters As String = ""
-            Dim n As Integer = Col + 1
-            Do While n > 0
-                Dim m As Integer = (n - 1) Mod 26
-                letters = ChrW(AscW("A"c) + m) & letters
-                n = (n - 1) \ 26
-            Loop
-            Return letters & (Row + 1).ToString()
-        End Function
-
         ''' <summary>
         ''' Merges the block into one span. Spans that overlap the block are removed first, so the
         ''' new span never crosses an old one.
@@ -261,12 +248,10 @@ Namespace Global.pelnodexModComSpread
             Dim ct As New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             ct.Caption = Caption
             If CollapsedImage IsNot Nothing Then
-                ct.Picture(CheckBoxPictureIndex.True) = CollapsedImage
-                ct.Picture(CheckBoxPictureIndex.TruePressed) = CollapsedImage
+                ct.Picture.True = CollapsedImage
             End If
             If ExpandedImage IsNot Nothing Then
-                ct.Picture(CheckBoxPictureIndex.False) = ExpandedImage
-                ct.Picture(CheckBoxPictureIndex.FalsePressed) = ExpandedImage
+                ct.Picture.False = ExpandedImage
             End If
             With Sheet.Cells(Row, Col)
                 .CellType = ct
@@ -543,10 +528,8 @@ Namespace Global.pelnodexModComSpread
                 For c As Integer = 0 To sheet.ColumnCount - 1
                     Dim ct = TryCast(sheet.Cells(r, c).CellType, FarPoint.Win.Spread.CellType.CheckBoxCellType)
                     If ct Is Nothing OrElse Not done.Add(ct) Then Continue For
-                    ct.Picture(CheckBoxPictureIndex.True) = CheckImage
-                    ct.Picture(CheckBoxPictureIndex.TruePressed) = CheckImage
-                    ct.Picture(CheckBoxPictureIndex.False) = emptyBox
-                    ct.Picture(CheckBoxPictureIndex.FalsePressed) = emptyBox
+                    ct.Picture.True = CheckImage
+                    ct.Picture.False = emptyBox
                 Next
             Next
         End Sub
@@ -579,5 +562,39 @@ Namespace Global.pelnodexModComSpread
         End Function
 
     End Class
+
+End Namespace
+
+Namespace Global.cspModComSpread
+
+    ''' <summary>The same spread helpers under their second namespace; each member hands over to pelnodexModComSpread.modComSpread.</summary>
+    Public Module modComSpread
+
+        Public Function CellX(ByVal Sheet As SheetView, ByVal Row As Integer, ByVal Col As Object) As Cell
+            Return pelnodexModComSpread.modComSpread.CellX(Sheet, Row, Col)
+        End Function
+
+        Public Sub SetActiveCell_RClick(ByVal Spread As FpSpread, ByVal e As CellClickEventArgs)
+            pelnodexModComSpread.modComSpread.SetActiveCell_RClick(Spread, e)
+        End Sub
+
+        Public Function SpreadSeek(ByVal Spread As FpSpread, ByVal Col As Integer, ByVal SeekStr As String,
+                                   Optional ByVal PartMatch As Boolean = True, Optional ByVal FromActive As Boolean = False) As Boolean
+            Return pelnodexModComSpread.modComSpread.SpreadSeek(Spread, Col, SeekStr, PartMatch, FromActive)
+        End Function
+
+        Public Sub SpreadSort(ByVal Spread As FpSpread, ByVal e As CellClickEventArgs)
+            pelnodexModComSpread.modComSpread.SpreadSort(Spread, e)
+        End Sub
+
+        Public Sub SpreadSetCursor(ByVal Owner As Control, Optional ByVal Deep As Boolean = False)
+            pelnodexModComSpread.modComSpread.SpreadSetCursor(Owner, Deep)
+        End Sub
+
+        Public Sub sNode_ButtonClickedEvent(ByVal sender As Object, ByVal e As EditorNotifyEventArgs)
+            pelnodexModComSpread.modComSpread.sNode_ButtonClickedEvent(sender, e)
+        End Sub
+
+    End Module
 
 End Namespace

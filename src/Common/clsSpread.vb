@@ -21,6 +21,19 @@ Namespace Global.pelnodexModCommon
             Action = 1
         End Enum
 
+        ''' <summary>The reference of a cell as a formula writes it, e.g. row 2, column 27 gives "AB3".</summary>
+        Public Shared Function CellFormulaStr(ByVal Row As Integer, ByVal Col As Integer) As String
+            If Row < 0 OrElse Col < 0 Then Return ""
+            Dim letters As String = ""
+            Dim n As Integer = Col + 1
+            Do While n > 0
+                Dim m As Integer = (n - 1) Mod 26
+                letters = ChrW(AscW("A"c) + m) & letters
+                n = (n - 1) \ 26
+            Loop
+            Return letters & (Row + 1).ToString()
+        End Function
+
         ''' <summary>The rows touched by the selection, each once, in ascending order.</summary>
         Public Shared Function GetSelection_RowList(ByVal Sheet As SheetView) As List(Of Integer)
             Dim rows As New SortedSet(Of Integer)
