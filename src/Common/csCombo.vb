@@ -217,6 +217,90 @@ Namespace Global.pelnodexModCommon
             txtChart.Text = found.Chart & " (" & found.Name & ")"
         End Sub
 
+        ''' <summary>
+        ''' Refills a combo from Rows as "code name" items with the code as value, after an optional
+        ''' "00 전체" item whose value is "". The selection made before is kept when its code is still
+        ''' there.
+        ''' </summary>
+        Private Sub FillCodeCombo(ByVal cmb As ComboBox, ByVal Rows As IEnumerable(Of (Code As String, Name As String)), ByVal AllItem As Boolean)
+            Dim before As String = If(cmb.SelectedIndex >= 0, CStr(csCombo.SelectedValue(cmb, 0)), Nothing)
+            cmb.BeginUpdate()
+            Try
+                cmb.Items.Clear()
+                If AllItem Then csCombo.ItemsAdd(cmb, "00 전체", {""})
+                Dim seen As New HashSet(Of String)
+                For Each r In Rows
+                    If seen.Add(r.Code) Then csCombo.ItemsAdd(cmb, Trim(r.Code & " " & r.Name), {r.Code})
+                Next
+            Finally
+                cmb.EndUpdate()
+            End Try
+            If before IsNot Nothing Then csCombo.SelectedValue(cmb, 0) = before
+        End Sub
+
+        Private Function ReadCodes(ByVal Sql As String, ByVal ParamArray Values As (Name As String, Value As Object)()) As List(Of (Code As String, Name As String))
+            Dim list As New List(Of (Code As String, Name As String))
+            Dim con As MySql.Data.MySqlClient.MySqlConnection = myCon
+            If con Is Nothing Then Return list
+            If con.State <> ConnectionState.Open Then con.Open()
+            If Not String.IsNullOrEmpty(WSREC.DBDir) AndAlso Not String.Equals(con.Database, WSREC.DBDir, StringComparison.OrdinalIgnoreCase) Then
+                con.ChangeDatabase(WSREC.DBDir)
+            End If
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand(Sql, con)
+                For Each v In Values
+                    cmd.Parameters.AddWithValue(v.Name, v.Value)
+                Next
+                Using rd = cmd.ExecuteReader()
+                    While rd.Read()
+                        list.Add((Trim(rd(0) & ""), Trim(rd(1) & "")))
+                    End While
+                End Using
+            End Using
+            Return list
+        End Function
+
+        ''' <summary>
+        ''' Fills a combo with the doctors (doctor_code is the consulting room code) as "code name".
+        ''' AllItem puts "00 전체" first; ActiveOnly keeps the doctors working on Ymd (yyyyMMdd) and not
+        ''' marked hidden (doctor_etc3 '1'); Hanbang keeps the oriental medicine rooms (subject code 80
+        ''' and above).
+        ''' </summary>
+        Public Sub ComboSet_Doctor(ByVal cmb As ComboBox, ByVal Ymd As String, Optional ByVal AllItem As Boolean = False,
+                                   Optional ByVal ActiveOnly As Boolean = True, Optional ByVal Hanbang As Boolean = False)
+            Dim sql As String = " SELECT doctor_code, doctor_myung FROM doctor WHERE 1 = 1 "
+            If ActiveOnly Then
+                sql &= " AND doctor_ymd <= @ymd AND (doctor_jungji = '' OR doctor_jungji >= @ymd) AND doctor_etc3 <> '1' "
+            End If
+            If Hanbang Then sql &= " AND doctor_kwamok >= '80' "
+            sql &= " ORDER BY doctor_code ASC, doctor_ymd DESC "
+            FillCodeCombo(cmb, ReadCodes(sql, ("@ymd", CObj(Trim(Ymd & "")))), AllItem)
+        End Sub
+
+        ''' <summary>Fills a combo with the nursing stations (병동) as "code name"; AllItem puts "00 전체" first.</summary>
+        Public Sub ComboSet_Station(ByVal cmb As ComboBox, Optional ByVal AllItem As Boolean = False)
+            FillCodeCombo(cmb, ReadCodes(" SELECT bsb_station, bsb_stationname FROM bsbase WHERE bsb_index = '1' ORDER BY bsb_station ASC "), AllItem)
+        End Sub
+
+        ''' <summary>The ward list of a patient list: the nursing stations, as ComboSet_Station gives them.</summary>
+        Public Sub ComboSet_Ward(ByVal cmb As ComboBox, Optional ByVal AllItem As Boolean = False)
+            ComboSet_Station(cmb, AllItem)
+        End Sub
+
+        ''' <summary>
+        ''' Fills a combo with the business units 01 to 04 as "NN 사업자" (WithSuffix) or "NN".
+        ''' AllItem puts "00 전체" first; Hanbang keeps the oriental medicine units only. The units do
+        ''' not change by date; Ymd is the day the caller lists them for.
+        ''' </summary>
+        Public Sub ComboSet_Saup(ByVal cmb As ComboBox, ByVal Ymd As Date, Optional ByVal AllItem As Boolean = False,
+                                 Optional ByVal WithSuffix As Boolean = True, Optional ByVal Hanbang As Boolean = False)
+            Dim units As New List(Of (Code As String, Name As String))
+            For s As Integer = 1 To 4
+                If Hanbang AndAlso UCase(Trim(WKSREC(s).kSetup11 & "")) <> "Y" Then Continue For
+                units.Add((Format(s, "00"), If(WithSuffix, "사업자", "")))
+            Next
+            FillCodeCombo(cmb, units, AllItem)
+        End Sub
+
     End Module
 
 End Namespace
