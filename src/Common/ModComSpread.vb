@@ -481,7 +481,6 @@ Namespace Global.pelnodexModComSpread
                 .ShowRowHeader = ShowRowHeader
                 .Orientation = Orientation
                 .ShowColor = True
-                .ShowBorder = True
                 .UseSmartPrint = True
                 .SmartPrintPagesWide = 1
                 .Preview = Preview
@@ -507,7 +506,6 @@ Namespace Global.pelnodexModComSpread
             pi.Footer = "/c" & HeaderFont & Footer
             pi.ShowBorder = ShowBorder
             SpreadPrint(Spread, nSheet, header, header2, Preview, ShowColumnHeader, ShowRowHeader, Orientation)
-            pi.ShowBorder = ShowBorder
         End Sub
 
         ''' <summary>
