@@ -247,6 +247,7 @@ Namespace Global.pelnodexModComSpread
                                 ByVal CollapsedImage As Image, ByVal ExpandedImage As Image, Optional ByVal NodeFont As Font = Nothing)
             Dim ct As New FarPoint.Win.Spread.CellType.CheckBoxCellType()
             ct.Caption = Caption
+            If ct.Picture Is Nothing Then ct.Picture = New FarPoint.Win.CheckBoxPicture()
             If CollapsedImage IsNot Nothing Then
                 ct.Picture.True = CollapsedImage
             End If
@@ -526,6 +527,7 @@ Namespace Global.pelnodexModComSpread
                 For c As Integer = 0 To sheet.ColumnCount - 1
                     Dim ct = TryCast(sheet.Cells(r, c).CellType, FarPoint.Win.Spread.CellType.CheckBoxCellType)
                     If ct Is Nothing OrElse Not done.Add(ct) Then Continue For
+                    If ct.Picture Is Nothing Then ct.Picture = New FarPoint.Win.CheckBoxPicture()
                     ct.Picture.True = CheckImage
                     ct.Picture.False = emptyBox
                 Next
