@@ -20,7 +20,6 @@ Namespace Global.pelnodexControls
         Private Const LibraryDb As String = "svemrform"
 
         Private ReadOnly sprForm As FpSpread
-        Private ReadOnly sprForm_Sheet1 As SheetView
         Private ReadOnly sprAttr As FpSpread
         Private ReadOnly sprAttr_Sheet1 As SheetView
 
@@ -31,8 +30,7 @@ Namespace Global.pelnodexControls
 
         Public Sub New()
             sprForm = New FpSpread()
-            sprForm_Sheet1 = New SheetView()
-            sprForm.Sheets.AddRange(New SheetView() {sprForm_Sheet1})
+            sprForm.Sheets.AddRange(New SheetView() {New SheetView()})
             sprForm.Dock = DockStyle.Fill
             sprForm.Name = "sprForm"
 
@@ -95,10 +93,10 @@ Namespace Global.pelnodexControls
 
         ''' <summary>Empties the editor and forgets the template shown.</summary>
         Public Sub FormClear()
-            With sprForm_Sheet1
-                .RowCount = 0
-                .ColumnCount = 0
-            End With
+            If sprForm.ActiveSheet IsNot Nothing Then
+                sprForm.ActiveSheet.RowCount = 0
+                sprForm.ActiveSheet.ColumnCount = 0
+            End If
             _mrfName = ""
             _xml = ""
             _etc3 = ""
@@ -145,7 +143,7 @@ Namespace Global.pelnodexControls
         ''' </summary>
         Public Function ServerEMRFormSave(ByVal MrfName As String, ByVal LClass As String, ByVal MClass As String, ByVal SClass As String) As Boolean
             If svCon Is Nothing Then Return False
-            If sprForm_Sheet1.RowCount = 0 AndAlso sprForm_Sheet1.ColumnCount = 0 Then Return False
+            If Not HasForm() Then Return False
 
             Dim ssFile As String = Path.Combine(pelnodexModCommon.modCommon.BasePath, "temp", "F" & MrfName & ".ss7")
             Try
@@ -182,6 +180,12 @@ Namespace Global.pelnodexControls
             End Try
         End Function
 
+        ''' <summary>True while a template with cells is shown.</summary>
+        Private Function HasForm() As Boolean
+            Dim sheet = sprForm.ActiveSheet
+            Return sheet IsNot Nothing AndAlso sheet.RowCount > 0 AndAlso sheet.ColumnCount > 0
+        End Function
+
         Private Shared Sub AddKeys(ByVal cmd As MySqlCommand, ByVal MrfName As String, ByVal LClass As String, ByVal MClass As String, ByVal SClass As String)
             cmd.Parameters.AddWithValue("@name", Trim(MrfName & ""))
             cmd.Parameters.AddWithValue("@l", Trim(LClass & ""))
@@ -191,7 +195,7 @@ Namespace Global.pelnodexControls
 
         ''' <summary>Prints the template with its name as title; Preview shows the preview first.</summary>
         Public Sub Print(ByVal MrfName As String, ByVal Preview As Boolean)
-            If sprForm_Sheet1.RowCount = 0 Then Exit Sub
+            If Not HasForm() Then Exit Sub
             pelnodexModComSpread.clsSpreadPrint.SpreadPrint(sprForm, 0,
                 "/c" & pelnodexModComSpread.clsSpreadPrint.TitleFont & Trim(MrfName & "") & "/n ", "",
                 Preview, PrintHeader.Hide, PrintHeader.Hide)
@@ -199,7 +203,7 @@ Namespace Global.pelnodexControls
 
         ''' <summary>Saves the template's cells as an Excel workbook, asking where.</summary>
         Public Sub ExcelSave(ByVal MrfName As String)
-            If sprForm_Sheet1.RowCount = 0 Then Exit Sub
+            If Not HasForm() Then Exit Sub
             pelnodexModComSpread.modComSpread.SaveExcel(Trim(MrfName & ""), sprForm, False)
         End Sub
 
