@@ -1,0 +1,306 @@
+' The hospital system's shared combo box helpers, and the spread/combo parts of modCommon.
+Imports FarPoint.Win.Spread
+
+Namespace Global.pelnodexModCommon
+
+    ''' <summary>
+    ''' Combo box items that carry, besides their text, a row of values (codes). SelectedValue(cmb, i)
+    ''' reads value i of the selected item.
+    ''' </summary>
+    Public Module csCombo
+
+        ''' <summary>An item with display text and values; the text is what the combo shows.</summary>
+        Public Class CSComboItem
+            Public Property Text As String
+            Public Property Values As String()
+
+            Public Sub New(ByVal Text As String, ByVal Values As String())
+                Me.Text = Text
+                Me.Values = Values
+            End Sub
+
+            ''' <summary>The values of the item, as a combo's value member reads them.</summary>
+            Public ReadOnly Property Value As Object
+                Get
+                    Return Values
+                End Get
+            End Property
+
+            Public Overrides Function ToString() As String
+                Return Text
+            End Function
+        End Class
+
+        Public Sub ItemsClear(ByVal cmb As ComboBox)
+            cmb.Items.Clear()
+        End Sub
+
+        ''' <summary>
+        ''' Adds an item showing Text. Values may be one value or a list of values; without any, the
+        ''' text itself is the only value. Returns the index of the new item.
+        ''' </summary>
+        Public Function ItemsAdd(ByVal cmb As ComboBox, ByVal Text As String, Optional ByVal Values As Object = Nothing) As Integer
+            Return cmb.Items.Add(New CSComboItem(Text, ToValues(Text, Values)))
+        End Function
+
+        Private Function ToValues(ByVal Text As String, ByVal Values As Object) As String()
+            If Values Is Nothing Then Return {Text}
+            If TypeOf Values Is String Then Return {CStr(Values)}
+            If TypeOf Values Is IEnumerable Then
+                Dim list As New List(Of String)
+                For Each v In DirectCast(Values, IEnumerable)
+                    list.Add(If(v Is Nothing, "", v.ToString()))
+                Next
+                Return list.ToArray()
+            End If
+            Return {Values.ToString()}
+        End Function
+
+        ''' <summary>The values of an item; a plain item (added as text) has its text as value 0.</summary>
+        Private Function ItemValues(ByVal Item As Object) As String()
+            If Item Is Nothing Then Return New String() {}
+            Dim ci = TryCast(Item, CSComboItem)
+            If ci IsNot Nothing Then Return ci.Values
+            Return {Item.ToString()}
+        End Function
+
+        ''' <summary>
+        ''' Value Index of the selected item ("" when nothing is selected or the item has no such
+        ''' value). Setting it selects the first item whose value Index equals the given value;
+        ''' Nothing, or a value no item has, clears the selection.
+        ''' </summary>
+        Public Property SelectedValue(ByVal cmb As ComboBox, Optional ByVal Index As Integer = 0) As Object
+            Get
+                If cmb Is Nothing OrElse cmb.SelectedIndex < 0 Then Return ""
+                Dim v = ItemValues(cmb.SelectedItem)
+                If Index < 0 OrElse Index >= v.Length Then Return ""
+                Return v(Index)
+            End Get
+            Set(ByVal value As Object)
+                If cmb Is Nothing Then Exit Property
+                If value Is Nothing Then
+                    cmb.SelectedIndex = -1
+                    Exit Property
+                End If
+                Dim wanted As String = value.ToString()
+                For i As Integer = 0 To cmb.Items.Count - 1
+                    Dim v = ItemValues(cmb.Items(i))
+                    If Index >= 0 AndAlso Index < v.Length AndAlso v(Index) = wanted Then
+                        cmb.SelectedIndex = i
+                        Exit Property
+                    End If
+                Next
+                cmb.SelectedIndex = -1
+            End Set
+        End Property
+
+        ''' <summary>The first value (code) of the selected item, trimmed; "" when nothing is selected.</summary>
+        Public Function CSComboString(ByVal cmb As ComboBox) As String
+            Return Trim(CStr(SelectedValue(cmb, 0)))
+        End Function
+
+    End Module
+
+    Partial Public Module modCommon
+
+        ''' <summary>Alignment choices of the form editor: horizontal left/centre/right, vertical top/middle/bottom.</summary>
+        Public Enum eHA_HorizalAlign
+            HLeft = 1
+            HCenter = 2
+            HRight = 3
+            VCenter = 4
+            VMiddle = 5
+            VBottom = 6
+        End Enum
+
+        ''' <summary>Sets value Index of a combo's selection, as csCombo.SelectedValue(cmb, Index) = Value does.</summary>
+        Public Sub set_SelectedValue(ByVal cmb As ComboBox, ByVal Index As Integer, ByVal Value As Object)
+            csCombo.SelectedValue(cmb, Index) = Value
+        End Sub
+
+        ''' <summary>
+        ''' Opens a small search box titled with the column's name beside the mouse. Each Enter
+        ''' finds the next row below the active one whose cell in column Col contains the typed
+        ''' text (wrapping to the top); Escape or leaving the box closes it.
+        ''' </summary>
+        Public Sub SprSearchShow(ByVal Spread As FpSpread, ByVal nSheet As Integer, ByVal Col As Integer, ByVal Title As Object)
+            If Spread Is Nothing OrElse nSheet < 0 OrElse nSheet >= Spread.Sheets.Count Then Exit Sub
+            Dim sheet As SheetView = Spread.Sheets(nSheet)
+            If Col < 0 OrElse Col >= sheet.ColumnCount Then Exit Sub
+
+            Dim frm As New Form With {
+                .FormBorderStyle = FormBorderStyle.FixedToolWindow,
+                .ShowInTaskbar = False,
+                .StartPosition = FormStartPosition.Manual,
+                .Location = Control.MousePosition,
+                .ClientSize = New Size(220, 24),
+                .Text = "검색 : " & Trim(If(Title, "").ToString()),
+                .KeyPreview = True
+            }
+            Dim txt As New TextBox With {.Dock = DockStyle.Fill}
+            frm.Controls.Add(txt)
+
+            AddHandler txt.KeyDown,
+                Sub(s As Object, ke As KeyEventArgs)
+                    Select Case ke.KeyCode
+                        Case Keys.Enter
+                            ke.SuppressKeyPress = True
+                            If Spread.ActiveSheetIndex <> nSheet Then Spread.ActiveSheetIndex = nSheet
+                            pelnodexModComSpread.modComSpread.SheetSeek(Spread, sheet, Col, txt.Text, True, True)
+                        Case Keys.Escape
+                            ke.SuppressKeyPress = True
+                            frm.Close()
+                    End Select
+                End Sub
+            AddHandler frm.Deactivate, Sub() frm.Close()
+            AddHandler frm.FormClosed, Sub() frm.Dispose()
+
+            frm.Show(Spread.FindForm())
+            txt.Focus()
+        End Sub
+
+
+        ''' <summary>Makes the text box select all its text whenever it gets the focus.</summary>
+        Public Sub TxtSelectALL(ByVal txt As TextBox)
+            If txt Is Nothing Then Exit Sub
+            RemoveHandler txt.Enter, AddressOf SelectAllOnEnter
+            AddHandler txt.Enter, AddressOf SelectAllOnEnter
+            RemoveHandler txt.MouseUp, AddressOf SelectAllOnClick
+            AddHandler txt.MouseUp, AddressOf SelectAllOnClick
+        End Sub
+
+        Private ReadOnly _selectAllPending As New HashSet(Of TextBox)
+
+        Private Sub SelectAllOnEnter(ByVal sender As Object, ByVal e As EventArgs)
+            Dim txt = DirectCast(sender, TextBox)
+            txt.SelectAll()
+            _selectAllPending.Add(txt)
+        End Sub
+
+        Private Sub SelectAllOnClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+            ' The click that gave the focus would otherwise put the caret where the mouse is.
+            Dim txt = DirectCast(sender, TextBox)
+            If _selectAllPending.Remove(txt) AndAlso txt.SelectionLength = 0 Then txt.SelectAll()
+        End Sub
+
+        ''' <summary>
+        ''' Sets up a chart search box: Enter looks up what was typed (one patient is taken, none or
+        ''' several open the patient search), the search button opens the patient search and the
+        ''' first button clears. The chosen chart goes to the box's Tag and shows as "chart (name)".
+        ''' </summary>
+        Public Sub txtChartEvent_Setting(ByVal txtChart As DevComponents.DotNetBar.Controls.TextBoxX)
+            If txtChart Is Nothing Then Exit Sub
+            AddHandler txtChart.ButtonCustomClick,
+                Sub(s As Object, e As EventArgs)
+                    txtChart.Tag = ""
+                    txtChart.Text = ""
+                End Sub
+            AddHandler txtChart.ButtonCustom2Click,
+                Sub(s As Object, e As EventArgs)
+                    SetChartBox(txtChart, pelnodexControls.modControl.ChartSearch())
+                End Sub
+            AddHandler txtChart.KeyDown,
+                Sub(s As Object, e As KeyEventArgs)
+                    If e.KeyCode <> Keys.Enter Then Exit Sub
+                    e.SuppressKeyPress = True
+                    If Trim(txtChart.Text) = "" Then
+                        txtChart.Tag = ""
+                        Exit Sub
+                    End If
+                    SetChartBox(txtChart, pelnodexControls.modControl.ChartResolve(txtChart.Text))
+                End Sub
+        End Sub
+
+        Private Sub SetChartBox(ByVal txtChart As Control, ByVal found As (Chart As String, Name As String))
+            If found.Chart = "" Then Exit Sub
+            txtChart.Tag = found.Chart
+            txtChart.Text = found.Chart & " (" & found.Name & ")"
+        End Sub
+
+        ''' <summary>
+        ''' Refills a combo from Rows as "code name" items with the code as value, after an optional
+        ''' "00 전체" item whose value is "". The selection made before is kept when its code is still
+        ''' there.
+        ''' </summary>
+        Private Sub FillCodeCombo(ByVal cmb As ComboBox, ByVal Rows As IEnumerable(Of (Code As String, Name As String)), ByVal AllItem As Boolean)
+            Dim before As String = If(cmb.SelectedIndex >= 0, CStr(csCombo.SelectedValue(cmb, 0)), Nothing)
+            cmb.BeginUpdate()
+            Try
+                cmb.Items.Clear()
+                If AllItem Then csCombo.ItemsAdd(cmb, "00 전체", {""})
+                Dim seen As New HashSet(Of String)
+                For Each r In Rows
+                    If seen.Add(r.Code) Then csCombo.ItemsAdd(cmb, Trim(r.Code & " " & r.Name), {r.Code})
+                Next
+            Finally
+                cmb.EndUpdate()
+            End Try
+            If before IsNot Nothing Then csCombo.SelectedValue(cmb, 0) = before
+        End Sub
+
+        Private Function ReadCodes(ByVal Sql As String, ByVal ParamArray Values As (Name As String, Value As Object)()) As List(Of (Code As String, Name As String))
+            Dim list As New List(Of (Code As String, Name As String))
+            Dim con As MySql.Data.MySqlClient.MySqlConnection = myCon
+            If con Is Nothing Then Return list
+            If con.State <> ConnectionState.Open Then con.Open()
+            If Not String.IsNullOrEmpty(WSREC.DBDir) AndAlso Not String.Equals(con.Database, WSREC.DBDir, StringComparison.OrdinalIgnoreCase) Then
+                con.ChangeDatabase(WSREC.DBDir)
+            End If
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand(Sql, con)
+                For Each v In Values
+                    cmd.Parameters.AddWithValue(v.Name, v.Value)
+                Next
+                Using rd = cmd.ExecuteReader()
+                    While rd.Read()
+                        list.Add((Trim(rd(0) & ""), Trim(rd(1) & "")))
+                    End While
+                End Using
+            End Using
+            Return list
+        End Function
+
+        ''' <summary>
+        ''' Fills a combo with the doctors (doctor_code is the consulting room code) as "code name".
+        ''' AllItem puts "00 전체" first; ActiveOnly keeps the doctors working on Ymd (yyyyMMdd) and not
+        ''' marked hidden (doctor_etc3 '1'); Hanbang keeps the oriental medicine rooms (subject code 80
+        ''' and above).
+        ''' </summary>
+        Public Sub ComboSet_Doctor(ByVal cmb As ComboBox, ByVal Ymd As String, Optional ByVal AllItem As Boolean = False,
+                                   Optional ByVal ActiveOnly As Boolean = True, Optional ByVal Hanbang As Boolean = False)
+            Dim sql As String = " SELECT doctor_code, doctor_myung FROM doctor WHERE 1 = 1 "
+            If ActiveOnly Then
+                sql &= " AND doctor_ymd <= @ymd AND (doctor_jungji = '' OR doctor_jungji >= @ymd) AND doctor_etc3 <> '1' "
+            End If
+            If Hanbang Then sql &= " AND doctor_kwamok >= '80' "
+            sql &= " ORDER BY doctor_code ASC, doctor_ymd DESC "
+            FillCodeCombo(cmb, ReadCodes(sql, ("@ymd", CObj(Trim(Ymd & "")))), AllItem)
+        End Sub
+
+        ''' <summary>Fills a combo with the nursing stations (병동) as "code name"; AllItem puts "00 전체" first.</summary>
+        Public Sub ComboSet_Station(ByVal cmb As ComboBox, Optional ByVal AllItem As Boolean = False)
+            FillCodeCombo(cmb, ReadCodes(" SELECT bsb_station, bsb_stationname FROM bsbase WHERE bsb_index = '1' ORDER BY bsb_station ASC "), AllItem)
+        End Sub
+
+        ''' <summary>The ward list of a patient list: the nursing stations, as ComboSet_Station gives them.</summary>
+        Public Sub ComboSet_Ward(ByVal cmb As ComboBox, Optional ByVal AllItem As Boolean = False)
+            ComboSet_Station(cmb, AllItem)
+        End Sub
+
+        ''' <summary>
+        ''' Fills a combo with the business units 01 to 04 as "NN 사업자" (WithSuffix) or "NN".
+        ''' AllItem puts "00 전체" first; Hanbang keeps the oriental medicine units only. The units do
+        ''' not change by date; Ymd is the day the caller lists them for.
+        ''' </summary>
+        Public Sub ComboSet_Saup(ByVal cmb As ComboBox, ByVal Ymd As Date, Optional ByVal AllItem As Boolean = False,
+                                 Optional ByVal WithSuffix As Boolean = True, Optional ByVal Hanbang As Boolean = False)
+            Dim units As New List(Of (Code As String, Name As String))
+            For s As Integer = 1 To 4
+                If Hanbang AndAlso UCase(Trim(WKSREC(s).kSetup11 & "")) <> "Y" Then Continue For
+                units.Add((Format(s, "00"), If(WithSuffix, "사업자", "")))
+            Next
+            FillCodeCombo(cmb, units, AllItem)
+        End Sub
+
+    End Module
+
+End Namespace
