@@ -31,9 +31,9 @@ Partial Class frmPatientInfo_UserSetting
         Me.colName = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colSaup = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colCheck = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.colCheckColor = New System.Windows.Forms.DataGridViewButtonColumn()
+        Me.colCheckColor = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colCome = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.colComeColor = New System.Windows.Forms.DataGridViewButtonColumn()
+        Me.colComeColor = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colYCodes = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.lblHelp = New System.Windows.Forms.Label()
         Me.pnlTop.SuspendLayout()
@@ -136,7 +136,7 @@ Partial Class frmPatientInfo_UserSetting
         '
         'colCheckColor
         '
-        Me.colCheckColor.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.colCheckColor.ReadOnly = True
         Me.colCheckColor.HeaderText = "경과색"
         Me.colCheckColor.Name = "colCheckColor"
         Me.colCheckColor.Width = 55
@@ -149,7 +149,7 @@ Partial Class frmPatientInfo_UserSetting
         '
         'colComeColor
         '
-        Me.colComeColor.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.colComeColor.ReadOnly = True
         Me.colComeColor.HeaderText = "임박색"
         Me.colComeColor.Name = "colComeColor"
         Me.colComeColor.Width = 55
@@ -200,9 +200,9 @@ Partial Class frmPatientInfo_UserSetting
     Friend WithEvents colName As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colSaup As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colCheck As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colCheckColor As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents colCheckColor As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colCome As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colComeColor As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents colComeColor As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colYCodes As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents lblHelp As System.Windows.Forms.Label
 End Class

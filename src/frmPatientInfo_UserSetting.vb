@@ -27,6 +27,8 @@ Public Class frmPatientInfo_UserSetting
         End Using
         For Each dr As DataRow In dt.Rows
             Dim p = clsPi.piReadFromDR(dr)
+            ' A kind the list does not offer is kept as it is.
+            If Not colGubun.Items.Contains(p.Gubun) Then colGubun.Items.Add(p.Gubun)
             Dim i = grdItems.Rows.Add(p.Gubun, p.Name, If(Trim(p.Saup & "") = "", "00", p.Saup),
                                       PeriodText(p.Check_Y, p.Check_M, p.Check_D), "",
                                       PeriodText(p.Come_Y, p.Come_M, p.Come_D), "", p.yCodes)
@@ -59,7 +61,7 @@ Public Class frmPatientInfo_UserSetting
         Return $"{y}/{m}/{d}/{c.R},{c.G},{c.B}"
     End Function
 
-    Private Sub grdItems_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdItems.CellContentClick
+    Private Sub grdItems_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdItems.CellClick
         If e.RowIndex < 0 Then Return
         If e.ColumnIndex <> colCheckColor.Index AndAlso e.ColumnIndex <> colComeColor.Index Then Return
         Dim cell = grdItems.Rows(e.RowIndex).Cells(e.ColumnIndex)
