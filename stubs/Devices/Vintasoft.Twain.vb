@@ -85,6 +85,7 @@ Namespace Global.Vintasoft.Twain
         ''' </summary>
         Public Function AcquireModal() As AcquireModalState
             If Not _isOpen Then
+                _ErrorString = ""
                 If Not Directory.Exists(_folder) Then
                     _ErrorString = "The scan folder does not exist: " & _folder
                     Return AcquireModalState.ScanFailed
