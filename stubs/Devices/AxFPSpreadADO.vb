@@ -755,7 +755,7 @@ Namespace Global.AxFPSpreadADO
 
     ''' <summary>Shows one printed page of the spread named by hWndSpread.</summary>
     Public Class AxfpSpreadPreview
-        Inherits Control
+        Inherits ScrollableControl
         Implements ISupportInitialize
 
         Private _hWndSpread As Integer
@@ -765,6 +765,7 @@ Namespace Global.AxFPSpreadADO
 
         Public Sub New()
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint, True)
+            AutoScroll = True
         End Sub
 
         Public Property OcxState As AxHost.State
@@ -819,6 +820,11 @@ Namespace Global.AxFPSpreadADO
             End Set
         End Property
 
+        Protected Overrides Sub OnScroll(se As ScrollEventArgs)
+            MyBase.OnScroll(se)
+            Invalidate()
+        End Sub
+
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             Dim g = e.Graphics
             g.Clear(BackColor)
@@ -829,11 +835,14 @@ Namespace Global.AxFPSpreadADO
             If _viewType = FPSpreadADO.PVPageViewTypeConstants.PageViewPercentage Then
                 scale = _percentage / 100.0!
             Else
-                scale = Math.Min((Width - 20) / CSng(pageSz.Width), (Height - 20) / CSng(pageSz.Height))
+                scale = Math.Min((ClientSize.Width - 20) / CSng(pageSz.Width), (ClientSize.Height - 20) / CSng(pageSz.Height))
             End If
             If scale <= 0 Then Return
             Dim w = pageSz.Width * scale, h = pageSz.Height * scale
-            Dim left = Math.Max(10, (Width - w) / 2), top = 10.0!
+            ' A page larger than the control scrolls.
+            Dim need As New Size(CInt(w) + 20, CInt(h) + 20)
+            If AutoScrollMinSize <> need Then AutoScrollMinSize = need
+            Dim left = Math.Max(10, (ClientSize.Width - w) / 2) + AutoScrollPosition.X, top = 10.0! + AutoScrollPosition.Y
             g.FillRectangle(Brushes.White, left, top, w, h)
             g.DrawRectangle(Pens.Gray, left, top, w, h)
             Dim pages = spr.Pages()
