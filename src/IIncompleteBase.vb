@@ -1,14 +1,6 @@
 Imports pelnodexModCommon
 
 ''' <summary>
-''' 미완료 기본정보 설정 화면의 탭 구분
-''' </summary>
-Public Enum IncompleteBaseKind
-    서식종류
-    세부항목
-End Enum
-
-''' <summary>
 ''' 미완료 기본정보 설정 화면 (IncompleteBaseController 가 사용하는 뷰)
 ''' </summary>
 Public Interface IIncompleteBase
