@@ -79,16 +79,20 @@ Public Class FrmEMRDic
         Next
 
         Dim con = modCommon.myCon
-        For Each code In _deleted
-            con.Execute("DELETE FROM emr.mrdic WHERE mrd_code = @code", New With {code})
-        Next
-        For Each r As DataGridViewRow In grdDic.Rows
-            Dim name = Trim(r.Cells(1).Value & "")
-            ' Only new or renamed terms are written.
-            If r.Tag IsNot Nothing AndAlso CStr(r.Tag) = name Then Continue For
-            con.Execute("REPLACE INTO emr.mrdic (mrd_code, mrd_name) VALUES (@code, @name)",
-                        New With {.code = CStr(r.Cells(0).Value), name})
-        Next
+        If con.State <> ConnectionState.Open Then con.Open()
+        Using tr = con.BeginTransaction()
+            For Each code In _deleted
+                con.Execute("DELETE FROM emr.mrdic WHERE mrd_code = @code", New With {code}, tr)
+            Next
+            For Each r As DataGridViewRow In grdDic.Rows
+                Dim name = Trim(r.Cells(1).Value & "")
+                ' Only new or renamed terms are written.
+                If r.Tag IsNot Nothing AndAlso CStr(r.Tag) = name Then Continue For
+                con.Execute("REPLACE INTO emr.mrdic (mrd_code, mrd_name) VALUES (@code, @name)",
+                            New With {.code = CStr(r.Cells(0).Value), name}, tr)
+            Next
+            tr.Commit()
+        End Using
         ListLoad()
     End Sub
 

@@ -12,12 +12,15 @@ Public Class frmIncomplete
     Private _it As ItModel
     Private _ic As IncompleteModel
     Private _hasPatient As Boolean
-    ''' <summary>False while the constructor fills the controls, so no reload runs yet.</summary>
+    ''' <summary>False until the form is shown, so the controller's own setup of the period does not reload.</summary>
     Private _loaded As Boolean
 
     Sub New()
         InitializeComponent()
         cmbListKind.SelectedIndex = 1
+    End Sub
+
+    Private Sub frmIncomplete_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         _loaded = True
     End Sub
 

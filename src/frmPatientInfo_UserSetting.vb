@@ -122,24 +122,28 @@ Public Class frmPatientInfo_UserSetting
 
         Dim table = modCommon.WSREC.DBDir & ".pibase"
         Dim con = modCommon.myCon
-        con.Execute("DELETE FROM " & table & " WHERE pi_user = @user AND pi_admin = '0'", New With {.user = _mUsrR.ID})
-        Dim dup = 0
-        For Each r As DataGridViewRow In grdItems.Rows
-            Dim saup = Trim(r.Cells(colSaup.Index).Value & "")
-            con.Execute("INSERT INTO " & table & " (pi_user, pi_gubun, pi_name, pi_admin, pi_saup, pi_dup, pi_check, pi_come, pi_ycodes, pi_yscodes, pi_protect) " &
-                        "VALUES (@user, @gubun, @name, '0', @saup, @dup, @check, @come, @ycodes, '', @protect)",
-                        New With {
-                            .user = _mUsrR.ID,
-                            .gubun = Trim(r.Cells(colGubun.Index).Value & ""),
-                            .name = Trim(r.Cells(colName.Index).Value & ""),
-                            .saup = If(saup = "", "00", Format(Val(saup), "00")),
-                            dup,
-                            .check = PeriodValue(r.Cells(colCheck.Index).Value, r.Cells(colCheckColor.Index).Tag),
-                            .come = PeriodValue(r.Cells(colCome.Index).Value, r.Cells(colComeColor.Index).Tag),
-                            .ycodes = Trim(r.Cells(colYCodes.Index).Value & ""),
-                            .protect = CStr(r.Tag)})
-            dup += 1
-        Next
+        If con.State <> ConnectionState.Open Then con.Open()
+        Using tr = con.BeginTransaction()
+            con.Execute("DELETE FROM " & table & " WHERE pi_user = @user AND pi_admin = '0'", New With {.user = _mUsrR.ID}, tr)
+            Dim dup = 0
+            For Each r As DataGridViewRow In grdItems.Rows
+                Dim saup = Trim(r.Cells(colSaup.Index).Value & "")
+                con.Execute("INSERT INTO " & table & " (pi_user, pi_gubun, pi_name, pi_admin, pi_saup, pi_dup, pi_check, pi_come, pi_ycodes, pi_yscodes, pi_protect) " &
+                            "VALUES (@user, @gubun, @name, '0', @saup, @dup, @check, @come, @ycodes, '', @protect)",
+                            New With {
+                                .user = _mUsrR.ID,
+                                .gubun = Trim(r.Cells(colGubun.Index).Value & ""),
+                                .name = Trim(r.Cells(colName.Index).Value & ""),
+                                .saup = If(saup = "", "00", Format(Val(saup), "00")),
+                                dup,
+                                .check = PeriodValue(r.Cells(colCheck.Index).Value, r.Cells(colCheckColor.Index).Tag),
+                                .come = PeriodValue(r.Cells(colCome.Index).Value, r.Cells(colComeColor.Index).Tag),
+                                .ycodes = Trim(r.Cells(colYCodes.Index).Value & ""),
+                                .protect = CStr(r.Tag)}, tr)
+                dup += 1
+            Next
+            tr.Commit()
+        End Using
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
