@@ -98,8 +98,8 @@ Namespace Global.AxFPSpreadADO
         Private ReadOnly _colWidths As New Dictionary(Of Integer, Single)
         Private ReadOnly _rowHeights As New Dictionary(Of Integer, Single)
         Private ReadOnly _spans As New List(Of Rectangle) ' X = col, Y = row, Width = colspan, Height = rowspan
-        Private _maxRows As Integer = 500
-        Private _maxCols As Integer = 500
+        Private _maxRows As Integer
+        Private _maxCols As Integer
 
         Public Sub New()
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint, True)
@@ -433,8 +433,14 @@ Namespace Global.AxFPSpreadADO
 #End Region
 
 #Region "File"
-        ''' <summary>Reads a grid file of the format above; False when the file is missing or not a grid file.</summary>
+        ''' <summary>
+        ''' Reads a grid file of the format above. False when the file is missing or not a grid file;
+        ''' the grid is then left empty.
+        ''' </summary>
         Public Function LoadFromFile(fileName As String) As Boolean
+            Clear()
+            Row = 0 : Col = 0
+            Invalidate()
             If String.IsNullOrEmpty(fileName) OrElse Not File.Exists(fileName) Then Return False
             Dim lines As String()
             Try
@@ -444,8 +450,6 @@ Namespace Global.AxFPSpreadADO
             End Try
             If lines.Length = 0 OrElse Not lines(0).StartsWith("AXGRID" & vbTab) Then Return False
 
-            _cells.Clear() : _colWidths.Clear() : _rowHeights.Clear() : _spans.Clear()
-            _maxRows = 0 : _maxCols = 0
             Try
                 For Each line In lines.Skip(1)
                     If line.Trim = "" Then Continue For
@@ -463,12 +467,16 @@ Namespace Global.AxFPSpreadADO
                     End Select
                 Next
             Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is IndexOutOfRangeException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is OverflowException
+                Clear()
                 Return False
             End Try
-            Row = 0 : Col = 0
-            Invalidate()
             Return True
         End Function
+
+        Private Sub Clear()
+            _cells.Clear() : _colWidths.Clear() : _rowHeights.Clear() : _spans.Clear()
+            _maxRows = 0 : _maxCols = 0
+        End Sub
 
         Private Shared Sub SetCellProperty(c As AxCell, prop As String, v As String)
             Select Case prop
