@@ -22,6 +22,8 @@ Module modEMRNewViewer
     ''' Current login. UserSignSeek, AdminCheck and the attribute copy inserts use its ID.
     ''' </summary>
     Public eUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+    ''' <summary>Which items grid of the attribute screen the current type fills (0 text, 1 numeric …).</summary>
+    Public pFrn As Integer
     ''' <summary>
     ''' Win32 message numbers for use with SendMessage below.
     ''' </summary>

@@ -1,4 +1,4 @@
-' The hospital system's shared combo box helpers, and the spread/combo parts of modCommon.
+﻿' The hospital system's shared combo box helpers, and the spread/combo parts of modCommon.
 Imports FarPoint.Win.Spread
 
 Namespace Global.pelnodexModCommon
@@ -94,10 +94,6 @@ Namespace Global.pelnodexModCommon
             End Set
         End Property
 
-        ''' <summary>The first value (code) of the selected item, trimmed; "" when nothing is selected.</summary>
-        Public Function CSComboString(ByVal cmb As ComboBox) As String
-            Return Trim(CStr(SelectedValue(cmb, 0)))
-        End Function
 
     End Module
 
@@ -259,47 +255,9 @@ Namespace Global.pelnodexModCommon
             Return list
         End Function
 
-        ''' <summary>
-        ''' Fills a combo with the doctors (doctor_code is the consulting room code) as "code name".
-        ''' AllItem puts "00 전체" first; ActiveOnly keeps the doctors working on Ymd (yyyyMMdd) and not
-        ''' marked hidden (doctor_etc3 '1'); Hanbang keeps the oriental medicine rooms (subject code 80
-        ''' and above).
-        ''' </summary>
-        Public Sub ComboSet_Doctor(ByVal cmb As ComboBox, ByVal Ymd As String, Optional ByVal AllItem As Boolean = False,
-                                   Optional ByVal ActiveOnly As Boolean = True, Optional ByVal Hanbang As Boolean = False)
-            Dim sql As String = " SELECT doctor_code, doctor_myung FROM doctor WHERE 1 = 1 "
-            If ActiveOnly Then
-                sql &= " AND doctor_ymd <= @ymd AND (doctor_jungji = '' OR doctor_jungji >= @ymd) AND doctor_etc3 <> '1' "
-            End If
-            If Hanbang Then sql &= " AND doctor_kwamok >= '80' "
-            sql &= " ORDER BY doctor_code ASC, doctor_ymd DESC "
-            FillCodeCombo(cmb, ReadCodes(sql, ("@ymd", CObj(Trim(Ymd & "")))), AllItem)
-        End Sub
 
-        ''' <summary>Fills a combo with the nursing stations (병동) as "code name"; AllItem puts "00 전체" first.</summary>
-        Public Sub ComboSet_Station(ByVal cmb As ComboBox, Optional ByVal AllItem As Boolean = False)
-            FillCodeCombo(cmb, ReadCodes(" SELECT bsb_station, bsb_stationname FROM bsbase WHERE bsb_index = '1' ORDER BY bsb_station ASC "), AllItem)
-        End Sub
 
-        ''' <summary>The ward list of a patient list: the nursing stations, as ComboSet_Station gives them.</summary>
-        Public Sub ComboSet_Ward(ByVal cmb As ComboBox, Optional ByVal AllItem As Boolean = False)
-            ComboSet_Station(cmb, AllItem)
-        End Sub
 
-        ''' <summary>
-        ''' Fills a combo with the business units 01 to 04 as "NN 사업자" (WithSuffix) or "NN".
-        ''' AllItem puts "00 전체" first; Hanbang keeps the oriental medicine units only. The units do
-        ''' not change by date; Ymd is the day the caller lists them for.
-        ''' </summary>
-        Public Sub ComboSet_Saup(ByVal cmb As ComboBox, ByVal Ymd As Date, Optional ByVal AllItem As Boolean = False,
-                                 Optional ByVal WithSuffix As Boolean = True, Optional ByVal Hanbang As Boolean = False)
-            Dim units As New List(Of (Code As String, Name As String))
-            For s As Integer = 1 To 4
-                If Hanbang AndAlso UCase(Trim(WKSREC(s).kSetup11 & "")) <> "Y" Then Continue For
-                units.Add((Format(s, "00"), If(WithSuffix, "사업자", "")))
-            Next
-            FillCodeCombo(cmb, units, AllItem)
-        End Sub
 
     End Module
 
