@@ -667,6 +667,14 @@ Public Class FrmEMRFieldList
         End With
     End Sub
 
+    ''' <summary>Opens the charting screen for the in-patient of the double-clicked row on the list's day, with the checked form.</summary>
+    Private Sub sprField_CellDoubleClick(sender As Object, e As CellClickEventArgs)
+        If e.ColumnHeader OrElse e.RowHeader OrElse sprField.Sheets(0).Cells(e.Row, 0).Tag Is Nothing Then Exit Sub
+        Dim it As it_ichRecord = sprField.Sheets(0).Cells(e.Row, 0).Tag
+        Call New clsEMRNewViewer().EMRFormSave(WSREC, WKSREC, myCon, it.Saup, "1", it.Chart, it.Yuhyung, it.Jinchal, Format(dtpYmd.Value, "yyyyMMdd"),
+                                               it.Suname, it.Sex, it.Age, it.Gaewol, it.BsCode, it.IbYmd, mUsrR, ChkingMrfCode)
+    End Sub
+
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub

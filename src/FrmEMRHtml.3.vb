@@ -372,7 +372,17 @@ Partial Public Class FrmEMRHtml
         End With
     End Sub
 
-    Private Sub SeekOfMRSo(ByVal inSeek As Boolean)
+    ''' <summary>Symptom (kind 01) and PT promise (kind 05) texts: the promise texts kept under the kind instead of the cell's element.</summary>
+    Private Sub SeekOfCc(ByVal kind As String, ByVal inSeek As Boolean)
+        SeekOfMRSo(inSeek, "CC" & kind)
+    End Sub
+
+    ''' <summary>Purpose texts: the promise texts kept under the purpose key.</summary>
+    Private Sub SeekOfYongdo(ByVal inSeek As Boolean)
+        SeekOfMRSo(inSeek, "YONGDO")
+    End Sub
+
+    Private Sub SeekOfMRSo(ByVal inSeek As Boolean, Optional ByVal soKey As String = "")
         Dim mraName As String = ""
         Dim mraContents As String
         Dim mraItmeTag As String
@@ -380,7 +390,7 @@ Partial Public Class FrmEMRHtml
 
         With sprForm.ActiveSheet
             mraContents = RTrim(.Cells(.ActiveRowIndex, .ActiveColumnIndex).Text)
-            mraItmeTag = .Cells(.ActiveRowIndex, .ActiveColumnIndex).Tag
+            mraItmeTag = If(soKey <> "", soKey, .Cells(.ActiveRowIndex, .ActiveColumnIndex).Tag)
         End With
 
         Dim viewer As clsEMRNewViewer = New clsEMRNewViewer

@@ -259,6 +259,27 @@ Partial Public Class FrmEMRHtml
     End Sub
 
 
+    ''' <summary>Fills one list entry into the cells tagged with its names; an entry that found a cell is used up.</summary>
+    Private Class Structure1
+        Public sheet As SheetView
+        Public i As Integer
+        Public bCheck As Boolean
+
+        Public Sub SetValue(v As String(,))
+            For r = 0 To sheet.RowCount - 1
+                For c = 0 To sheet.ColumnCount - 1
+                    For k = 0 To v.GetUpperBound(0)
+                        If sheet.Cells(r, c).Tag IsNot Nothing AndAlso sheet.Cells(r, c).Tag.ToString() = v(k, 0) Then
+                            sheet.Cells(r, c).Value = v(k, 1)
+                            bCheck = True
+                        End If
+                    Next
+                Next
+            Next
+            If bCheck Then i += 1
+        End Sub
+    End Class
+
 #Region "스프레드 아래쪽으로 포커스 이동"
 
     Private Sub sprForm_DialogKey(sender As Object, e As DialogKeyEventArgs) _

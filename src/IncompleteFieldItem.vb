@@ -55,7 +55,7 @@ Public Class IncompleteFieldItem
     ''' <summary>Writes the item cells of the loaded form.</summary>
     Public Sub Save()
         If _mrfCode = "" Then Return
-        EmrFieldModel.SaveRowColDictOfIncomplete(_mrfCode, New Dictionary(Of String, (Integer, Integer))(_cells))
+        EmrFieldModel.SaveRowColOfIncomplete(_mrfCode, _cells.ToDictionary(Function(kv) kv.Key, Function(kv) Tuple.Create(kv.Value.Item1, kv.Value.Item2)))
     End Sub
 
     Private ReadOnly Property SelectedKind As String

@@ -640,6 +640,16 @@ Partial Public Class frmPatientInfoList
         End With
     End Sub
 
+    ''' <summary>Opens the charting screen for the patient of the double-clicked row on the list's day.</summary>
+    Private Sub sprList_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs)
+        If e.ColumnHeader OrElse sprList.ActiveSheet.Cells(e.Row, 0).Tag Is Nothing Then Exit Sub
+        Dim itREC As itRecord = sprList.ActiveSheet.Cells(e.Row, 0).Tag
+        With sprList.ActiveSheet
+            Call New clsEMRNewViewer().EMRFormSave(WSREC, WKSREC, myCon, itREC.Saup, "1", itREC.Chart, "", "", Format(dtiYmd.Value, "yyyyMMdd"),
+                                                   .Cells(e.Row, .Columns("환자정보이름").Index).Text, "", "", "", itREC.bsCode, itREC.Ibymd, mUsrR, tEMRSignAuto:=EMRSignAuto)
+        End With
+    End Sub
+
     Private Sub btnUserSetting_Click(sender As Object, e As EventArgs) Handles btnUserSetting.Click
         Dim fnext As New frmPatientInfo_UserSetting(mUsrR)
         fnext.ShowDialog()

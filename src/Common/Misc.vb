@@ -32,6 +32,11 @@ Namespace Global.pelnodexModCommon
     End Class
 
     Partial Public Module modCommon
+        ''' <summary>Markers of the class combos: MKText stands for "no upper class given".</summary>
+        Public Class CmSubStandard
+            Public Const MKText As String = ChrW(1)
+        End Class
+
         ''' <summary>The code part (text before the first blank) of a "code name" combo text.</summary>
         Public Function CSComboString(cmb As Control) As String
             Dim t = Trim(If(cmb?.Text, ""))

@@ -21,8 +21,9 @@ Namespace Global.pelnodexModCommon
             Return v = "1" OrElse v = "Y" OrElse v = "TRUE"
         End Function
 
-        ''' <summary>EMR form settings.</summary>
-        Public Class EMR서식
+        ''' <summary>EMR form settings (an instance too, for callers that read them in a With block).</summary>
+        Public Shared ReadOnly EMR서식 As New EMR서식Values
+        Public Class EMR서식Values
             Public Shared ReadOnly Property 작성일시표시 As Boolean
                 Get
                     Return Flag("EMR서식", "작성일시표시")

@@ -331,6 +331,14 @@ CREATE TABLE IF NOT EXISTS `incomplete` (
   KEY `ic_chart` (`ic_chart`, `ic_ibymd`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+CREATE TABLE IF NOT EXISTS `incompletefield` (
+  `icf_mrfcode` varchar(20) NOT NULL DEFAULT '',
+  `icf_kind` varchar(100) NOT NULL DEFAULT '',
+  `icf_row` int NOT NULL DEFAULT 0,
+  `icf_col` int NOT NULL DEFAULT 0,
+  PRIMARY KEY (`icf_mrfcode`, `icf_kind`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 -- template
 CREATE TABLE IF NOT EXISTS `emrform` (
   `emrf_ecfauto` bigint NOT NULL DEFAULT 0,
@@ -477,6 +485,27 @@ CREATE TABLE IF NOT EXISTS `svmrattrsitem` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 -- database: main
+CREATE TABLE IF NOT EXISTS `bohoja` (
+  `bh_chart` varchar(20) NOT NULL DEFAULT '',
+  `bh_dup` int NOT NULL DEFAULT 0,
+  `bh_name` varchar(50) DEFAULT '',
+  `bh_kwange` varchar(50) DEFAULT '',
+  `bh_tel` varchar(50) DEFAULT '',
+  PRIMARY KEY (`bh_chart`, `bh_dup`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS `yongbup` (
+  `yb_code` varchar(20) NOT NULL DEFAULT '',
+  `yb_myung` varchar(200) DEFAULT '',
+  PRIMARY KEY (`yb_code`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS `hyongbup` (
+  `yb_code` varchar(20) NOT NULL DEFAULT '',
+  `yb_myung` varchar(200) DEFAULT '',
+  PRIMARY KEY (`yb_code`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 
 CREATE TABLE IF NOT EXISTS `authnew` (
   `auth_index` varchar(1) NOT NULL DEFAULT '',
