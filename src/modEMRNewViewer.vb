@@ -1239,10 +1239,10 @@ ErrR:
         Dim MyCon As New MySqlConnection
 
         Try
-            ConStr = "SERVER=203.0.113.10;"    'IP
-            ConStr &= "PORT=3108;"     'Port
-            ConStr &= "UID=root;"
-            ConStr &= "PWD=YOUR_PASSWORD;"
+            ConStr = "SERVER=" & My.Settings.ServerEMRHost & ";"    'IP
+            ConStr &= "PORT=" & My.Settings.ServerEMRPort & ";"     'Port
+            ConStr &= "UID=" & My.Settings.ServerEMRUser & ";"
+            ConStr &= "PWD=" & My.Settings.ServerEMRPassword & ";"
             ConStr &= "DATABASE=svemrform;"
             ConStr &= "ALLOW USER VARIABLES=TRUE;"
             MyCon.ConnectionString = ConStr

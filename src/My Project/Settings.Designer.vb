@@ -61,6 +61,30 @@ Namespace My
                 Me("ServerEMRPort") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("emr")>
+        Public Property ServerEMRUser() As String
+            Get
+                Return CType(Me("ServerEMRUser"), String)
+            End Get
+            Set(value As String)
+                Me("ServerEMRUser") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("emr")>
+        Public Property ServerEMRPassword() As String
+            Get
+                Return CType(Me("ServerEMRPassword"), String)
+            End Get
+            Set(value As String)
+                Me("ServerEMRPassword") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

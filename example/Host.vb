@@ -1,0 +1,87 @@
+' Example host: the hospital system's main program is not part of this project. This host does its
+' part and no more: it reads host.ini (or the file named by EMR_HOST_INI), opens the database
+' connection, fills the shared records, then calls the public method of clsEMRNewViewer (or
+' clsPi.PatientInfoListLoad) named by its first argument with the remaining arguments, or opens
+' the module's form whose class name is given.
+Imports System.IO
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+Imports pelnodexModCommon.modCommon
+Imports pelnodexVarSetup.clsVarSetup
+
+Module Host
+    Function Main(args As String()) As Integer
+        If args.Length = 0 Then
+            Console.Error.WriteLine("usage: Host <clsEMRNewViewer method | PatientInfoListLoad | form class> [arguments …]")
+            Return 2
+        End If
+        Dim ini = ReadIni(If(Environment.GetEnvironmentVariable("EMR_HOST_INI"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "host.ini")))
+
+        myCon = New MySqlConnection($"SERVER={ini("db_host")};PORT={ini("db_port")};UID={ini("db_user")};PWD={ini("db_password")};DATABASE={ini("db_name")};ALLOW USER VARIABLES=TRUE;CHARSET=utf8mb4;")
+        myCon.Open()
+        WSREC.DBDir = ini("db_name")
+        For i = 0 To WKSREC.Length - 1
+            WKSREC(i) = New KwaSuRec
+        Next
+        With welneLor.My.MySettings.Default
+            .ServerEMRHost = ini("library_host")
+            .ServerEMRPort = CInt(ini("library_port"))
+            .ServerEMRUser = ini("library_user")
+            .ServerEMRPassword = ini("library_password")
+        End With
+        If ini("scan_folder") <> "" Then Environment.SetEnvironmentVariable("EMR_TWAIN_SCAN_FOLDER", ini("scan_folder"))
+
+        Dim user As New userRecord With {.ID = ini("user_id")}
+        Dim m = pelnodexModCommon.MemberData.GetModel(user.ID, "*", "")
+        user.Name = m.name : user.Bu = m.bu : user.Part = m.part : user.Jinchal = m.jinchal
+        USERNAME = user.ID
+
+        Dim known As New Dictionary(Of Type, Object) From {{GetType(SuRec), WSREC}, {GetType(KwaSuRec()), WKSREC}, {GetType(MySqlConnection), myCon}, {GetType(userRecord), user}}
+        Dim viewerMethod = GetType(welneLor.clsEMRNewViewer).GetMethod(args(0))
+        Dim piMethod = GetType(welneLor.clsPi).GetMethod(args(0))
+        Dim target As Object = Nothing
+        Dim method As MethodInfo = If(viewerMethod, piMethod)
+        If method IsNot Nothing Then
+            target = Activator.CreateInstance(method.DeclaringType)
+            Dim rest = New Queue(Of String)(args.Skip(1))
+            Dim values = method.GetParameters().Select(
+                Function(p)
+                    Dim t = If(p.ParameterType.IsByRef, p.ParameterType.GetElementType(), p.ParameterType)
+                    If known.ContainsKey(t) Then Return known(t)
+                    If rest.Count > 0 Then Return Convert.ChangeType(rest.Dequeue(), t)
+                    If p.IsOptional Then Return p.DefaultValue
+                    Return If(t.IsValueType, Activator.CreateInstance(t), Nothing)
+                End Function).ToArray()
+            Dim result = method.Invoke(target, values)
+            If result IsNot Nothing Then Console.WriteLine(result)
+        Else
+            Dim formType = GetType(welneLor.clsEMRNewViewer).Assembly.GetType("welneLor." & args(0), False, True)
+            If formType Is Nothing OrElse Not GetType(Form).IsAssignableFrom(formType) Then
+                Console.Error.WriteLine("no public method or form named " & args(0))
+                Return 2
+            End If
+            Dim frm = CType(Activator.CreateInstance(formType), Form)
+            Dim userField = formType.GetField("mUsrR", BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If userField IsNot Nothing Then userField.SetValue(frm, user)
+            frm.Show()
+        End If
+
+        ' The module's screens are modeless: keep the message loop while any of them is open.
+        If Application.OpenForms.Count > 0 Then
+            Dim ctx As New ApplicationContext
+            AddHandler Application.Idle, Sub() If Application.OpenForms.Count = 0 Then ctx.ExitThread()
+            Application.Run(ctx)
+        End If
+        Return 0
+    End Function
+
+    Private Function ReadIni(file As String) As Dictionary(Of String, String)
+        Dim d As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        For Each line In IO.File.ReadAllLines(file)
+            Dim t = line.Trim()
+            If t = "" OrElse t.StartsWith(";") OrElse Not t.Contains("=") Then Continue For
+            d(t.Substring(0, t.IndexOf("="c)).Trim()) = t.Substring(t.IndexOf("="c) + 1).Trim()
+        Next
+        Return d
+    End Function
+End Module
