@@ -1,0 +1,40 @@
+Imports System.Reflection
+
+''' <summary>Answers the dialogs a screen opens while a test drives it, the way a user would: a timer
+''' on the test's thread finds each open modal form (message boxes included), notes its text and
+''' closes it with the answer the test chose.</summary>
+Public Class Ui
+    Implements IDisposable
+
+    ''' <summary>Texts of the answered dialogs, in order.</summary>
+    Public ReadOnly Seen As New List(Of String)
+    ''' <summary>The answer given to the next dialogs.</summary>
+    Public Answer As DialogResult = DialogResult.OK
+    Private ReadOnly _timer As New Timer With {.Interval = 100}
+
+    Public Sub New()
+        AddHandler _timer.Tick, AddressOf Tick
+        _timer.Start()
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+            Dim body = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Seen.Add(If(body IsNot Nothing, CStr(body.GetValue(f)), f.Text))
+            f.DialogResult = Answer
+        Next
+    End Sub
+
+    ''' <summary>Lets the screen's own messages (paint, timers, posted calls) run for a moment.</summary>
+    Public Shared Sub Pump(Optional ms As Integer = 200)
+        Dim until = Now.AddMilliseconds(ms)
+        Do While Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+End Class
