@@ -76,6 +76,6 @@ Partial Public Class FrmEMRHtml
     Friend mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
     Friend CareClick As Integer
     Friend LoadingHwnd As Integer
-    Friend ecfKey As pelnodexModCommon.EMRChartFormsModel
+    Friend ecfKey As New pelnodexModCommon.EMRChartFormsModel
     Friend EMRSignImage As Image
 End Class
