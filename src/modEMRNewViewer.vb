@@ -542,7 +542,7 @@ ErrR:
 
         Try
             With MRFormData.GetModel(mrfCode, "mrf_etc3, mrf_file", Nothing)
-                If .hasData Then Return ""
+                If Not .hasData Then Return ""
 
                 srcFile = EMRFormData.FssFileCreate(.file, mrfCode, .etc3)
 
@@ -791,7 +791,7 @@ ErrR:
 
                         sPath = EMRFormData.FssFileCreate(.file, oecfKey.mrfCode, oecfKey.Etc3)
 
-                        If System.IO.File.Exists(sPath) Then
+                        If Not System.IO.File.Exists(sPath) Then
                             sPath = oneFormLoad(oecfKey.mrfCode)
                         End If
 
