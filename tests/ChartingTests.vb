@@ -158,4 +158,109 @@ Public Class ChartingTests
                     End Using
                 End Sub)
     End Sub
+    ' Issue 15: a record written on the charting screen is loaded with its form and values into the caller's
+    ' spread; an unknown number answers False.
+    <Fact>
+    Public Sub EMRFormLoadFromAuto_FillsTheCallersSheetWithTheSavedRecord()
+        ClearRecords()
+        Sta.Run(Sub()
+                    MakeTemplate()
+                    Using ui As New Ui
+                        Dim scr = OpenCharting(FormCode)
+                        scr.Cells.Cells(0, 1).Value = "두통"
+                        scr.Cells.Cells(1, 1).Value = True
+                        scr.Cells.Cells(2, 1).Value = "중"
+                        scr.Form.cmdSave.PerformClick()
+                        scr.Form.Close()
+                    End Using
+                    Dim auto = CDbl(Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows(0)(0))
+                    Dim viewer As New welneLor.clsEMRNewViewer
+                    Using spr As New FpSpread
+                        spr.Sheets.Count = 1
+                        Assert.True(viewer.EMRFormLoadFromAuto(WSREC, WKSREC, myCon, auto, 1, spr, 0, UserId))
+                        Dim sheet = spr.Sheets(0)
+                        Assert.Equal("증상", sheet.GetText(0, 0))
+                        Assert.Equal("두통", sheet.GetText(0, 1))
+                        Assert.Equal(True, sheet.Cells(1, 1).Value)
+                        Assert.Equal("중", sheet.GetText(2, 1))
+                        Assert.IsType(Of ComboBoxCellType)(sheet.Cells(2, 1).CellType)
+                        Assert.False(viewer.EMRFormLoadFromAuto(WSREC, WKSREC, myCon, 987654321, 1, spr, 0, UserId))
+                    End Using
+                End Sub)
+        ClearRecords()
+    End Sub
+
+    ' Issue 17: promise texts of a form's element are added, changed and deleted in the dialog, an empty code is
+    ' refused; in seek mode a double-click on the list hands the code and text back to the caller.
+    <Fact>
+    Public Sub MRSoApp_SavesChangesDeletesAndHandsBackThePickedText()
+        Dim el = "증상I17"
+        Sta.Run(Sub()
+                    Db.Open()
+                    My_EXECUTE(myCon, "DELETE FROM mrso WHERE mrs_element = '" & el & "'", "emr")
+                    Dim seen As New List(Of String)
+                    Dim steps As New Queue(Of Action(Of welneLor.FrmEMRSo))
+                    Dim typeAndSave = Sub(f As welneLor.FrmEMRSo, code As String, name As String, text As String)
+                                          f.txtCode.Text = code : f.txtName.Text = name : f.txtMyung.Text = text
+                                          f.cmdSave.PerformClick()
+                                      End Sub
+                    steps.Enqueue(Sub(f) typeAndSave(f, "A1", "두통", "두통 호소함"))
+                    steps.Enqueue(Sub(f) typeAndSave(f, "A2", "복통", "복통 호소함"))
+                    steps.Enqueue(Sub(f) typeAndSave(f, "", "무코드", "저장 안 됨"))
+                    steps.Enqueue(Sub(f) typeAndSave(f, "A1", "두통", "두통 심함"))
+                    steps.Enqueue(Sub(f)
+                                      f.txtCode.Text = "A2"
+                                      f.cmdDelete.PerformClick()
+                                  End Sub)
+                    steps.Enqueue(Sub(f) f.cmdExit.PerformClick())
+                    Dim soCode = "", soText = ""
+                    Using t = DriveDialog(steps, seen)
+                        Call New welneLor.clsEMRNewViewer().MRSoApp(WSREC, myCon, FormCode, FormName, el, soCode, soText, False, User)
+                    End Using
+                    Assert.Contains("코드를 입력하세요.!!!", seen)
+                    Dim rows = Db.Rows("SELECT mrs_code, mrs_name, mrs_so, mrs_mrfcode FROM mrso WHERE mrs_element = '" & el & "'", "emr")
+                    Assert.Equal(1, rows.Rows.Count)
+                    Assert.Equal({"A1", "두통", "두통 심함", FormCode}, rows.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+
+                    steps.Enqueue(Sub(f) RaiseCellEvent(f.sprList, "CellDoubleClick", 0, 0))
+                    Using t = DriveDialog(steps, seen)
+                        Call New welneLor.clsEMRNewViewer().MRSoApp(WSREC, myCon, FormCode, FormName, el, soCode, soText, True, User)
+                    End Using
+                    Assert.Equal("A1", soCode)
+                    Assert.Equal("두통 심함", soText)
+                    My_EXECUTE(myCon, "DELETE FROM mrso WHERE mrs_element = '" & el & "'", "emr")
+                End Sub)
+    End Sub
+
+    ''' <summary>Works the open promise-text dialog one step a tick as a user would, and answers the message boxes
+    ''' it opens with Yes (their texts go to <paramref name="seen"/>).</summary>
+    Private Shared Function DriveDialog(steps As Queue(Of Action(Of welneLor.FrmEMRSo)), seen As List(Of String)) As Timer
+        Dim t As New Timer With {.Interval = 150}
+        Dim activated As New List(Of Form)
+        AddHandler t.Tick, Sub()
+                               Dim open = Application.OpenForms.Cast(Of Form).ToList()
+                               Dim box = open.FirstOrDefault(Function(f) f.Modal AndAlso TypeOf f IsNot welneLor.FrmEMRSo)
+                               If box IsNot Nothing Then
+                                   Dim body = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                   seen.Add(If(body IsNot Nothing, CStr(body.GetValue(box)), box.Text))
+                                   box.DialogResult = DialogResult.Yes
+                                   Return
+                               End If
+                               Dim dlg = open.OfType(Of welneLor.FrmEMRSo).FirstOrDefault()
+                               If dlg Is Nothing Then Return
+                               If Not activated.Contains(dlg) Then
+                                   ' Under Xvfb with no window manager the system never activates the window; do its part.
+                                   activated.Add(dlg)
+                                   GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dlg, {EventArgs.Empty})
+                               ElseIf steps.Count > 0 Then
+                                   ' Posted, so that a message box the step opens runs its loop outside this tick.
+                                   Dim [step] = steps.Dequeue()
+                                   dlg.BeginInvoke(Sub() [step](dlg))
+                               Else
+                                   dlg.Close()
+                               End If
+                           End Sub
+        t.Start()
+        Return t
+    End Function
 End Class
