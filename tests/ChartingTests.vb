@@ -32,7 +32,7 @@ Public Class ChartingTests
                 .RowCount = 4 : .ColumnCount = 2
                 .Columns(0).Width = 120 : .Columns(1).Width = 260
                 .Cells(0, 0).Value = "증상"
-                .Cells(0, 1).CellType = New TextCellType
+                .Cells(0, 1).CellType = New TextCellType With {.Multiline = True, .WordWrap = True}
                 .Cells(1, 0).Value = "발열"
                 .Cells(1, 1).CellType = New CheckBoxCellType
                 .Cells(2, 0).Value = "통증정도"
@@ -45,7 +45,7 @@ Public Class ChartingTests
         doc.AppendChild(doc.CreateXmlDeclaration("1.0", "utf-8", Nothing))
         Dim root = doc.CreateElement("F" & FormCode)
         doc.AppendChild(root)
-        For Each a In {({"증상", "TEXT", "0"}), ({"발열", "CHECK", "1"}), ({"통증정도", "COMBO", "2"}), ({"차트번호", "TEXT", "3"})}
+        For Each a In {({"I13증상", "TEXTAREA", "0"}), ({"발열", "CHECK", "1"}), ({"통증정도", "COMBO", "2"}), ({"차트번호", "TEXT", "3"})}
             Dim el = doc.CreateElement(a(0))
             root.AppendChild(el)
             For Each kv In {({"Name", a(0)}), ({"Type", a(1)}), ({"InputType", a(1)}), ({"Row", a(2)}), ({"Col", "1"}), ({"Size", "0"}), ({"Value", ""})}
@@ -56,6 +56,10 @@ Public Class ChartingTests
                   "VALUES (@c, @n, @n, '경과', '20000101', '99991231', @f, @x, '2')"
         Exec("emr", sql, "@c", FormCode, "@n", FormName, "@f", CompressByte(ss), "@x", doc.OuterXml)
         Exec("emr", "REPLACE INTO emrusersform (euf_user, euf_seq, euf_mrfcode, euf_mrfname) VALUES (@u, 1, @c, @n)", "@u", UserId, "@c", FormCode, "@n", FormName)
+        ' The text area's attribute (as the attribute screen stores it) with its tool buttons.
+        Exec("emr", "REPLACE INTO mrattr (mra_code, mra_name, mra_type, mra_multiline) VALUES ('I13A01', 'I13증상', 'TEXTAREA', '1')")
+        Exec("emr", "REPLACE INTO mrattrsitem (mrai_code, mrai_sequence, mrai_item) VALUES ('I13A01', 1, '약속코드조회'), ('I13A01', 2, '약속코드등록')")
+        Exec(WSREC.DBDir, "REPLACE INTO wj (wj_chart, wj_suname, wj_sex, wj_birthday) VALUES (@c, '김환자', 'M', '19860301')", "@c", Chart)
         Exec(WSREC.DBDir, "REPLACE INTO member (user_id, user_name, user_part) VALUES (@u, '이간호', '1')", "@u", UserId)
         Exec(WSREC.DBDir, "REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_select, auth_insert, auth_update, auth_delete, auth_print) " &
                           "VALUES ('1', @u, 'EMR02', '서식등록', '1', '1', '1', '1', '1')", "@u", UserId)
