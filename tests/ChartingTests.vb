@@ -29,7 +29,7 @@ Public Class ChartingTests
         Using spr As New FpSpread
             spr.Sheets.Count = 1
             With spr.ActiveSheet
-                .RowCount = 4 : .ColumnCount = 2
+                .RowCount = 5 : .ColumnCount = 2
                 .Columns(0).Width = 120 : .Columns(1).Width = 260
                 .Cells(0, 0).Value = "증상"
                 .Cells(0, 1).CellType = New TextCellType With {.Multiline = True, .WordWrap = True}
@@ -38,6 +38,9 @@ Public Class ChartingTests
                 .Cells(2, 0).Value = "통증정도"
                 .Cells(2, 1).CellType = New ComboBoxCellType With {.Items = {"상", "중", "하"}}
                 .Cells(3, 0).Value = "차트번호"
+                .Cells(4, 0).Value = "서명"
+                .Rows(4).Height = 40
+                .Cells(4, 1).CellType = New ImageCellType
             End With
             spr.Save(ss, False)
         End Using
@@ -45,7 +48,7 @@ Public Class ChartingTests
         doc.AppendChild(doc.CreateXmlDeclaration("1.0", "utf-8", Nothing))
         Dim root = doc.CreateElement("F" & FormCode)
         doc.AppendChild(root)
-        For Each a In {({"I13증상", "TEXTAREA", "0"}), ({"발열", "CHECK", "1"}), ({"통증정도", "COMBO", "2"}), ({"차트번호", "TEXT", "3"})}
+        For Each a In {({"I13증상", "TEXTAREA", "0"}), ({"발열", "CHECK", "1"}), ({"통증정도", "COMBO", "2"}), ({"차트번호", "TEXT", "3"}), ({"작성자서명", "IMAGE", "4"})}
             Dim el = doc.CreateElement(a(0))
             root.AppendChild(el)
             For Each kv In {({"Name", a(0)}), ({"Type", a(1)}), ({"InputType", a(1)}), ({"Row", a(2)}), ({"Col", "1"}), ({"Size", "0"}), ({"Value", ""})}
