@@ -154,6 +154,12 @@ Public Class ChartingTests
                         RaiseCellEvent(scr.Form.sprList, "CellDoubleClick", listRow, 1)
                         Assert.Equal("복통", scr.Cells.GetText(0, 1))
 
+                        ' Deleting needs the user's delete permission.
+                        Exec(WSREC.DBDir, "UPDATE authnew SET auth_delete = '0' WHERE auth_user = @u", "@u", UserId)
+                        scr.Form.cmdDelete.PerformClick()
+                        Assert.Contains(ui.Seen, Function(t) t.Contains("권한"))
+                        Assert.Equal(1, Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows.Count)
+                        Exec(WSREC.DBDir, "UPDATE authnew SET auth_delete = '1' WHERE auth_user = @u", "@u", UserId)
                         scr.Form.cmdDelete.PerformClick()
                         Assert.Equal(0, Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows.Count)
                         Assert.Equal(0, Db.Rows("SELECT emrf_ecfauto FROM emrf" & FormCode & " WHERE emrf_ecfauto = " & CLng(rows.Rows(0)(0)), "emr").Rows.Count)
