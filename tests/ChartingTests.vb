@@ -185,19 +185,19 @@ Public Class ChartingTests
                         scr.Cells.Cells(2, 1).Value = "중"
                         scr.Form.cmdSave.PerformClick()
                         scr.Form.Close()
-                    End Using
-                    Dim auto = CDbl(Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows(0)(0))
-                    Dim viewer As New welneLor.clsEMRNewViewer
-                    Using spr As New FpSpread
-                        spr.Sheets.Count = 1
-                        Assert.True(viewer.EMRFormLoadFromAuto(WSREC, WKSREC, myCon, auto, 1, spr, 0, UserId))
-                        Dim sheet = spr.Sheets(0)
-                        Assert.Equal("증상", sheet.GetText(0, 0))
-                        Assert.Equal("두통", sheet.GetText(0, 1))
-                        Assert.Equal(True, sheet.Cells(1, 1).Value)
-                        Assert.Equal("중", sheet.GetText(2, 1))
-                        Assert.IsType(Of ComboBoxCellType)(sheet.Cells(2, 1).CellType)
-                        Assert.False(viewer.EMRFormLoadFromAuto(WSREC, WKSREC, myCon, 987654321, 1, spr, 0, UserId))
+                        Dim auto = CDbl(Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows(0)(0))
+                        Dim viewer As New welneLor.clsEMRNewViewer
+                        Using spr As New FpSpread
+                            spr.Sheets.Count = 1
+                            Assert.True(viewer.EMRFormLoadFromAuto(WSREC, WKSREC, myCon, auto, 1, spr, 0, UserId))
+                            Dim sheet = spr.Sheets(0)
+                            Assert.Equal("증상", sheet.GetText(0, 0))
+                            Assert.Equal("두통", sheet.GetText(0, 1))
+                            Assert.Equal(True, sheet.Cells(1, 1).Value)
+                            Assert.Equal("중", sheet.GetText(2, 1))
+                            Assert.IsType(Of ComboBoxCellType)(sheet.Cells(2, 1).CellType)
+                            Assert.False(viewer.EMRFormLoadFromAuto(WSREC, WKSREC, myCon, 987654321, 1, spr, 0, UserId))
+                        End Using
                     End Using
                 End Sub)
         ClearRecords()
