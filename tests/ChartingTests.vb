@@ -19,8 +19,8 @@ Public Class ChartingTests
 
     ''' <summary>A form template stored the way the designer's FormSave stores it: the sheet saved with the
     ''' spread's Save and compressed into mrf_file (etc3 "2"), the attributes' XML in mrf_xml as XmlPropertySave
-    ''' writes it (root "F"+code, one element a cell: text, check, combo); the user may write it (authnew) and
-    ''' has it among his forms (emrusersform).</summary>
+    ''' writes it (root "F"+code, one element a cell: text area, check, combo, text, image); the user may write it
+    ''' (authnew) and has it among his forms (emrusersform).</summary>
     Public Shared Sub MakeTemplate()
         Db.Open()
         Dim temp = Path.Combine(Path.GetTempPath(), "I13tpl")
@@ -94,10 +94,10 @@ Public Class ChartingTests
     End Property
 
     ''' <summary>Opens the charting screen as the host does for the test's patient (and form, when given).</summary>
-    Private Shared Function OpenCharting(Optional code As String = "") As FrmEMRHtmlAccess
+    Private Shared Function OpenCharting(Optional code As String = "") As welneLor.FrmEMRHtml
         Call New welneLor.clsEMRNewViewer().EMRFormSave(WSREC, WKSREC, myCon, "1", "2", Chart, "1", "IM", Ymd, "김환자", "M", "40", "0", "", "", User, code, If(code = "", "", FormName))
         Ui.Pump(300)
-        Return New FrmEMRHtmlAccess(Application.OpenForms.OfType(Of welneLor.FrmEMRHtml)().Single())
+        Return Application.OpenForms.OfType(Of welneLor.FrmEMRHtml)().Single()
     End Function
 
     ''' <summary>Raises a spread's cell event as the user's click on that cell would.</summary>
@@ -106,17 +106,10 @@ Public Class ChartingTests
         d.DynamicInvoke(spr, New CellClickEventArgs(Nothing, row, col, 0, 0, MouseButtons.Left, False, False))
     End Sub
 
-    Public Class FrmEMRHtmlAccess
-        Public ReadOnly Form As welneLor.FrmEMRHtml
-        Public Sub New(f As welneLor.FrmEMRHtml)
-            Form = f
-        End Sub
-        Public ReadOnly Property Cells As SheetView
-            Get
-                Return Form.sprForm.ActiveSheet
-            End Get
-        End Property
-    End Class
+    ''' <summary>The charting screen's form sheet (the one a load has put there).</summary>
+    Private Shared Function Cells(f As welneLor.FrmEMRHtml) As SheetView
+        Return f.sprForm.ActiveSheet
+    End Function
 
     ' Issue 13: a designed form is loaded for one patient, three cells of different types are filled and saved;
     ' the list shows it; reopened, the record reloads with its values; changed and saved again it stays one
@@ -128,49 +121,49 @@ Public Class ChartingTests
                     MakeTemplate()
                     Using ui As New Ui With {.Answer = DialogResult.Yes}
                         Dim scr = OpenCharting(FormCode)
-                        Assert.Equal(Chart, scr.Cells.GetText(3, 1))
-                        scr.Cells.Cells(0, 1).Value = "두통"
-                        scr.Cells.Cells(1, 1).Value = True
-                        scr.Cells.Cells(2, 1).Value = "중"
-                        scr.Form.cmdSave.PerformClick()
+                        Assert.Equal(Chart, Cells(scr).GetText(3, 1))
+                        Cells(scr).Cells(0, 1).Value = "두통"
+                        Cells(scr).Cells(1, 1).Value = True
+                        Cells(scr).Cells(2, 1).Value = "중"
+                        scr.cmdSave.PerformClick()
                         Dim rows = Db.Rows("SELECT ecf_auto, ecf_mrfcode, ecf_username FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr")
                         Assert.Equal(1, rows.Rows.Count)
                         Assert.Equal(UserId, rows.Rows(0)("ecf_username"))
-                        Dim list = scr.Form.sprList.ActiveSheet
+                        Dim list = scr.sprList.ActiveSheet
                         Dim listRow = Enumerable.Range(0, list.RowCount).Single(Function(r) list.GetText(r, 3) = FormCode)
-                        scr.Form.Close()
+                        scr.Close()
                         Ui.Pump()
 
                         scr = OpenCharting()
-                        list = scr.Form.sprList.ActiveSheet
-                        RaiseCellEvent(scr.Form.sprList, "CellDoubleClick", listRow, 1)
-                        Assert.Equal("두통", scr.Cells.GetText(0, 1))
-                        Assert.Equal(True, scr.Cells.Cells(1, 1).Value)
-                        Assert.Equal("중", scr.Cells.GetText(2, 1))
-                        scr.Cells.Cells(0, 1).Value = "복통"
-                        scr.Form.cmdSave.PerformClick()
+                        RaiseCellEvent(scr.sprList, "CellDoubleClick", listRow, 1)
+                        Assert.Equal("두통", Cells(scr).GetText(0, 1))
+                        Assert.Equal(True, Cells(scr).Cells(1, 1).Value)
+                        Assert.Equal("중", Cells(scr).GetText(2, 1))
+                        Cells(scr).Cells(0, 1).Value = "복통"
+                        scr.cmdSave.PerformClick()
                         rows = Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr")
                         Assert.Equal(1, rows.Rows.Count)
-                        RaiseCellEvent(scr.Form.sprList, "CellDoubleClick", listRow, 1)
-                        Assert.Equal("복통", scr.Cells.GetText(0, 1))
+                        RaiseCellEvent(scr.sprList, "CellDoubleClick", listRow, 1)
+                        Assert.Equal("복통", Cells(scr).GetText(0, 1))
 
                         ' Deleting needs the user's delete permission.
                         Exec(WSREC.DBDir, "UPDATE authnew SET auth_delete = '0' WHERE auth_user = @u", "@u", UserId)
-                        scr.Form.cmdDelete.PerformClick()
+                        scr.cmdDelete.PerformClick()
                         Assert.Contains(ui.Seen, Function(t) t.Contains("권한"))
                         Assert.Equal(1, Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows.Count)
                         Exec(WSREC.DBDir, "UPDATE authnew SET auth_delete = '1' WHERE auth_user = @u", "@u", UserId)
-                        scr.Form.cmdDelete.PerformClick()
+                        scr.cmdDelete.PerformClick()
                         Assert.Equal(0, Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows.Count)
                         Assert.Equal(0, Db.Rows("SELECT emrf_ecfauto FROM emrf" & FormCode & " WHERE emrf_ecfauto = " & CLng(rows.Rows(0)(0)), "emr").Rows.Count)
 
                         ui.Seen.Clear()
-                        scr.Form.cmdSave.PerformClick()
+                        scr.cmdSave.PerformClick()
                         Assert.Contains("서식을 먼저 불러와야합니다.", ui.Seen)
-                        scr.Form.Close()
+                        scr.Close()
                     End Using
                 End Sub)
     End Sub
+
     ' Issue 15: a record written on the charting screen is loaded with its form and values into the caller's
     ' spread; an unknown number answers False.
     <Fact>
@@ -180,11 +173,11 @@ Public Class ChartingTests
                     MakeTemplate()
                     Using ui As New Ui
                         Dim scr = OpenCharting(FormCode)
-                        scr.Cells.Cells(0, 1).Value = "두통"
-                        scr.Cells.Cells(1, 1).Value = True
-                        scr.Cells.Cells(2, 1).Value = "중"
-                        scr.Form.cmdSave.PerformClick()
-                        scr.Form.Close()
+                        Cells(scr).Cells(0, 1).Value = "두통"
+                        Cells(scr).Cells(1, 1).Value = True
+                        Cells(scr).Cells(2, 1).Value = "중"
+                        scr.cmdSave.PerformClick()
+                        scr.Close()
                         Dim auto = CDbl(Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows(0)(0))
                         Dim viewer As New welneLor.clsEMRNewViewer
                         Using spr As New FpSpread
