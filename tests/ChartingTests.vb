@@ -55,9 +55,11 @@ Public Class ChartingTests
                 EMRFormData.InsertAttribute(doc, el, kv(0), kv(1))
             Next
         Next
-        Dim sql = "REPLACE INTO mrform (mrf_code, mrf_name, mrf_formname, mrf_kind, mrf_symd, mrf_eymd, mrf_file, mrf_xml, mrf_etc3) " &
-                  "VALUES (@c, @n, @n, '경과', '20000101', '99991231', @f, @x, '2')"
+        Dim sql = "REPLACE INTO mrform (mrf_code, mrf_name, mrf_formname, mrf_kind, mrf_deficiency, mrf_symd, mrf_eymd, mrf_file, mrf_xml, mrf_etc3, mrf_etc7) " &
+                  "VALUES (@c, @n, @n, '경과', '1', '20000101', '99991231', @f, @x, '2', '경과미완료')"
         Exec("emr", sql, "@c", FormCode, "@n", FormName, "@f", CompressByte(ss), "@x", doc.OuterXml)
+        ' The deficiency item the designer's incomplete-field panel stores: the symptom cell.
+        EmrFieldModel.SaveRowColOfIncomplete(FormCode, New Dictionary(Of String, Tuple(Of Integer, Integer)) From {{"증상", Tuple.Create(0, 1)}})
         Exec("emr", "REPLACE INTO emrusersform (euf_user, euf_seq, euf_mrfcode, euf_mrfname) VALUES (@u, 1, @c, @n)", "@u", UserId, "@c", FormCode, "@n", FormName)
         ' The text area's attribute (as the attribute screen stores it) with its tool buttons.
         Exec("emr", "REPLACE INTO mrattr (mra_code, mra_name, mra_type, mra_multiline) VALUES ('I13A01', 'I13증상', 'TEXTAREA', '1')")
@@ -85,6 +87,8 @@ Public Class ChartingTests
             My_EXECUTE(myCon, "DELETE FROM emrf" & FormCode & " WHERE emrf_ecfauto = " & CLng(r(0)), "emr")
         Next
         My_EXECUTE(myCon, "DELETE FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr")
+        My_EXECUTE(myCon, "DELETE FROM incompletedtli WHERE idl_dulauto IN (SELECT idu_auto FROM incompletedtul WHERE idu_chart = '" & Chart & "')", "emr")
+        My_EXECUTE(myCon, "DELETE FROM incompletedtul WHERE idu_chart = '" & Chart & "'", "emr")
     End Sub
 
     Private Shared ReadOnly Property User As userRecord
@@ -129,6 +133,7 @@ Public Class ChartingTests
                         Dim rows = Db.Rows("SELECT ecf_auto, ecf_mrfcode, ecf_username FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr")
                         Assert.Equal(1, rows.Rows.Count)
                         Assert.Equal(UserId, rows.Rows(0)("ecf_username"))
+                        Assert.Equal("두통", Db.Rows("SELECT idl_text FROM incompletedtli JOIN incompletedtul ON idl_dulauto = idu_auto WHERE idu_chart = '" & Chart & "' AND idl_kind = '증상'", "emr").Rows(0)(0))
                         Dim list = scr.sprList.ActiveSheet
                         Dim listRow = Enumerable.Range(0, list.RowCount).Single(Function(r) list.GetText(r, 3) = FormCode)
                         scr.Close()
@@ -154,6 +159,7 @@ Public Class ChartingTests
                         Exec(WSREC.DBDir, "UPDATE authnew SET auth_delete = '1' WHERE auth_user = @u", "@u", UserId)
                         scr.cmdDelete.PerformClick()
                         Assert.Equal(0, Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows.Count)
+                        Assert.Equal(0, Db.Rows("SELECT idu_auto FROM incompletedtul WHERE idu_chart = '" & Chart & "'", "emr").Rows.Count)
                         Assert.Equal(0, Db.Rows("SELECT emrf_ecfauto FROM emrf" & FormCode & " WHERE emrf_ecfauto = " & CLng(rows.Rows(0)(0)), "emr").Rows.Count)
 
                         ui.Seen.Clear()
