@@ -379,7 +379,7 @@ Namespace FarPoint.Win.Spread
 
         Public Property Font As Font
             Get
-                Return Area.Resolve(Of Font)(R1, C1, Function(d) d.Font, Function(v) v IsNot Nothing, Area.Sheet.DefaultStyle.Font)
+                Return Area.Resolve(Of Font)(R1, C1, Function(d) d.Font, Function(v) v IsNot Nothing, If(Area.Sheet.DefaultStyle.Font, Control.DefaultFont))
             End Get
             Set(v As Font)
                 Apply(Sub(d) d.Font = v)
@@ -585,7 +585,7 @@ Namespace FarPoint.Win.Spread
         Public Property Font As Font
             Get
                 Dim d = Data
-                Return If(d Is Nothing OrElse d.Font Is Nothing, Area.Sheet.DefaultStyle.Font, d.Font)
+                Return If(d Is Nothing OrElse d.Font Is Nothing, If(Area.Sheet.DefaultStyle.Font, Control.DefaultFont), d.Font)
             End Get
             Set(v As Font)
                 Apply(Sub(d) d.Font = v)
