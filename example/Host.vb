@@ -36,7 +36,12 @@ Module Host
         user.Name = m.name : user.Bu = m.bu : user.Part = m.part : user.Jinchal = m.jinchal
         USERNAME = user.ID
 
-        Dim known As New Dictionary(Of Type, Object) From {{GetType(SuRec), WSREC}, {GetType(KwaSuRec()), WKSREC}, {GetType(MySqlConnection), myCon}, {GetType(userRecord), user}}
+        ' A method that fills or reads the caller's own spread gets one of the host's, shown after the call.
+        Dim spread As New FarPoint.Win.Spread.FpSpread With {.Dock = DockStyle.Fill}
+        spread.Sheets.Count = 1
+        Dim known As New Dictionary(Of Type, Object) From {{GetType(SuRec), WSREC}, {GetType(KwaSuRec()), WKSREC}, {GetType(MySqlConnection), myCon}, {GetType(userRecord), user},
+            {GetType(FarPoint.Win.Spread.FpSpread), spread}, {GetType(FarPoint.Win.Spread.SheetView), spread.Sheets(0)}, {GetType(welneLor.InfoDto), New welneLor.InfoDto},
+            {GetType(Action(Of IEnumerable(Of ValueTuple(Of String, String)))), New Action(Of IEnumerable(Of ValueTuple(Of String, String)))(Sub(list) list.ToList().ForEach(Sub(x) Console.WriteLine(x.Item1 & vbTab & x.Item2)))}}
         Dim viewerMethod = GetType(welneLor.clsEMRNewViewer).GetMethod(args(0))
         Dim piMethod = GetType(welneLor.clsPi).GetMethod(args(0))
         Dim target As Object = Nothing
@@ -48,12 +53,18 @@ Module Host
                 Function(p)
                     Dim t = If(p.ParameterType.IsByRef, p.ParameterType.GetElementType(), p.ParameterType)
                     If known.ContainsKey(t) Then Return known(t)
+                    If p.Name = "sprObj" Then Return spread
                     If rest.Count > 0 Then Return Convert.ChangeType(rest.Dequeue(), t)
                     If p.IsOptional Then Return p.DefaultValue
                     Return If(t.IsValueType, Activator.CreateInstance(t), Nothing)
                 End Function).ToArray()
             Dim result = method.Invoke(target, values)
             If result IsNot Nothing Then Console.WriteLine(result)
+            If method.GetParameters().Any(Function(p) p.Name = "sprObj" OrElse p.ParameterType Is GetType(FarPoint.Win.Spread.FpSpread)) Then
+                Dim frm As New Form With {.Text = args(0), .Width = 1000, .Height = 700}
+                frm.Controls.Add(spread)
+                frm.Show()
+            End If
         Else
             Dim formType = GetType(welneLor.clsEMRNewViewer).Assembly.GetType("welneLor." & args(0), False, True)
             If formType Is Nothing OrElse Not GetType(Form).IsAssignableFrom(formType) Then
