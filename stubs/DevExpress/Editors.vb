@@ -69,6 +69,7 @@ Namespace Global.DevExpress.XtraEditors
                     If other IsNot Me AndAlso other.Properties.RadioGroupIndex = Properties.RadioGroupIndex Then other.Checked = False
                 Next
             End If
+            If Properties.IsLoading Then Return
             MyBase.OnCheckedChanged(e)
             RaiseEvent EditValueChanged(Me, e)
         End Sub
@@ -367,9 +368,13 @@ Namespace Global.DevExpress.XtraEditors.Repository
     Public Class RepositoryItem
         Implements ISupportInitialize
         Public ReadOnly Property Appearance As New AppearanceObject
+        ''' <summary>True between BeginInit and EndInit: the editor raises no change events meanwhile.</summary>
+        Public ReadOnly Property IsLoading As Boolean
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _IsLoading = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _IsLoading = False
         End Sub
     End Class
 
