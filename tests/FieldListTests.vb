@@ -16,7 +16,7 @@ Friend Module MData
     ''' <summary>An in-patient admitted on ibYmd and still in hospital (it + ich rows).</summary>
     Public Sub InPatient(chart As String, name As String, ibYmd As String, Optional teYmd As String = "")
         Exec("INSERT INTO hospital.it(it_chart,it_suname,it_sex,it_birthday,it_jinchal,it_ibymd,it_teymd,it_bscode) VALUES(@p0,@p1,'M','19600101','01',@p2,@p3,'1010')", chart, name, ibYmd, teYmd)
-        Exec("INSERT INTO hospital.ich(ch_itauto,ch_saup,ch_yuhyung,ch_startymd,ch_endymd,ch_jabo) SELECT it_auto,'1','11',it_ibymd,'','0' FROM hospital.it WHERE it_chart=@p0", chart)
+        Exec("INSERT INTO hospital.ich(ch_itauto,ch_saup,ch_yuhyung,ch_startymd,ch_endymd,ch_jabo) SELECT it_auto,'01','11',it_ibymd,'','0' FROM hospital.it WHERE it_chart=@p0", chart)
     End Sub
 
     Public Sub DropPatients(chartPrefix As String)
@@ -26,6 +26,36 @@ Friend Module MData
 
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
+    End Function
+
+    ''' <summary>Raises a spread's cell event (CellClick, CellDoubleClick) as a user's click on that cell would.</summary>
+    Public Sub RaiseCell(spr As FarPoint.Win.Spread.FpSpread, eventName As String, row As Integer, col As Integer, Optional button As MouseButtons = MouseButtons.Left)
+        Dim d = CType(GetType(FarPoint.Win.Spread.FpSpread).GetField(eventName & "Event", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(spr), [Delegate])
+        d.DynamicInvoke(spr, New FarPoint.Win.Spread.CellClickEventArgs(Nothing, row, col, 0, 0, button, False, False))
+    End Sub
+
+    ''' <summary>Runs body on a form of type T once it is shown (a modal dialog while its caller waits),
+    ''' then closes the form if the body left it open; the body's failure is thrown by the returned action.</summary>
+    Public Function OnShown(Of T As Form)(body As Action(Of T)) As Action
+        Dim failure As Exception = Nothing
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = OpenForm(Of T)()
+                                If f Is Nothing OrElse Not f.Visible Then Return
+                                tm.Dispose()
+                                Try
+                                    body(f)
+                                Catch ex As Exception
+                                    failure = ex
+                                Finally
+                                    If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                                End Try
+                            End Sub
+        tm.Start()
+        Return Sub()
+                   tm.Dispose()
+                   If failure IsNot Nothing Then Throw failure
+               End Sub
     End Function
 End Module
 

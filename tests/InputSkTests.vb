@@ -1,41 +1,20 @@
-Imports System.Reflection
 Imports FarPoint.Win.Spread
 Imports pelnodexModCommon.modCommon
 
 Public Class InputSkTests
-    Private Shared Sub RaiseCellDoubleClick(spr As FpSpread, row As Integer, col As Integer)
-        Dim d = CType(GetType(FpSpread).GetField("CellDoubleClickEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(spr), [Delegate])
-        d.DynamicInvoke(spr, New CellClickEventArgs(Nothing, row, col, 0, 0, MouseButtons.Left, False, False))
-    End Sub
-
     ''' <summary>Opens the dialog for a sheet with two code cells and, while it is shown, runs act on it.</summary>
     Private Shared Function Input(chart As String, act As Action(Of welneLor.FrmInputSk)) As List(Of (String, String))
         Dim got As List(Of (String, String)) = Nothing
-        Dim failure As Exception = Nothing
         Using spread As New FpSpread
             spread.Sheets.Add(New SheetView With {.RowCount = 4, .ColumnCount = 3})
             spread.Sheets(0).Cells(1, 1).Tag = "SKCODE1"
             spread.Sheets(0).Cells(2, 1).Tag = "SKCODE2"
-            Using t As New Timer With {.Interval = 100}
-                AddHandler t.Tick, Sub()
-                                       Dim f = OpenForm(Of welneLor.FrmInputSk)()
-                                       If f Is Nothing OrElse Not f.Visible Then Return
-                                       t.Stop()
-                                       Try
-                                           act(f)
-                                       Catch ex As Exception
-                                           failure = ex
-                                       Finally
-                                           If Not f.IsDisposed AndAlso f.Visible Then f.Close()
-                                       End Try
-                                   End Sub
-                t.Start()
-                Call New welneLor.clsEMRNewViewer().ShowInputSk(spread.Sheets(0),
-                    New welneLor.InfoDto With {.Saup = "1", .Chart = chart, .Ymd = "20261214", .Weibgu = "2"},
-                    Sub(result) got = result.Select(Function(x) (x.Item1, x.Item2)).ToList())
-            End Using
+            Dim done = OnShown(act)
+            Call New welneLor.clsEMRNewViewer().ShowInputSk(spread.Sheets(0),
+                New welneLor.InfoDto With {.Saup = "1", .Chart = chart, .Ymd = "20261214", .Weibgu = "2"},
+                Sub(result) got = result.Select(Function(x) (x.Item1, x.Item2)).ToList())
+            done()
         End Using
-        If failure IsNot Nothing Then Throw failure
         Return got
     End Function
 
@@ -56,8 +35,8 @@ Public Class InputSkTests
                                         Dim list = f.SkSearchControl1.sprDataList
                                         Assert.Equal(2, list.Sheets(0).RowCount)
                                         Dim rowOf = Function(code As String) Enumerable.Range(0, 2).First(Function(r) CStr(list.Sheets(0).Cells(r, 0).Value) = code)
-                                        RaiseCellDoubleClick(list, rowOf("MI10"), 0)
-                                        RaiseCellDoubleClick(list, rowOf("MJ45"), 0)
+                                        RaiseCell(list, "CellDoubleClick", rowOf("MI10"), 0)
+                                        RaiseCell(list, "CellDoubleClick", rowOf("MJ45"), 0)
                                         f.btnInput.PerformClick()
                                     End Sub)
                     Assert.Equal({("SKCODE1", "MI10"), ("SKCODE2", "MJ45")}, got)
