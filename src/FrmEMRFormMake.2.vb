@@ -69,6 +69,19 @@ Partial Public Class FrmEMRFormMake
         End Get
     End Property
 
+    ''' <summary>The chosen cell type for every selected cell (the active cell when none is selected).</summary>
+    Private Sub mnuCellType_Click(sender As Object, e As EventArgs) Handles mnuText.Click, mnuTextArea.Click, mnuNumber.Click, mnuGcNumber.Click
+        Dim newType As CellTypeBase = TextCellType
+        If sender Is mnuTextArea Then newType = MultiTextCellType
+        If sender Is mnuNumber Then newType = NumberCellType
+        If sender Is mnuGcNumber Then newType = GcNumberCellType
+        Dim cells = GetSelectionCells(Sv)
+        If cells.Count = 0 Then cells.Add(Sv.ActiveCell)
+        For Each c In cells
+            c.CellType = newType
+        Next
+    End Sub
+
     Private Sub AddComboBoxIncompleteUl()
         ' The leading empty entry lets the user leave no category chosen.
         cmbUl.AddItem("")
@@ -126,7 +139,8 @@ Partial Public Class FrmEMRFormMake
         MRFormListLoad()
         MRAttrsLoad()
 
-        Call New clsMrfBase("서식분류", cmbLClass, cmbMClass, cmbSClass)
+        ' The instance lives on through the combo events it handles.
+        Dim classCombos As New clsMrfBase("서식분류", cmbLClass, cmbMClass, cmbSClass)
 
         '보더 목록 세팅
         BorderComboSet()

@@ -285,6 +285,92 @@ Partial Public Class FrmEMRFormMake
         Return True
     End Function
 
+    ''' <summary>The form's code as it is stored (a numeric code padded to ten digits).</summary>
+    Private Function StoredFormCode() As String
+        Dim code = Trim(txtMRFCode.Text)
+        Return If(IsNumeric(code), Format(Val(code), "0000000000"), code)
+    End Function
+
+    ''' <summary>
+    ''' Stores the form's field list: one emrfield row per sprField2 row, ef_index 2, under the form's group
+    ''' (the first character of cmbFormGubun), with the form code in ef_range1 and the cell's row and column
+    ''' in ef_range2 and ef_range3; ef_dup keeps the list order. FrmEMRField renames and deletes these rows
+    ''' with the group's fields.
+    ''' </summary>
+    Private Sub FieldSave()
+        Dim mrfCode = StoredFormCode()
+        Dim efGubun = Trim(Microsoft.VisualBasic.Left(cmbFormGubun.Text, 1))
+        ModelDb.Execute("emr", "DELETE FROM emrfield WHERE ef_index = 2 AND ef_range1 = @m", "@m", mrfCode)
+        If efGubun = "" Then Exit Sub
+        Dim seq = 0
+        With sprField2.Sheets(0)
+            For i = 0 To .RowCount - 1
+                If Trim(.GetText(i, 0)) = "" Then Continue For
+                ModelDb.Execute("emr", "INSERT INTO emrfield (ef_index, ef_gubun, ef_dup, ef_fieldname, ef_range1, ef_range2, ef_range3) VALUES (2, @g, @d, @f, @m, @r, @c)",
+                                "@g", efGubun, "@d", seq, "@f", Trim(.GetText(i, 0)), "@m", mrfCode, "@r", Trim(.GetText(i, 1)), "@c", Trim(.GetText(i, 2)))
+                seq += 1
+            Next
+        End With
+    End Sub
+
+    Private Sub FieldLoad()
+        Dim dt = ModelDb.Query("emr", "SELECT ef_fieldname, ef_range2, ef_range3 FROM emrfield WHERE ef_index = 2 AND ef_range1 = @m ORDER BY ef_dup", "@m", StoredFormCode())
+        With sprField2.Sheets(0)
+            .RowCount = dt.Rows.Count
+            For i = 0 To dt.Rows.Count - 1
+                For c = 0 To 2
+                    .Cells(i, c).Value = Trim(dt.Rows(i)(c) & "")
+                Next
+            Next
+        End With
+    End Sub
+
+    Private Sub cmbField_Enter(sender As Object, e As EventArgs) Handles cmbField.Enter
+        FieldComboSet(cmbField, 1, Trim(Microsoft.VisualBasic.Left(cmbFormGubun.Text, 1)))
+    End Sub
+
+    Private Sub cmbFormGubun_TextChanged(sender As Object, e As EventArgs) Handles cmbFormGubun.TextChanged
+        ' Fields belong to a group, so the field list is offered only once a group is chosen.
+        pnlField.Enabled = Trim(Microsoft.VisualBasic.Left(cmbFormGubun.Text, 1)) <> ""
+        If FormloadChk Then cmbField_Enter(sender, e)
+    End Sub
+
+    Private Sub sprForm_MouseUp(sender As Object, e As MouseEventArgs) Handles sprForm.MouseUp
+        ' The cell a field is added to is the one last clicked on the form.
+        txtRow.Text = CStr(Sv.ActiveRowIndex)
+        txtCol.Text = CStr(Sv.ActiveColumnIndex)
+    End Sub
+
+    Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
+        If Trim(cmbField.Text) = "" OrElse Val(txtRow.Text) < 0 OrElse Val(txtCol.Text) < 0 Then Exit Sub
+        With sprField2.Sheets(0)
+            .RowCount += 1
+            .Cells(.RowCount - 1, 0).Value = Trim(cmbField.Text)
+            .Cells(.RowCount - 1, 1).Value = Trim(txtRow.Text)
+            .Cells(.RowCount - 1, 2).Value = Trim(txtCol.Text)
+        End With
+    End Sub
+
+    Private Sub btnFieldUpDown_Click(sender As Object, e As EventArgs) Handles btnFieldUp.Click, btnFieldDown.Click
+        With sprField2.Sheets(0)
+            Dim r = .ActiveRowIndex
+            Dim other = r + If(sender Is btnFieldUp, -1, 1)
+            If r < 0 OrElse other < 0 OrElse other >= .RowCount Then Exit Sub
+            For c = 0 To .ColumnCount - 1
+                Dim v = .Cells(r, c).Value
+                .Cells(r, c).Value = .Cells(other, c).Value
+                .Cells(other, c).Value = v
+            Next
+            .SetActiveCell(other, .ActiveColumnIndex)
+        End With
+    End Sub
+
+    Private Sub sprField2_KeyDown(sender As Object, e As KeyEventArgs) Handles sprField2.KeyDown
+        With sprField2.Sheets(0)
+            If e.KeyCode = Keys.Delete AndAlso .ActiveRowIndex >= 0 AndAlso .ActiveRowIndex < .RowCount Then .RemoveRows(.ActiveRowIndex, 1)
+        End With
+    End Sub
+
     '-----------------------------------------------------------
     Private Shared Function ImageToBytes(ByVal bmp As Bitmap, ByVal imgFormat As System.Drawing.Imaging.ImageFormat) As Byte()
         ' The image is encoded in the requested format; the stream is disposed after its bytes are

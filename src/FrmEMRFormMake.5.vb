@@ -715,8 +715,8 @@ Partial Public Class FrmEMRFormMake
                 ' to 2 filled, the next one goes to row 3.
                 nAttributeCount = .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
 
-                If nAttributeCount > .RowCount Then
-                    .RowCount = nAttributeCount
+                If nAttributeCount >= .RowCount Then
+                    .RowCount = nAttributeCount + 1
                 End If
 
                 ' Columns 0 to 5 hold Name, Type, InputType, Row, Col and Size, the same order
@@ -907,6 +907,29 @@ Partial Public Class FrmEMRFormMake
 
     Private Sub btMaxRows_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btMaxRows.Click
         SpreadMaxRows()
+    End Sub
+
+    Private Sub Label_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Label.Click
+        SpreadChangeCellType(0)
+    End Sub
+
+    Private Sub 이미지추가_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 이미지추가.Click
+        SpreadChangeCellType(17)
+    End Sub
+
+    Private Sub 이미지초기화_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 이미지초기화.Click
+        SpreadChangeCellType(18)
+    End Sub
+
+    Private Sub 콤보박스설정_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 콤보박스설정.Click
+        ' sprForm_CellClick leaves the right-clicked combo cell in the Tag; 항상보이게 shows the combo buttons of every cell.
+        Dim cell = TryCast(콤보박스설정.Tag, Cell)
+        If cell Is Nothing OrElse TypeOf cell.CellType IsNot CellType.ComboBoxCellType Then Exit Sub
+        Dim alwaysVisible As New List(Of Boolean) From {sprForm.ButtonDrawMode = ButtonDrawModes.Always}
+        Using f As New frmComboboxSetting(cell.CellType, alwaysVisible)
+            f.ShowDialog()
+        End Using
+        sprForm.ButtonDrawMode = If(alwaysVisible(0), ButtonDrawModes.Always, ButtonDrawModes.CurrentCell)
     End Sub
 
     Private Sub btMerge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btMerge.Click

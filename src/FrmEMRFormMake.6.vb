@@ -655,6 +655,107 @@ Partial Public Class FrmEMRFormMake
         Return result
     End Function
 
+    Private Sub btnRecordItem_Click(sender As Object, e As EventArgs) Handles btnSkCode.Click, btnSkMyung.Click, btnJYILTO.Click, btnJYHAESU.Click, btnJYCHONGTO.Click,
+            btnJYILTOHAESUCHONGTO.Click, btnJYYONGBUP.Click, btnJYYONGBUPNAME.Click, btnBOHONAME.Click, btnBOHOTEL.Click, btnBOHOKWANGE.Click
+        ' The name after "btn" is the field type, the same ones Alt+1..9 and Ctrl+1..3 insert: btnJYILTO inserts JYILTO.
+        ControlInsert(UCase(Mid(sender.Name, 4)))
+    End Sub
+
+    Private Sub btnJinryo_Click(sender As Object, e As EventArgs) Handles btnJinryo.Click
+        ControlInsert("JYMYUNG")
+    End Sub
+
+    Private Sub btnComboBox_Click(sender As Object, e As EventArgs) Handles btnComboBox.Click
+        ControlInsert("ComboBox")
+    End Sub
+
+    Private Sub btnAttr직인_Click(sender As Object, e As EventArgs) Handles btnAttr직인.Click
+        ControlInsert("Seal")
+    End Sub
+
+    Private Sub btnQRBarcode_Click(sender As Object, e As EventArgs) Handles btnQRBarcode.Click
+        ControlInsert("QRBarcode", -1, -1, True)
+    End Sub
+
+    Private Sub btnPageBreak_Click(sender As Object, e As EventArgs) Handles btnPageBreak.Click
+        With sprForm.ActiveSheet.Rows(sprForm.ActiveSheet.ActiveRowIndex)
+            .PageBreak = Not .PageBreak
+        End With
+    End Sub
+
+    Private Sub btnFormula_Click(sender As Object, e As EventArgs) Handles btnFormula.Click
+        btnFormula.Checked = Not btnFormula.Checked
+        If btnFormula.Checked Then txtFormula.Text = sprForm.ActiveSheet.ActiveCell?.Formula
+        pnlFormula.Visible = btnFormula.Checked
+    End Sub
+
+    Private Sub pnlFormula_VisibleChanged(sender As Object, e As EventArgs) Handles pnlFormula.VisibleChanged
+        ' The formula belongs to the cell active when the panel opens; clicks on other cells then only give references.
+        If pnlFormula.Visible Then txtFormula.Tag = sprForm.ActiveSheet.ActiveCell
+    End Sub
+
+    Private Sub btnFormulaAdd_Click(sender As Object, e As EventArgs) Handles btnFormulaAdd.Click
+        Dim target = TryCast(txtFormula.Tag, FarPoint.Win.Spread.Cell)
+        If target IsNot Nothing Then target.Formula = Trim(txtFormula.Text).TrimStart("="c)
+    End Sub
+
+    Private Sub txtFormula_KeyDown(sender As Object, e As KeyEventArgs) Handles txtFormula.KeyDown
+        If e.KeyCode = Keys.Enter Then btnFormulaAdd.PerformClick()
+    End Sub
+
+    Private Sub btnFormulaPointAdd_Click(sender As Object, e As EventArgs) Handles btnFormulaPointAdd.Click
+        txtFormula.SelectedText = txtFormulaPoint.Text
+    End Sub
+
+    Private Sub cmbFormula_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFormula.SelectedIndexChanged
+        If cmbFormula.SelectedIndex > 0 Then txtFormula.SelectedText = cmbFormula.Text & "("
+    End Sub
+
+    Private Sub cmbYuhyo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbYuhyo.SelectedIndexChanged
+        ' Only the year, month and day periods (2 to 4) take a length.
+        iiYuhyo.Enabled = cmbYuhyo.SelectedIndex >= 2 AndAlso cmbYuhyo.SelectedIndex <= 4
+    End Sub
+
+    Private Sub btnExcel_Click(sender As Object, e As EventArgs) Handles btnExcel.Click
+        pelnodexModComSpread.modComSpread.SaveExcel($"엑셀저장-{txtMRFName.Text}", sprForm, True)
+    End Sub
+
+    Private Sub btnAttrInfo_Click(sender As Object, e As EventArgs) Handles btnAttrInfo.Click
+        Dim f As New FrmAttrInfo
+        f.Show()
+    End Sub
+
+    Private Sub btnField_Click(sender As Object, e As EventArgs) Handles btnField.Click
+        Dim efGubun = Trim(Microsoft.VisualBasic.Left(cmbFormGubun.Text, 1))
+        If efGubun = "" Then
+            Msg("서식구분을 선택해주세요.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
+        Call New FrmEMRField().FormSetting(Trim(txtMRFCode.Text), efGubun)
+        FieldComboSet(cmbField, 1, efGubun)
+    End Sub
+
+    Private Sub btnBaseLoad_Click(sender As Object, e As EventArgs) Handles btnBaseLoad.Click
+        ' Reads again what 기초등록, Attribute등록 and the field editor may have changed.
+        MRAttrsLoad()
+        clsMrfBase.BaseComboSet(cmbLClass, "서식분류")
+        FieldComboSet(cmbFormGubun, 0, "")
+    End Sub
+
+    Private Sub cmdServerEMRManagement_Click(sender As Object, e As EventArgs) Handles cmdServerEMRManagement.Click
+        Call New clsEMRNewViewer().ServerEMRFormEdit(mUsrR)
+    End Sub
+
+    Private Sub sprFormList_ActiveSheetChanged(sender As Object, e As EventArgs) Handles sprFormList.ActiveSheetChanged
+        If FormloadChk Then MRFormListLoad()
+    End Sub
+
+    Private Sub sprList_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprFormList.CellClick, sprAttr.CellClick
+        ' A click on a column header opens the search over that column.
+        Dim spr = DirectCast(sender, FarPoint.Win.Spread.FpSpread)
+        If e.ColumnHeader Then SprSearchShow(spr, spr.ActiveSheetIndex, e.Column, spr.ActiveSheet.ColumnHeader.Cells(0, e.Column).Text)
+    End Sub
+
     Private Sub sprFormList_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprFormList.CellDoubleClick
         ' The current form is cleared before the clicked row is read, even when that row has no
         ' form code. Column 0 holds the ID and column 1 the code.

@@ -51,6 +51,16 @@ Namespace Global.pelnodexModCommon
             If n > 0 Then ErrLog2(name & ": " & n & " duplicate rows")
             Return n
         End Function
+
+        ''' <summary>Lets the date inputs take dates up to the year 9999 ("9999-12-31" stands for an open end); the stand-in's
+        ''' picker stops at its own ceiling and keeps a later date as text.</summary>
+        Public Sub dtiSetMaxYear9999(inputs As IEnumerable(Of DevComponents.Editors.DateTimeAdv.DateTimeInput))
+            Dim max = New Date(9999, 12, 31)
+            If max > DateTimePicker.MaximumDateTime Then max = DateTimePicker.MaximumDateTime
+            For Each d In inputs
+                d.MaxDate = max
+            Next
+        End Sub
     End Module
 
     ''' <summary>Month ranges, as the hospital's monthly tables need them.</summary>
@@ -103,9 +113,9 @@ Namespace Global.ConvenientLib.Utils
     End Class
 End Namespace
 
-Namespace Global.DevExpressLib.ComboBoxEditL
+Namespace Global.DevExpressLib.ComboBoxEditL.Extensions
     ''' <summary>Item helpers of the DevExpress combo edit.</summary>
-    Public Module Extensions
+    Public Module ComboBoxEditExtensions
         <Extension>
         Public Sub AddItem(cmb As DevExpress.XtraEditors.ComboBoxEdit, item As Object)
             cmb.Properties.Items.Add(item)
@@ -116,5 +126,11 @@ Namespace Global.DevExpressLib.ComboBoxEditL
         Public Function GetValue(cmb As DevExpress.XtraEditors.ComboBoxEdit) As String
             Return If(cmb.Text, "")
         End Function
+
+        ''' <summary>Chooses the item whose text is <paramref name="value"/> (no item when none is).</summary>
+        <Extension>
+        Public Sub SetValue(cmb As DevExpress.XtraEditors.ComboBoxEdit, value As String)
+            cmb.SelectedIndex = cmb.FindStringExact(If(value, ""))
+        End Sub
     End Module
 End Namespace
