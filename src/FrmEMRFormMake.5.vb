@@ -746,7 +746,7 @@ Partial Public Class FrmEMRFormMake
     Private Function XmlPropertySave(ByVal XmlFile As String, ByVal MrfCode As String)
         Dim xFormMakeProErr As System.Xml.XmlElement
         Dim RowIdxOrg As Integer
-        Dim xAttributeNode As pelnodexModCommon.EMRFormData.FormAttribute = Nothing
+        Dim xAttributeNode As New pelnodexModCommon.EMRFormData.FormAttribute
         Dim xPropertyNode As System.Xml.XmlElement
         Dim bxPText As String
 

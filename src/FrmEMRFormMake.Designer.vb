@@ -238,7 +238,7 @@ Partial Class FrmEMRFormMake
         Me.사용자별서식 = Item("사용자별서식", "사용자별서식")
         Me.cmdEtc.SubItems.AddRange({기초등록, 용어등록, Attribute등록, 사용자별서식})
         Me.cmdServerEMRManagement = Put(New DevComponents.DotNetBar.ButtonX With {.Visible = False}, "cmdServerEMRManagement", "서식라이브러리", PanelEx2, 676, 4, 96, 24)
-        Me.cmdExit = Put(New DevComponents.DotNetBar.ButtonX With {.Anchor = AnchorStyles.Top Or AnchorStyles.Right}, "cmdExit", "종료", PanelEx2, 1212, 4, 64, 24)
+        Me.cmdExit = Docked(New DevComponents.DotNetBar.ButtonX With {.Text = "종료"}, "cmdExit", PanelEx2, DockStyle.Right, 64)
         Me.LabelX2 = Put(New DevComponents.DotNetBar.LabelX, "LabelX2", "서식코드", PanelEx1, 4, 4, 56)
         Me.txtMRFCode = Put(New DevComponents.DotNetBar.Controls.TextBoxX, "txtMRFCode", "", PanelEx1, 62, 4, 100)
         Me.LabelX3 = Put(New DevComponents.DotNetBar.LabelX, "LabelX3", "서식명칭", PanelEx1, 172, 4, 56)
@@ -320,6 +320,7 @@ Partial Class FrmEMRFormMake
         Me.이미지추가 = Item("이미지추가", "이미지 추가")
         Me.이미지초기화 = Item("이미지초기화", "이미지 지우기")
         Me.콤보박스설정 = Item("콤보박스설정", "콤보박스 설정")
+        Me.콤보박스설정.Visible = False
         Me.mnuText = Item("mnuText", "텍스트")
         Me.mnuText.BeginGroup = True
         Me.mnuTextArea = Item("mnuTextArea", "여러줄 텍스트")
@@ -375,7 +376,10 @@ Partial Class FrmEMRFormMake
         Me.sprAttribute_Sheet1 = New FarPoint.Win.Spread.SheetView
         AddSheet(sprAttribute, sprAttribute_Sheet1, "Sheet1", "항목:90", "Type:60", "InputType:60", "Row:35", "Col:35", "Size:40", "Value:40", "Items:60")
 
-        Me.Panel2.BringToFront()
+        ' The top bars dock first, so they span the whole width.
+        For Each bar As Control In {ItemPanel1, PanelEx1, PanelEx2}
+            bar.SendToBack()
+        Next
         Me.ResumeLayout(False)
     End Sub
 End Class
