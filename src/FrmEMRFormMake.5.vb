@@ -237,7 +237,8 @@ Partial Public Class FrmEMRFormMake
     End Sub
 
     ''' <summary>
-    ''' AlignIndex is stored minus one, so index 1 writes 0 and index 6 writes 5.
+    ''' AlignIndex 1 to 3 (eHA_HorizalAlign HLeft, HCenter, HRight) set the horizontal alignment, 4 to 6
+    ''' (VCenter, VMiddle, VBottom) the vertical one: top, middle, bottom.
     ''' </summary>
     Private Sub SpreadCellAlign(ByVal AlignIndex As Integer)
         Dim Row As Integer
@@ -253,7 +254,11 @@ Partial Public Class FrmEMRFormMake
                 ' The lambda reads Row and Col when it runs, not when it is created, so both must
                 ' be set just before each setAlign call.
                 Dim setAlign = Sub()
-                                   .Cells(Row, Col).HorizontalAlignment = AlignIndex - 1
+                                   If AlignIndex <= 3 Then
+                                       .Cells(Row, Col).HorizontalAlignment = AlignIndex
+                                   Else
+                                       .Cells(Row, Col).VerticalAlignment = AlignIndex - 3
+                                   End If
                                End Sub
 
                 SelCell = 0
