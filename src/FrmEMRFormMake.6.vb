@@ -691,12 +691,13 @@ Partial Public Class FrmEMRFormMake
 
     Private Sub pnlFormula_VisibleChanged(sender As Object, e As EventArgs) Handles pnlFormula.VisibleChanged
         ' The formula belongs to the cell active when the panel opens; clicks on other cells then only give references.
-        If pnlFormula.Visible Then txtFormula.Tag = sprForm.ActiveSheet.ActiveCell
+        If pnlFormula.Visible Then txtFormula.Tag = New Point(sprForm.ActiveSheet.ActiveColumnIndex, sprForm.ActiveSheet.ActiveRowIndex)
     End Sub
 
     Private Sub btnFormulaAdd_Click(sender As Object, e As EventArgs) Handles btnFormulaAdd.Click
-        Dim target = TryCast(txtFormula.Tag, FarPoint.Win.Spread.Cell)
-        If target IsNot Nothing Then target.Formula = Trim(txtFormula.Text).TrimStart("="c)
+        If TypeOf txtFormula.Tag IsNot Point Then Exit Sub
+        Dim target = CType(txtFormula.Tag, Point)
+        sprForm.ActiveSheet.Cells(target.Y, target.X).Formula = Trim(txtFormula.Text).TrimStart("="c)
     End Sub
 
     Private Sub txtFormula_KeyDown(sender As Object, e As KeyEventArgs) Handles txtFormula.KeyDown
@@ -731,7 +732,9 @@ Partial Public Class FrmEMRFormMake
             Msg("서식구분을 선택해주세요.", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If
-        Call New FrmEMRField().FormSetting(Trim(txtMRFCode.Text), efGubun)
+        Using f As New FrmEMRField
+            f.FormSetting(Trim(txtMRFCode.Text), efGubun)
+        End Using
         FieldComboSet(cmbField, 1, efGubun)
     End Sub
 
