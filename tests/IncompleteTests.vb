@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
 
 Public Class IncompleteTests
     ' The base screen: kinds typed into the name column and saved are the titles the designer's
@@ -19,6 +20,10 @@ Public Class IncompleteTests
                             sv.Cells(1, 0).Value = "M기록B"
                             frm.btnSave.PerformClick()
                             Assert.Equal({"M기록A", "M기록B"}, IncompleteUlModel.GetTitles())
+                            Call New welneLor.clsEMRNewViewer().EMRFormEdit(WSREC, WKSREC, myCon, New pelnodexVarSetup.clsVarSetup.userRecord With {.ID = "userM20"})
+                            Dim designer = OpenForm(Of welneLor.FrmEMRFormMake)()
+                            Assert.Equal({"", "M기록A", "M기록B"}, designer.cmbUl.Properties.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray())
+                            designer.Close()
 
                             frm.chkLi.Checked = True
                             frm.cmbKind.SelectedIndex = 0
