@@ -20,6 +20,9 @@ Module Host
         myCon = New MySqlConnection($"SERVER={ini("db_host")};PORT={ini("db_port")};UID={ini("db_user")};PWD={ini("db_password")};DATABASE={ini("db_name")};ALLOW USER VARIABLES=TRUE;CHARSET=utf8mb4;")
         myCon.Open()
         WSREC.DBDir = ini("db_name")
+        WSREC.DBEtc = ini("db_kind")
+        WSREC.JinryoDir = ini("jinryo_dir")
+        WSREC.MisDir = ini("mis_dir")
         For i = 0 To WKSREC.Length - 1
             WKSREC(i) = New KwaSuRec
         Next
