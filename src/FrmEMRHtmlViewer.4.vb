@@ -115,7 +115,8 @@ AND emrf_dup = {dup} "
         ' Only the first returned row is used.
         Using mReader = MyReader(myCon, sqlText, "emr")
             If mReader.Read Then
-                Dim vtext As Func(Of String, Byte()) = Function(x) mReader($"{x}")
+                ' A NULL column (no image on a written page, no file on a scanned one) gives Nothing.
+                Dim vtext As Func(Of String, Byte()) = Function(x) TryCast(mReader($"{x}"), Byte())
                 ' Only a leading "1" in mrf_etc6 turns cell overflow on; a NULL becomes "" through
                 ' the concatenation, so overflow stays off.
                 Dim storeCellOverflow As Boolean = (Trim(mReader("allowcelloverflow") & "") = "1")

@@ -177,6 +177,8 @@ Namespace Global.DevComponents.DotNetBar
                 mSelIndex = Math.Max(0, Math.Min(mKnown.IndexOf(mLast), Tabs.Count - 1))
                 mSelItem = Nothing
             End If
+            ' The first tab added to a control with none selected becomes the selected one.
+            If mSelItem Is Nothing AndAlso mSelIndex < 0 AndAlso Tabs.Count > 0 Then mSelIndex = 0
             For Each t In Tabs
                 Dim ti = TryCast(t, TabItemBase)
                 If ti Is Nothing Then Continue For
