@@ -75,11 +75,12 @@ Namespace FarPoint.Win.Spread
                 Dim fit = Math.Min(1.0F, Math.Min(CSng(pxW * wide / Math.Max(1, totalW)), CSng(pxH * tall / Math.Max(1, totalH))))
                 _scale = Math.Max(minFactor, fit)
             End If
+            ' Half a pixel of slack: a scale fitted to the page must not spill its last column or row by rounding.
             Dim colRuns As New List(Of Tuple(Of Integer, Integer))
             Dim start = 0, w As Single = 0
             For c = 0 To lc
                 Dim cw = _sheet.DataArea.ColumnWidth(c) * _scale
-                If w + cw > pxW AndAlso c > start Then
+                If w + cw > pxW + 0.5F AndAlso c > start Then
                     colRuns.Add(Tuple.Create(start, c - 1))
                     start = c : w = 0
                 End If
@@ -90,7 +91,7 @@ Namespace FarPoint.Win.Spread
             start = 0 : Dim h As Single = 0
             For r = 0 To lr
                 Dim rh = _sheet.DataArea.RowHeight(r) * _scale
-                If r > start AndAlso (h + rh > pxH OrElse _sheet.Rows(r).PageBreak) Then
+                If r > start AndAlso (h + rh > pxH + 0.5F OrElse _sheet.Rows(r).PageBreak) Then
                     rowRuns.Add(Tuple.Create(start, r - 1))
                     start = r : h = 0
                 End If

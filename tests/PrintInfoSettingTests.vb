@@ -1,0 +1,49 @@
+Imports FarPoint.Win.Spread
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
+
+Public Class PrintInfoSettingTests
+
+    ''' <summary>A wide saved form (two pages wide at full size) with page breaks before rows 10 and 20.</summary>
+    Private Shared Function SavedForm(code As String, notSmartPrint As String) As FpSpread
+        Dim t = J14Data.Sheet(30, "첫째 쪽", "둘째 쪽", "셋째 쪽")
+        With t.Sheets(0)
+            .ColumnCount = 8
+            For c = 0 To 7
+                .Columns(c).Width = 190
+            Next
+            .Cells(0, 7).Value = "오른쪽 끝"
+            .Rows(10).PageBreak = True
+            .Rows(20).PageBreak = True
+        End With
+        J14Data.Template(code, "J 인쇄서식", "", t, notSmartPrint)
+        Dim fp As New FpSpread
+        fp.Open(EMRFormData.FssFileCreate(MRFormData.GetModel(code, "mrf_file", Nothing).file, code, "2"))
+        Return fp
+    End Function
+
+    Private Shared Function PdfPages(code As String, fp As FpSpread) As Integer
+        Dim pdf = IO.Path.Combine(IO.Path.GetTempPath(), code & ".pdf")
+        If IO.File.Exists(pdf) Then IO.File.Delete(pdf)
+        Dim v As New welneLor.clsEMRNewViewer
+        v.PrintInfoSetting(fp, 0, code, False, False, pdf, False)
+        fp.SafePrint(fp, 0)
+        Return Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(pdf), "/Type\s*/Page[^s]").Count
+    End Function
+
+    ' Smart print fits the form one page wide, one page per page break section; a form whose stored
+    ' setting turns smart print off prints at full size, still breaking where the sheet says.
+    <Fact>
+    Public Sub PrintInfoSetting_PrintsToPdfByTheStoredSetting()
+        Sta.Run(Sub()
+                    Db.Open()
+                    Dim smart = SavedForm("J24P", "0")
+                    Assert.Equal(3, PdfPages("J24P", smart))
+                    Assert.True(smart.Sheets(0).PrintInfo.UseSmartPrint)
+
+                    Dim own = SavedForm("J24N", "1")
+                    Assert.Equal(6, PdfPages("J24N", own))
+                    Assert.False(own.Sheets(0).PrintInfo.UseSmartPrint)
+                End Sub)
+    End Sub
+End Class
