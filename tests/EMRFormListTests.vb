@@ -102,6 +102,7 @@ Public Module J14Data
     End Sub
 End Module
 
+<Collection("J14Data")>
 Public Class EMRFormListTests
 
     Private Shared Function Codes(sv As SheetView) As String()

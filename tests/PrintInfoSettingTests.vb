@@ -2,6 +2,7 @@ Imports FarPoint.Win.Spread
 Imports pelnodexModCommon
 Imports pelnodexModCommon.modCommon
 
+<Collection("J14Data")>
 Public Class PrintInfoSettingTests
 
     ''' <summary>A wide saved form (two pages wide at full size) with page breaks before rows 10 and 20.</summary>

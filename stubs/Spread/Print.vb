@@ -188,6 +188,8 @@ Namespace FarPoint.Win.Spread
                                        End Sub
             AddHandler doc.PrintPage, Sub(s, e)
                                           e.Graphics.PageUnit = GraphicsUnit.Display
+                                          ' Laid out again on the page the printer gives (its margin bounds may differ from the paper size asked for, e.g. a landscape request).
+                                          If _pageIndex = 0 Then Layout(New SizeF(e.MarginBounds.Width, e.MarginBounds.Height))
                                           DrawPage(e.Graphics, _pageIndex, e.MarginBounds)
                                           _pageIndex += 1
                                           e.HasMorePages = _pageIndex < PageCount
