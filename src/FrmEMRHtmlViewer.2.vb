@@ -241,7 +241,7 @@ Partial Public Class FrmEMRHtmlViewer
             If MCode <> "" Then
                 ClassSql = ClassSql & " AND mrf_mclass = '" & MySqlHelper.EscapeString(MCode) & "' "
                 If SCode <> "" Then
-                    ClassSql = ClassSql & " AND mrf_mclass = '" & MySqlHelper.EscapeString(SCode) & "' "
+                    ClassSql = ClassSql & " AND mrf_sclass = '" & MySqlHelper.EscapeString(SCode) & "' "
                 End If
             End If
         End If

@@ -82,6 +82,9 @@ Public Module J14Data
         welneLor.modEMRNewViewer.TableCreate_EMR()
         My_EXECUTE(myCon, $"DELETE FROM emrchartforms WHERE ecf_chart = '{Chart}'", "emr")
         My_EXECUTE(myCon, $"DELETE FROM emrchartformslog WHERE ecf_chart = '{Chart}'", "emrlog")
+        My_EXECUTE(myCon, $"REPLACE INTO wj (wj_chart, wj_suname, wj_sex, wj_birthday, wj_jumin) VALUES ('{Chart}', '제이환자', 'M', '19860101', '8601011234567')", WSREC.DBDir)
+        My_EXECUTE(myCon, $"DELETE FROM it WHERE it_chart = '{Chart}'", WSREC.DBDir)
+        My_EXECUTE(myCon, $"INSERT INTO it (it_chart, it_suname, it_ibymd, it_teymd, it_bscode) VALUES ('{Chart}', '제이환자', '20241101', '', '1010302')", WSREC.DBDir)
         Template("J14A", "J 경과기록", "", Sheet(10, "체온"))
         Template("J14B", "J 간호기록", "", Sheet(10, "혈압"))
         Template("J14S", "J 스캔기록지", "SCAN", Sheet(10, "스캔"))
@@ -124,6 +127,12 @@ Public Class EMRFormListTests
                             Dim list = f.sprList1.ActiveSheet
                             Assert.Equal({"J14S", "J14B", "J14A"}, Codes(list))
 
+                            ' the patient's details looked up from the chart number (Enter in its box)
+                            f.txtSuname.Text = ""
+                            GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.txtChart, {New KeyEventArgs(Keys.Enter)})
+                            Assert.Equal("제이환자", f.txtSuname.Text)
+                            Assert.Equal("010302", f.txtBsCode.Text)
+
                             ' a saved record: its value in the form spread
                             J14Data.Raise(f.sprList1, "CellDoubleClick", New CellClickEventArgs(Nothing, 2, 1, 0, 0, MouseButtons.Left, False, False))
                             Assert.Equal("J14A", f.txtMrfCode.Text)
@@ -154,6 +163,11 @@ Public Class EMRFormListTests
                             Dim logs = f.sprLogList.ActiveSheet
                             Assert.True(logs.RowCount >= 1)
                             Assert.All(Enumerable.Range(0, logs.RowCount), Sub(r) Assert.Equal(CStr(recs(0).Auto), logs.GetText(r, logs.Columns("Auto").Index)))
+
+                            ' a second call closes the first viewer
+                            v.EMRFormList(WSREC, WKSREC, myCon, J14Data.User(), J14Data.Chart, "20261214", "제이환자", "M", "40", "")
+                            Assert.True(f.IsDisposed)
+                            f = CType(Application.OpenForms("FrmEMRHtmlViewer"), welneLor.FrmEMRHtmlViewer)
                         Finally
                             f.Close()
                         End Try
