@@ -222,7 +222,7 @@ Namespace Global.pelnodexModCommon
                             Case "IMAGE" : t = "IMAGE"
                             Case Else : t = "TEXT"
                         End Select
-                    Case "SELECT", "COMBOBOX" : t = "COMBO"
+                    Case "SELECT" : t = "COMBO"
                     Case "IMG" : t = "IMAGE"
                     Case "SPAN", "DIV", "P" : t = "LABEL"
                 End Select

@@ -1,0 +1,124 @@
+Imports System.Reflection
+Imports FarPoint.Win.Spread
+Imports pelnodexModCommon.modCommon
+Imports pelnodexVarSetup.clsVarSetup
+
+''' <summary>The form designer, opened as the host opens it (clsEMRNewViewer.EMRFormEdit) and driven
+''' through its own buttons, menu items and list.</summary>
+Public Class FrmEMRFormMakeTests
+    Private Const Code As String = "NTEST1"
+
+    Private Shared Function Open() As welneLor.FrmEMRFormMake
+        Call New welneLor.clsEMRNewViewer().EMRFormEdit(WSREC, WKSREC, myCon, New userRecord With {.ID = "admin"})
+        Ui.Pump()
+        Return Application.OpenForms.OfType(Of welneLor.FrmEMRFormMake)().Single()
+    End Function
+
+    ''' <summary>A click on a toolbar or menu item, raised where the item raises it.</summary>
+    Private Shared Sub Click(item As DevComponents.DotNetBar.BaseItem)
+        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(item, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A left double click on a data cell of a spread, through the spread's own mouse handling.</summary>
+    Private Shared Sub DoubleClick(spr As FpSpread, row As Integer, col As Integer)
+        spr.SetViewportTopRow(0, row)
+        Dim r = CType(GetType(FpSpread).GetMethod("CellBounds", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(spr, {spr.ActiveSheet, row, col}), Rectangle)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 2, r.X + 3, r.Y + 3, 0)
+        GetType(FpSpread).GetMethod("OnMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(spr, {e})
+    End Sub
+
+    Private Shared Function ListRow(f As welneLor.FrmEMRFormMake, code As String) As Integer
+        With f.sprFormList.ActiveSheet
+            For i = 0 To .RowCount - 1
+                If .GetText(i, 1) = code Then Return i
+            Next
+        End With
+        Return -1
+    End Function
+
+    ''' <summary>Draws a form (merged title, borders, a text, a check and a combo cell), saves it, reopens
+    ''' the screen and loads it again from the list.</summary>
+    <Fact>
+    Public Sub SavedForm_LoadsBackWithItsCells()
+        Db.Open()
+        My_EXECUTE(myCon, "DELETE FROM mrform WHERE mrf_code = '" & Code & "'", "emr")
+        Sta.Run(Sub()
+                    Using ui As New Ui With {.Answer = DialogResult.OK}
+                        Dim f = Open()
+                        f.txtMRFCode.Text = Code
+                        f.txtMRFName.Text = "N 시험서식"
+                        Dim sv = f.sprForm.ActiveSheet
+                        sv.Cells(0, 0).Text = "시험 제목"
+                        sv.ClearSelection() : sv.AddSelection(0, 0, 1, 4)
+                        Click(f.btMerge)
+                        sv.ClearSelection() : sv.AddSelection(1, 0, 3, 4)
+                        Click(f.btOutLine)
+                        sv.ClearSelection()
+                        sv.SetActiveCell(1, 1)
+                        f.sprForm.ContextMenuStrip.Items("mnuText").PerformClick()
+                        sv.SetActiveCell(2, 1)
+                        Click(f.btCheckBox)
+                        sv.SetActiveCell(3, 1)
+                        Click(f.btnComboBox)
+                        f.cmdSave.PerformClick()
+                        Ui.Pump()
+
+                        Dim row = Db.Rows("SELECT mrf_name, mrf_xml FROM mrform WHERE mrf_code = '" & Code & "'", "emr")
+                        Assert.Equal(1, row.Rows.Count)
+                        Assert.Equal("N 시험서식", row.Rows(0)("mrf_name"))
+                        Assert.Contains("<Check1 ", CStr(row.Rows(0)("mrf_xml")))
+                        Assert.Contains("<ComboBox1 ", CStr(row.Rows(0)("mrf_xml")))
+                        Assert.True(ListRow(f, Code) >= 0)
+                        f.cmdExit.PerformClick()
+
+                        f = Open()
+                        DoubleClick(f.sprFormList, ListRow(f, Code), 0)
+                        sv = f.sprForm.ActiveSheet
+                        Assert.Equal(Code, f.txtMRFCode.Text)
+                        Assert.Equal("시험 제목", sv.GetText(0, 0))
+                        Assert.Equal(4, sv.Cells(0, 0).ColumnSpan)
+                        Assert.NotNull(sv.Cells(1, 0).Border)
+                        Assert.IsType(Of CellType.TextCellType)(sv.Cells(1, 1).CellType)
+                        Assert.IsType(Of CellType.CheckBoxCellType)(sv.Cells(2, 1).CellType)
+                        Assert.IsType(Of CellType.ComboBoxCellType)(sv.Cells(3, 1).CellType)
+                        Dim attrs = f.sprAttribute.ActiveSheet
+                        Assert.Equal({"Check1 CHECK 2 1", "ComboBox1 COMBOBOX 3 1"},
+                                     {0, 1}.Select(Function(i) $"{attrs.GetText(i, 0)} {UCase(attrs.GetText(i, 1))} {attrs.GetText(i, 3)} {attrs.GetText(i, 4)}").ToArray())
+                        f.cmdExit.PerformClick()
+                    End Using
+                End Sub)
+    End Sub
+
+    ''' <summary>A second save under the same code updates the one row; an empty code is refused with the
+    ''' screen's message; delete removes the form from the table and the list.</summary>
+    <Fact>
+    Public Sub SaveUpdateDelete_KeepOneRowPerCode()
+        Const code2 As String = "NTEST2"
+        Db.Open()
+        My_EXECUTE(myCon, "DELETE FROM mrform WHERE mrf_code = '" & code2 & "'", "emr")
+        Dim names = Function() Db.Rows("SELECT mrf_name FROM mrform WHERE mrf_code = '" & code2 & "'", "emr").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
+        Sta.Run(Sub()
+                    Using ui As New Ui With {.Answer = DialogResult.Yes}
+                        Dim f = Open()
+                        For Each name In {"첫 이름", "둘째 이름"}
+                            f.txtMRFCode.Text = code2
+                            f.txtMRFName.Text = name
+                            f.cmdSave.PerformClick()
+                        Next
+                        Assert.Equal({"둘째 이름"}, names())
+
+                        f.txtMRFName.Text = "코드 없음"
+                        f.cmdSave.PerformClick()
+                        Ui.Pump()
+                        Assert.Equal("서식코드를 입력하세요.!!", ui.Seen.Last())
+
+                        f.txtMRFCode.Text = code2
+                        f.txtMRFName.Text = "둘째 이름"
+                        f.cmdDelete.PerformClick()
+                        Assert.Empty(names())
+                        Assert.Equal(-1, ListRow(f, code2))
+                        f.cmdExit.PerformClick()
+                    End Using
+                End Sub)
+    End Sub
+End Class
