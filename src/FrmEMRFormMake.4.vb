@@ -367,7 +367,7 @@ Partial Public Class FrmEMRFormMake
 
     Private Sub sprField2_KeyDown(sender As Object, e As KeyEventArgs) Handles sprField2.KeyDown
         With sprField2.Sheets(0)
-            If e.KeyCode = Keys.Delete AndAlso .ActiveRowIndex >= 0 AndAlso .ActiveRowIndex < .RowCount Then .RemoveRows(.ActiveRowIndex, 1)
+            If e.KeyCode = Keys.Delete AndAlso .ActiveRowIndex >= 0 AndAlso .ActiveRowIndex < .RowCount Then .RemoveRows(.ActiveRowIndex, 1) : e.Handled = True
         End With
     End Sub
 

@@ -683,8 +683,7 @@ Partial Public Class FrmEMRFormMake
         End With
     End Sub
 
-    Private Sub btnFormula_Click(sender As Object, e As EventArgs) Handles btnFormula.Click
-        btnFormula.Checked = Not btnFormula.Checked
+    Private Sub btnFormula_CheckedChanged(sender As Object, e As EventArgs) Handles btnFormula.CheckedChanged
         If btnFormula.Checked Then txtFormula.Text = sprForm.ActiveSheet.ActiveCell?.Formula
         pnlFormula.Visible = btnFormula.Checked
     End Sub
@@ -815,6 +814,8 @@ Partial Public Class FrmEMRFormMake
 
         Select Case e.KeyCode
             Case Keys.Delete
+                ' The key deletes the attribute row; the spread must not also clear the cell that moves up into its place.
+                e.Handled = True
                 Dim mName As String
                 Dim mType As String
 

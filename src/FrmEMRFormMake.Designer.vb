@@ -311,6 +311,7 @@ Partial Class FrmEMRFormMake
         Me.ButtonItem27 = Item("ButtonItem27", "지우기", btLeftLineDel, btRightLineDel, btTopLineDel, btBottomLineDel, btOutLineDel)
         ToolButton("테두리", 380, ButtonItem21, ButtonItem27, cmbBorder)
         Me.btnFormula = Item("btnFormula", "수식")
+        Me.btnFormula.AutoCheckOnClick = True
         Me.btnField = Item("btnField", "필드 등록")
         Me.btnBaseLoad = Item("btnBaseLoad", "기초자료 다시읽기")
         ToolButton("도구", 474, btnFormula, btnField, btnBaseLoad)

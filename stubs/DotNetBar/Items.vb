@@ -112,8 +112,27 @@ Namespace Global.DevComponents.DotNetBar
 
     Public Class ButtonItem
         Inherits BaseItem
-        Public Property Checked As Boolean
+        Private mChecked As Boolean
         Public Property AutoExpandOnClick As Boolean
+        ''' <summary>A click turns Checked over.</summary>
+        Public Property AutoCheckOnClick As Boolean
+        Public Event CheckedChanged As EventHandler
+
+        Public Property Checked As Boolean
+            Get
+                Return mChecked
+            End Get
+            Set(value As Boolean)
+                If value = mChecked Then Return
+                mChecked = value
+                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Protected Friend Overrides Sub OnClick(e As EventArgs)
+            If AutoCheckOnClick Then Checked = Not Checked
+            MyBase.OnClick(e)
+        End Sub
     End Class
 
     ''' <summary>A combo box on a bar: its list and selection.</summary>
@@ -133,6 +152,17 @@ Namespace Global.DevComponents.DotNetBar
                 mCombo.SelectedIndex = value
             End Set
         End Property
+
+        ''' <summary>In a menu the item is a drop-down list whose choice becomes the item's selection.</summary>
+        Protected Overrides Function CreateMenuEntry() As ToolStripItem
+            Dim entry As New ToolStripComboBox(Name) With {.DropDownStyle = ComboBoxStyle.DropDownList, .ToolTipText = Text}
+            For Each it In mCombo.Items
+                entry.Items.Add(it)
+            Next
+            entry.SelectedIndex = mCombo.SelectedIndex
+            AddHandler entry.SelectedIndexChanged, Sub() mCombo.SelectedIndex = entry.SelectedIndex
+            Return entry
+        End Function
     End Class
 
     ''' <summary>Holds popup items and shows them as the context menu of other controls; hidden itself.</summary>
