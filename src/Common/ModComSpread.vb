@@ -352,7 +352,13 @@ Namespace Global.pelnodexModComSpread
                 path = dlg.FileName
             End Using
             WriteExcelXml(Spread.ActiveSheet, path)
-            If OpenAfter Then Process.Start(New ProcessStartInfo(path) With {.UseShellExecute = True})
+            If OpenAfter Then
+                ' The file is saved either way; a machine with no program for it only leaves it unopened.
+                Try
+                    Process.Start(New ProcessStartInfo(path) With {.UseShellExecute = True})
+                Catch ex As System.ComponentModel.Win32Exception
+                End Try
+            End If
             Return path
         End Function
 

@@ -496,6 +496,8 @@ Namespace FarPoint.Win.Spread
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
             If e.Handled OrElse _editor IsNot Nothing OrElse Char.IsControl(e.KeyChar) Then Return
+            ' An Alt shortcut (not AltGr, which is Ctrl+Alt) is a command of the form, not typing.
+            If (ModifierKeys And (Keys.Alt Or Keys.Control)) = Keys.Alt Then Return
             Dim sv = ActiveSheet
             If sv Is Nothing Then Return
             Dim ct = sv.DataArea.CellTypeAt(sv.ActiveRowIndex, sv.ActiveColumnIndex)
