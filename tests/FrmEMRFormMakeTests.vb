@@ -87,6 +87,7 @@ Public Class FrmEMRFormMakeTests
                         f.cmdExit.PerformClick()
                     End Using
                 End Sub)
+        My_EXECUTE(myCon, "DELETE FROM mrform WHERE mrf_code = '" & Code & "'", "emr")
     End Sub
 
     ''' <summary>A second save under the same code updates the one row; an empty code is refused with the
@@ -117,6 +118,27 @@ Public Class FrmEMRFormMakeTests
                         f.cmdDelete.PerformClick()
                         Assert.Empty(names())
                         Assert.Equal(-1, ListRow(f, code2))
+                        f.cmdExit.PerformClick()
+                    End Using
+                End Sub)
+    End Sub
+
+    ' The Delete key in the attribute list takes out that attribute and its cell, and no other.
+    <Fact>
+    Public Sub DeleteKeyInAttributeList_RemovesOnlyThatAttribute()
+        Db.Open()
+        Sta.Run(Sub()
+                    Using ui As New Ui With {.Answer = DialogResult.Yes}
+                        Dim f = Open()
+                        f.txtMRFCode.Text = "NTEST3"
+                        For Each r In {0, 1}
+                            f.sprForm.ActiveSheet.SetActiveCell(r, 0)
+                            Click(f.btCheckBox)
+                        Next
+                        f.sprAttribute.ActiveSheet.SetActiveCell(0, 0)
+                        GetType(FpSpread).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.sprAttribute, {New KeyEventArgs(Keys.Delete)})
+                        Assert.Equal("Check2", f.sprAttribute.ActiveSheet.GetText(0, 0))
+                        Assert.Null(f.sprForm.ActiveSheet.Cells(0, 0).CellType)
                         f.cmdExit.PerformClick()
                     End Using
                 End Sub)
