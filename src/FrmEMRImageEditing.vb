@@ -23,7 +23,7 @@ Public Class FrmEMRImageEditing
     Public Sub SizeModeSetting()
         Dim area = Screen.FromControl(Me).WorkingArea
         Dim extra = Me.Size - Me.ClientSize
-        Dim w = Math.Max(DrawCtr.Width + 4, 480) + extra.Width
+        Dim w = Math.Max(DrawCtr.Width + 4, 600) + extra.Width
         Dim h = DrawCtr.Height + 4 + pnlTool.Height + extra.Height
         Me.Size = New Size(Math.Min(w, area.Width), Math.Min(h, area.Height))
         CenterCanvas()

@@ -16,11 +16,12 @@ Public Class frmAxFpSpreadConvert
     End Enum
 
     ''' <summary>
-    ''' Each call replaces SheetView with a new sheet of MaxRows by MaxCols. Sheet indexes are
+    ''' Each call replaces SheetView with a new sheet of MaxRows by MaxCols; a file the control
+    ''' cannot load leaves it as it was (Nothing on a new form). Sheet indexes are
     ''' zero-based while the control is one-based, hence the +1 on every read.
     ''' </summary>
     Friend Sub SetSheet_FpSpread(axFileName As String)
-        aSpr.LoadFromFile(axFileName)
+        If aSpr.LoadFromFile(axFileName) = False Then Exit Sub
 
         SheetView = New FarPoint.Win.Spread.SheetView
 

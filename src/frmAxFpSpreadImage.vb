@@ -37,7 +37,7 @@ Public Class frmAxFpSpreadImage
 
 
     ''' <summary>
-    ''' The form has zero opacity, so PrintWindow draws the control into the bitmap without the form
+    ''' The form has zero opacity, so the control is drawn into the bitmap without the form
     ''' showing. Focus moves to txtFocus first.
     ''' </summary>
     Private Sub frmAxFpSpreadImage_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -53,13 +53,8 @@ Public Class frmAxFpSpreadImage
 
             Dim newBmp As Bitmap = New Bitmap(rec.Width, rec.Height, PixelFormat.Format32bppArgb)
 
-            Dim g2 = Graphics.FromImage(newBmp)
-            Dim dc1 As IntPtr = g2.GetHdc
-            Dim success As Boolean = PrintWindow(hwnd, dc1, 0)
-            g2.ReleaseHdc(dc1)
-            If success = False Then
-                img = Nothing
-            End If
+            ' The control draws itself into the bitmap (user32's PrintWindow is not there under Mono).
+            aSpr.DrawToBitmap(newBmp, New Rectangle(Point.Empty, rec.Size))
             img = newBmp
 
         Catch ex As Exception
@@ -67,7 +62,7 @@ Public Class frmAxFpSpreadImage
         End Try
         ' The form disposes itself once capture is attempted, even after an error. After that, img
         ' holds the only result.
-        MyBase.Dispose()
+        Me.Close()
     End Sub
 
     <DllImport("user32.dll", SetLastError:=True)>

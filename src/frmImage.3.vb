@@ -388,10 +388,10 @@ Partial Public Class frmImage
 
             For k As Integer = 0 To myFiles.Count - 1
                 .RowCount += 1
-                ' GetFiles returns the folder path plus the name, so the text after DoctorPath &
-                ' "\" is the bare file name, e.g. "C:\eClick\bin\IMAGEDATA\01\x.png" gives
-                ' "x.png".
-                .Cells(i, 1).Value = Split(myFiles(k), DoctorPath & "\")(1)
+                ' GetFiles returns the folder path plus the name; the bare file name is kept, e.g.
+                ' "C:\eClick\bin\IMAGEDATA\01\x.png" gives "x.png" (whatever separator the system
+                ' puts before it).
+                .Cells(i, 1).Value = System.IO.Path.GetFileName(myFiles(k))
                 i = i + 1
             Next
 

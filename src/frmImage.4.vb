@@ -275,7 +275,8 @@ NextImageReg:
             Exit Function
         End If
 
-        Me.PIC_Reg.Image = System.Drawing.Image.FromFile(imgPath)
+        ' The image library reads the file itself, so the path gets the system's separator.
+        Me.PIC_Reg.Image = System.Drawing.Image.FromFile(imgPath.Replace("\"c, IO.Path.DirectorySeparatorChar))
         imageSelect = True
         Exit Function
 

@@ -131,7 +131,8 @@ Partial Public Class frmImage
 
         ' Image.FromFile keeps the file locked until the image is disposed. ScaleSet disposes it
         ' for non-GIF files, while a GIF stays loaded so it can animate.
-        pic.Image = Drawing.Image.FromFile(FullImageName)
+        ' The image library reads the file itself, so the path gets the system's separator.
+        pic.Image = Drawing.Image.FromFile(FullImageName.Replace("\"c, IO.Path.DirectorySeparatorChar))
 
         ' This check is case-sensitive. Only a lowercase "gif" suffix keeps the original image and
         ' its animation; ".GIF" goes through the scaled static copy.

@@ -105,6 +105,11 @@ Namespace Global.DevExpress.Utils
         Private mDrop As ToolStripDropDown
         Public Property OwnerControl As Control
 
+        ''' <summary>Hidden where the designer placed it until ShowBeakForm pops it up.</summary>
+        Public Sub New()
+            MyBase.Visible = False
+        End Sub
+
         Public Sub ShowBeakForm()
             If mDrop Is Nothing Then
                 Dim size = Me.Size
