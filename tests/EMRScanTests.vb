@@ -49,10 +49,8 @@ Public Class EMRScanTests
         Return d
     End Function
 
-    ''' <summary>Raises a spread's cell event as the user's click on that cell would.</summary>
-    Private Shared Sub RaiseCell(spr As FpSpread, eventName As String, row As Integer, col As Integer)
-        Dim d = CType(GetType(FpSpread).GetField(eventName & "Event", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(spr), [Delegate])
-        d.DynamicInvoke(spr, New CellClickEventArgs(Nothing, row, col, 0, 0, MouseButtons.Left, False, False))
+    Private Shared Sub DoubleClick(spr As FpSpread, row As Integer, col As Integer)
+        ImageTests.Raise(spr, "CellDoubleClick", New CellClickEventArgs(Nothing, row, col, 0, 0, MouseButtons.Left, False, False))
     End Sub
 
     ''' <summary>Clicks a menu item of the screen's context menus.</summary>
@@ -109,7 +107,7 @@ Public Class EMRScanTests
                     SettingsBool.스캔폴더사용 = False
                     Assert.Equal(3, f.pnlScans.Controls.Count)
 
-                    RaiseCell(f.sprFormList, "CellDoubleClick", FormRow(f), 0)
+                    DoubleClick(f.sprFormList, FormRow(f), 0)
                     ClickItem(f.전체이동)
                     Assert.Equal(3, f.pnlForms.Controls.Count)
                     RightClick(f.pnlForms.Controls(0))
@@ -128,7 +126,7 @@ Public Class EMRScanTests
                     Assert.Equal(0, f.pnlForms.Controls.Count)
                     Assert.Equal(1, f.sprHistory.ActiveSheet.RowCount)
                     Assert.Equal(FormCode, f.sprHistory.ActiveSheet.GetText(0, 2))
-                    RaiseCell(f.sprHistory, "CellDoubleClick", 0, 1)
+                    DoubleClick(f.sprHistory, 0, 1)
                     Dim shown = f.pnlForms.Controls.OfType(Of PictureBox)().Select(Function(p) p.Image.Size).ToArray()
                     Assert.Equal({New Size(400, 300), New Size(300, 400), New Size(300, 400)}, shown)
                 Finally
@@ -159,7 +157,7 @@ Public Class EMRScanTests
                         Assert.Equal(0, f.pnlForms.Controls.Count)
 
                         ui.Seen.Clear()
-                        RaiseCell(f.sprFormList, "CellDoubleClick", FormRow(f), 0)
+                        DoubleClick(f.sprFormList, FormRow(f), 0)
                         f.cmdSave.PerformClick()
                         Assert.Equal({"저장할 서식이 없습니다.!!"}, ui.Seen.ToArray())
                     End Using
