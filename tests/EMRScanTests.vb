@@ -137,7 +137,7 @@ Public Class EMRScanTests
     End Sub
 
     ' Without a chosen form the scanned pages cannot be moved onto a form and saving writes nothing; with a form
-    ' chosen but no pages on it saving is refused with the code's message.
+    ' chosen but no pages on it saving is refused with the code's message. Opening the screen again reuses it.
     <Fact>
     Public Sub SaveWithoutFormOrPages_IsRefused()
         Sta.Run(
@@ -162,6 +162,11 @@ Public Class EMRScanTests
                         Assert.Equal({"저장할 서식이 없습니다.!!"}, ui.Seen.ToArray())
                     End Using
                     Assert.Equal(0, Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows.Count)
+
+                    ' A second call reuses the open screen for the other patient.
+                    Call New welneLor.clsEMRNewViewer().EMRScan(WSREC, myCon, "01", "1", "K1600002", "11", "01", Ymd, "이케이", "F", "30", "", "", "", user)
+                    Assert.Same(f, Application.OpenForms.OfType(Of welneLor.FrmEMRScan)().Single())
+                    Assert.Equal("K1600002", f.txtChart.Text)
                 Finally
                     f.Close()
                 End Try
