@@ -60,8 +60,9 @@ Public Class frmAxFpSpreadImage
         Catch ex As Exception
             modCommon.Msg(ex.Message, MessageBoxButtons.OK, 1, "")
         End Try
-        ' The form disposes itself once capture is attempted, even after an error. After that, img
-        ' holds the only result.
+        ' The form closes itself once capture is attempted, even after an error (closing, not disposing,
+        ' ends the modal loop under Mono too; the caller's Using disposes it). After that, img holds the
+        ' only result.
         Me.Close()
     End Sub
 
