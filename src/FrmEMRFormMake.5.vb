@@ -237,7 +237,8 @@ Partial Public Class FrmEMRFormMake
     End Sub
 
     ''' <summary>
-    ''' AlignIndex is stored minus one, so index 1 writes 0 and index 6 writes 5.
+    ''' AlignIndex 1 to 3 (eHA_HorizalAlign HLeft, HCenter, HRight) set the horizontal alignment, 4 to 6
+    ''' (VCenter, VMiddle, VBottom) the vertical one: top, middle, bottom.
     ''' </summary>
     Private Sub SpreadCellAlign(ByVal AlignIndex As Integer)
         Dim Row As Integer
@@ -253,7 +254,11 @@ Partial Public Class FrmEMRFormMake
                 ' The lambda reads Row and Col when it runs, not when it is created, so both must
                 ' be set just before each setAlign call.
                 Dim setAlign = Sub()
-                                   .Cells(Row, Col).HorizontalAlignment = AlignIndex - 1
+                                   If AlignIndex <= 3 Then
+                                       .Cells(Row, Col).HorizontalAlignment = AlignIndex
+                                   Else
+                                       .Cells(Row, Col).VerticalAlignment = AlignIndex - 3
+                                   End If
                                End Sub
 
                 SelCell = 0
@@ -715,8 +720,8 @@ Partial Public Class FrmEMRFormMake
                 ' to 2 filled, the next one goes to row 3.
                 nAttributeCount = .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
 
-                If nAttributeCount > .RowCount Then
-                    .RowCount = nAttributeCount
+                If nAttributeCount >= .RowCount Then
+                    .RowCount = nAttributeCount + 1
                 End If
 
                 ' Columns 0 to 5 hold Name, Type, InputType, Row, Col and Size, the same order
@@ -746,7 +751,7 @@ Partial Public Class FrmEMRFormMake
     Private Function XmlPropertySave(ByVal XmlFile As String, ByVal MrfCode As String)
         Dim xFormMakeProErr As System.Xml.XmlElement
         Dim RowIdxOrg As Integer
-        Dim xAttributeNode As pelnodexModCommon.EMRFormData.FormAttribute = Nothing
+        Dim xAttributeNode As New pelnodexModCommon.EMRFormData.FormAttribute
         Dim xPropertyNode As System.Xml.XmlElement
         Dim bxPText As String
 
@@ -907,6 +912,29 @@ Partial Public Class FrmEMRFormMake
 
     Private Sub btMaxRows_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btMaxRows.Click
         SpreadMaxRows()
+    End Sub
+
+    Private Sub Label_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Label.Click
+        SpreadChangeCellType(0)
+    End Sub
+
+    Private Sub 이미지추가_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 이미지추가.Click
+        SpreadChangeCellType(17)
+    End Sub
+
+    Private Sub 이미지초기화_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 이미지초기화.Click
+        SpreadChangeCellType(18)
+    End Sub
+
+    Private Sub 콤보박스설정_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 콤보박스설정.Click
+        ' sprForm_CellClick leaves the right-clicked combo cell in the Tag; 항상보이게 shows the combo buttons of every cell.
+        Dim cell = TryCast(콤보박스설정.Tag, Cell)
+        If cell Is Nothing OrElse TypeOf cell.CellType IsNot CellType.ComboBoxCellType Then Exit Sub
+        Dim alwaysVisible As New List(Of Boolean) From {sprForm.ButtonDrawMode = ButtonDrawModes.Always}
+        Using f As New frmComboboxSetting(cell.CellType, alwaysVisible)
+            f.ShowDialog()
+        End Using
+        sprForm.ButtonDrawMode = If(alwaysVisible(0), ButtonDrawModes.Always, ButtonDrawModes.CurrentCell)
     End Sub
 
     Private Sub btMerge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btMerge.Click
