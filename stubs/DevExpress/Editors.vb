@@ -259,6 +259,15 @@ Namespace Global.DevExpress.XtraEditors
             CheckSelected()
         End Sub
 
+        ''' <summary>The buttons share the width as it is now (the designer sets the size after the items).</summary>
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            Dim n = Controls.Count
+            For i = 0 To n - 1
+                Controls(i).Bounds = New Rectangle(i * Width \ n, 0, Width \ n, Height)
+            Next
+        End Sub
+
         Private Sub CheckSelected()
             mBuilding = True
             For Each rb In Controls.OfType(Of RadioButton)()

@@ -98,11 +98,11 @@ End Namespace
 
 Namespace Global.DevExpress.Utils
 
-    ''' <summary>A panel that pops up below its owner control when ShowBeakForm is called.</summary>
+    ''' <summary>A panel that pops up below its owner control when ShowBeakForm is called, over the other controls of
+    ''' the form, and hides again when the focus leaves it.</summary>
     Public Class FlyoutPanel
         Inherits Panel
         Implements ISupportInitialize
-        Private mDrop As ToolStripDropDown
         Public Property OwnerControl As Control
 
         ''' <summary>Hidden where the designer placed it until ShowBeakForm pops it up.</summary>
@@ -111,24 +111,22 @@ Namespace Global.DevExpress.Utils
         End Sub
 
         Public Sub ShowBeakForm()
-            If mDrop Is Nothing Then
-                Dim size = Me.Size
+            Dim form = If(OwnerControl?.FindForm(), FindForm())
+            If form IsNot Nothing AndAlso Parent IsNot form Then
                 Parent?.Controls.Remove(Me)
-                Dim host As New ToolStripControlHost(Me) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = size}
-                mDrop = New ToolStripDropDown With {.Padding = Padding.Empty}
-                mDrop.Items.Add(host)
+                form.Controls.Add(Me)
             End If
+            Dim at = If(OwnerControl IsNot Nothing, OwnerControl.PointToScreen(New Point(0, OwnerControl.Height)), Cursor.Position)
+            If Parent IsNot Nothing Then Location = Parent.PointToClient(at)
+            BorderStyle = BorderStyle.FixedSingle
             Visible = True
-            If OwnerControl IsNot Nothing Then
-                mDrop.Show(OwnerControl, New Point(0, OwnerControl.Height))
-            Else
-                mDrop.Show(Cursor.Position)
-            End If
+            BringToFront()
+            SelectNextControl(Me, True, True, True, True)
         End Sub
 
-        Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then mDrop?.Dispose()
-            MyBase.Dispose(disposing)
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            Visible = False
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
