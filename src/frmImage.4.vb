@@ -32,9 +32,8 @@ Partial Public Class frmImage
             For i = 0 To dlg.FileNames.Length - 1
                 ReDim Preserve pyConFile(dlg.FileNames.Length - 1)
                 pyConFile(i) = dlg.FileNames(i).ToString()
-                ' This keeps the text after the last backslash. If there is no backslash, InStrRev
-                ' returns 0 and the whole path is kept.
-                NewFileName = Mid(pyConFile(i), InStrRev(pyConFile(i), "\") + 1)
+                ' This keeps the file name, the text after the last separator of the system's paths.
+                NewFileName = System.IO.Path.GetFileName(pyConFile(i))
                 Dim Rnd As Random = New Random
 
                 ' Both branches build the same room folder path. The only difference is whether a
