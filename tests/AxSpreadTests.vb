@@ -57,7 +57,7 @@ Public Class AxSpreadTests
     End Sub
 
     ' The preview shows the spread's margins and knows its page count (80 rows of 12 make two A4 pages): a
-    ' larger page number goes back to the last page; landscape is handed to the spread.
+    ' larger page number goes back to the last page; landscape is handed to the spread; the zoom button enlarges.
     <Fact>
     Public Sub AxSpreadPrintPreview_ShowsMarginsAndPages()
         Dim file = GridFile("k23preview.axg", {"MAXROWS|80", "MAXCOLS|2"}.Concat(Enumerable.Range(1, 80).Select(Function(r) "CELL|1|" & r & "|Text|줄 " & r)).ToArray())
@@ -73,11 +73,13 @@ Public Class AxSpreadTests
                         f.iiPage.Value = 5
                         seen &= " " & f.iiPage.Value & " " & f.asprPrev.PageCurrent
                         f.optL.Checked = True
+                        f.btnZoom.PerformClick()
+                        seen &= " " & f.asprPrev.PageViewPercentage
                         f.Close()
                     End Sub)
                     Call New welneLor.clsEMRNewViewer().axSpread_PrintPreview(ax)
                 End Using
-                Assert.Equal("70 2 2 2", seen)
+                Assert.Equal("70 2 2 2 150", seen)
                 Assert.Equal(FPSpreadADO.PrintOrientationConstants.PrintOrientationLandscape, ax.PrintOrientation)
             End Sub)
     End Sub
