@@ -75,9 +75,9 @@ Partial Public Class FrmServerEMRDownload
                     mrfCode = Format(Val(mrfCode), "0000000000")
                 End If
 
-                mrfLClass = .Cells(i, .Columns("대분류").Index).Value
-                mrfMClass = .Cells(i, .Columns("중분류").Index).Value
-                mrfSClass = .Cells(i, .Columns("소분류").Index).Value
+                mrfLClass = .Cells(i, .Columns("대분류").Index).Value & ""
+                mrfMClass = .Cells(i, .Columns("중분류").Index).Value & ""
+                mrfSClass = .Cells(i, .Columns("소분류").Index).Value & ""
                 svmrfName = .Cells(i, .Columns("기존서식명칭").Index).Value
                 svLClass = .Cells(i, .Columns("기존대분류").Index).Value
                 svMClass = .Cells(i, .Columns("기존중분류").Index).Value

@@ -102,7 +102,7 @@ Namespace FarPoint.Win.Spread
         Private Const TabStripHeight As Integer = 22
 
         Public Sub New()
-            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint Or ControlStyles.Selectable, True)
+            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.UserPaint Or ControlStyles.Selectable Or ControlStyles.SupportsTransparentBackColor, True)
             Sheets = New SheetViewCollection(Me)
             HorizontalScrollBar = New SpreadScrollBarInfo
             VerticalScrollBar = New SpreadScrollBarInfo
