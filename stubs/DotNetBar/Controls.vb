@@ -6,6 +6,16 @@ Namespace Global.DevComponents.DotNetBar
     Public Class OfficeForm
         Inherits Form
         Public Property EnableGlass As Boolean = True
+
+        ''' <summary>Under Mono a dialog disposed while its ShowDialog runs leaves the other forms
+        ''' disabled: such a dialog is closed instead, which ends ShowDialog as on Windows.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible Then
+                DialogResult = DialogResult.Cancel
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>A button; with sub-items it drops down a menu (whole button when AutoExpandOnClick, else its right edge).</summary>

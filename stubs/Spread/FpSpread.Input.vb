@@ -534,7 +534,7 @@ Namespace FarPoint.Win.Spread
             If TypeOf ct Is ComboBoxCellType Then
                 Dim cct = DirectCast(ct, ComboBoxCellType)
                 Dim cb As New ComboBox With {.DropDownStyle = If(cct.Editable, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)}
-                If cct.Items IsNot Nothing Then cb.Items.AddRange(cct.Items.Cast(Of Object).ToArray())
+                If cct.Items IsNot Nothing Then cb.Items.AddRange(cct.Items.Cast(Of Object).Select(Function(x) If(x, "")).ToArray())
                 If cct.ListWidth > 0 Then cb.DropDownWidth = cct.ListWidth
                 cb.MaxDropDownItems = Math.Max(1, cct.MaxDrop)
                 Dim cur = cell.Text
@@ -622,7 +622,13 @@ Namespace FarPoint.Win.Spread
             FinishEdit(False)
         End Sub
 
-        Private Sub FinishEdit(commit As Boolean)
+        ''' <summary>Focus going to a control outside the spread ends the edit and keeps its text.</summary>
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            If _editor IsNot Nothing Then FinishEdit(True, False)
+            MyBase.OnLeave(e)
+        End Sub
+
+        Private Sub FinishEdit(commit As Boolean, Optional refocus As Boolean = True)
             Dim ed = _editor
             If ed Is Nothing Then Return
             _editor = Nothing
@@ -641,7 +647,7 @@ Namespace FarPoint.Win.Spread
             RemoveHandler ed.KeyDown, AddressOf EditorKeyDown
             Controls.Remove(ed)
             ed.Dispose()
-            If Not Focused AndAlso Visible Then Focus()
+            If refocus AndAlso Not Focused AndAlso Visible Then Focus()
             Invalidate()
             RaiseEvent EditModeOff(Me, EventArgs.Empty)
         End Sub
