@@ -138,6 +138,7 @@ Namespace FarPoint.Win.Spread
             Dim x = 2
             For i = 0 To Sheets.Count - 1
                 Dim w = TabWidth(i)
+                If w = 0 Then Continue For
                 Dim rc = New Rectangle(x, y, w, TabStripHeight - 2)
                 g.FillRectangle(If(i = ActiveSheetIndex, Brushes.White, SystemBrushes.ControlLight), rc)
                 g.DrawRectangle(SystemPens.ControlDark, rc)

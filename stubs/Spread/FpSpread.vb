@@ -482,8 +482,21 @@ Namespace FarPoint.Win.Spread
         End Function
 
         Private Function TabWidth(i As Integer) As Integer
+            If Not Sheets(i).Visible Then Return 0
             Return TextRenderer.MeasureText(Sheets(i).SheetName, Font).Width + 16
         End Function
+
+        Friend Sub SheetVisibilityChanged(sheet As SheetView)
+            Dim i = Sheets.IndexOf(sheet)
+            If sheet.Visible AndAlso Not ActiveSheet.Visible Then
+                ActiveSheetIndex = i
+            ElseIf Not sheet.Visible AndAlso i = ActiveSheetIndex Then
+                For k = 0 To Sheets.Count - 1
+                    If Sheets(k).Visible Then ActiveSheetIndex = k : Exit For
+                Next
+            End If
+            Invalidate()
+        End Sub
 #End Region
 
     End Class

@@ -72,7 +72,19 @@ Namespace FarPoint.Win.Spread
         Public Sub Dispose() Implements IDisposable.Dispose
             If Owner IsNot Nothing AndAlso Owner.Sheets.Contains(Me) Then Owner.Sheets.Remove(Me)
         End Sub
-        Public Property Visible As Boolean = True
+        Private _visible As Boolean = True
+        ''' <summary>A hidden sheet has no tab; hiding the active sheet makes the first visible one active, and
+        ''' showing a sheet while the active one is hidden makes it active.</summary>
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(value As Boolean)
+                If _visible = value Then Return
+                _visible = value
+                If Owner IsNot Nothing Then Owner.SheetVisibilityChanged(Me)
+            End Set
+        End Property
         Friend Property Owner As FpSpread
 
         ''' <summary>The spread that shows this sheet.</summary>
@@ -175,8 +187,10 @@ Namespace FarPoint.Win.Spread
 #End Region
 
 #Region "Active cell and selection"
+        ''' <summary>-1 while the sheet has no rows.</summary>
         Public Property ActiveRowIndex As Integer
             Get
+                If RowCount = 0 Then Return -1
                 Return _activeRow
             End Get
             Set(value As Integer)
