@@ -61,6 +61,15 @@ Public Class EMRUsersFormTests
                         Assert.Equal(If(user = "L11a", Codes, {Codes(1)}), listed)
                     Next
                     again.Close()
+
+                    ' The charting screen's form list for L11b reads exactly what was saved.
+                    Using html As New FrmEMRHtml
+                        html.mUsrR = New pelnodexVarSetup.clsVarSetup.userRecord With {.ID = "L11b"}
+                        html.dtpYmd.DateTime = Now
+                        GetType(FrmEMRHtml).GetMethod("FormsLoad", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(html, {False})
+                        Dim charting = html.sprFormList.Sheets(0)
+                        Assert.Equal({Codes(1)}, Enumerable.Range(0, charting.RowCount).Select(Function(r) charting.GetText(r, 1)).ToArray())
+                    End Using
                 End Using
 
                 Dim rows = Db.Rows("SELECT euf_user, euf_seq, euf_mrfcode FROM emrusersform WHERE euf_user IN ('L11a', 'L11b') ORDER BY euf_user, euf_seq", "emr")
