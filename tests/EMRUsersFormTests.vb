@@ -20,7 +20,7 @@ Public Class EMRUsersFormTests
                 My_EXECUTE(myCon, "DELETE FROM authnew WHERE auth_user IN ('L11a', 'L11b')", WSREC.DBDir)
                 My_EXECUTE(myCon, "DELETE FROM authlog WHERE auth_user IN ('L11a', 'L11b')", WSREC.DBDir)
                 For i = 0 To 1
-                    Using cmd As New MySqlCommand("REPLACE INTO member (user_id, user_name, user_bu, user_jinchal, user_jungji) VALUES (@id, @name, '11', '', '99991231')", myCon)
+                    Using cmd As New MySqlCommand($"REPLACE INTO {WSREC.DBDir}.member (user_id, user_name, user_bu, user_jinchal, user_jungji) VALUES (@id, @name, '11', '', '99991231')", myCon)
                         cmd.Parameters.AddWithValue("@id", Users(i)) : cmd.Parameters.AddWithValue("@name", "엘사용자" & i)
                         cmd.ExecuteNonQuery()
                     End Using

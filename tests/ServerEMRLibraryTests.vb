@@ -1,6 +1,4 @@
-Imports System.IO
 Imports System.Reflection
-Imports System.Xml
 Imports FarPoint.Win.Spread
 Imports MySql.Data.MySqlClient
 Imports pelnodexModCommon.modCommon
@@ -133,38 +131,36 @@ Public Class ServerEMRLibraryTests
         End Using
     End Function
 
-    ''' <summary>Makes a hospital form the way the designer's FormSave stores one: the attribute it
-    ''' uses, its layout saved from a spread and compressed (mrf_etc3 '2'), and its attribute XML
-    ''' under the root F&lt;code&gt;.</summary>
+    ''' <summary>Makes a hospital form in the designer (clsEMRNewViewer.EMRFormEdit): code, name, a
+    ''' title cell and one attribute on it, saved with 저장. The attribute's definition is the one the
+    ''' attribute screen keeps in mrattr.</summary>
     Friend Shared Sub MakeHospitalForm(code As String, name As String, attr As String)
         Using cmd As New MySqlCommand("REPLACE INTO emr.mrattr (mra_code, mra_name, mra_mrdname, mra_type, mra_length) VALUES (@c, @n, 'L18', 'TEXT', 20)", myCon)
             cmd.Parameters.AddWithValue("@c", "0000018001") : cmd.Parameters.AddWithValue("@n", attr)
             cmd.ExecuteNonQuery()
         End Using
-        Dim ss7 = Path.Combine(BasePath, "temp", "form", "F" & code & ".ss7")
-        Directory.CreateDirectory(Path.GetDirectoryName(ss7))
-        Using spr As New FpSpread
-            spr.Sheets.Add(New SheetView With {.RowCount = 3, .ColumnCount = 3})
-            spr.ActiveSheet.Cells(0, 0).Value = "L18 제목"
-            spr.ActiveSheet.Cells(1, 1).Value = ""
-            spr.Save(ss7, False)
+        Using ui As New Ui
+            Dim viewer As New clsEMRNewViewer
+            viewer.EMRFormEdit(WSREC, WKSREC, myCon, New pelnodexVarSetup.clsVarSetup.userRecord With {.ID = "admin"})
+            Dim designer = Application.OpenForms.OfType(Of FrmEMRFormMake)().Single()
+            Try
+                designer.txtMRFCode.Text = code
+                designer.txtMRFName.Text = name
+                With designer.sprForm.ActiveSheet
+                    .RowCount = 3 : .ColumnCount = 3
+                    .Cells(0, 0).Value = "L18 제목"
+                End With
+                With designer.sprAttribute.ActiveSheet
+                    For Each c In {(0, attr), (1, "TEXT"), (2, "TEXT"), (3, "1"), (4, "1"), (5, "20")}
+                        .Cells(0, c.Item1).Value = c.Item2
+                    Next
+                End With
+                designer.cmdSave.PerformClick()
+            Finally
+                designer.Close()
+            End Try
         End Using
-        Dim doc As New XmlDocument
-        doc.InsertBefore(doc.CreateProcessingInstruction("xml", "version=""1.0"" encoding=""ks_c_5601-1987"" "), doc.ChildNodes.Item(0))
-        Dim root = doc.CreateElement("F" & code)
-        doc.AppendChild(root)
-        Dim el = doc.CreateElement(attr)
-        root.AppendChild(el)
-        For Each kv In {("Name", attr), ("Type", "TEXT"), ("InputType", "TEXT"), ("Row", "1"), ("Col", "1"), ("Size", "20"), ("Value", "")}
-            pelnodexModCommon.EMRFormData.InsertAttribute(doc, el, kv.Item1, kv.Item2)
-        Next
-        Using cmd As New MySqlCommand("REPLACE INTO emr.mrform (mrf_code, mrf_name, mrf_formname, mrf_symd, mrf_eymd, mrf_file, mrf_xml, mrf_etc3) VALUES (@c, @n, @n, @s, '99991231', @f, @x, '2')", myCon)
-            cmd.Parameters.AddWithValue("@c", code) : cmd.Parameters.AddWithValue("@n", name)
-            cmd.Parameters.AddWithValue("@s", Format(Now, "yyyyMMdd"))
-            cmd.Parameters.Add("@f", MySqlDbType.LongBlob).Value = CompressByte(ss7)
-            cmd.Parameters.AddWithValue("@x", doc.OuterXml)
-            cmd.ExecuteNonQuery()
-        End Using
+        Assert.Equal(1, Db.Rows($"SELECT 1 FROM mrform WHERE mrf_code = '{code}' AND mrf_xml LIKE '%{attr}%'", "emr").Rows.Count)
     End Sub
 
     ''' <summary>Opens a dialog through <paramref name="open"/> (the screen's ShowDialog) and, once
