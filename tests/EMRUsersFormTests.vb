@@ -32,10 +32,10 @@ Public Class EMRUsersFormTests
                 Using ui As New Ui With {.Answer = DialogResult.Yes}
                     Dim f As New FrmEMRUsersForm
                     f.Show()
-                    For Each user In Users
+                    For Each uid As String In Users
                         f.tabUser.SelectedTabIndex = 1
-                        DoubleClick(f.sprUsers, FindRow(f.sprUsers.ActiveSheet, 0, user))
-                        Assert.Equal(user, f.txtId.Text)
+                        DoubleClick(f.sprUsers, FindRow(f.sprUsers.ActiveSheet, 0, uid))
+                        Assert.Equal(uid, f.txtId.Text)
                         f.tabUser.SelectedTabIndex = 2
                         For Each code In Codes
                             DoubleClick(f.sprUsers, FindRow(f.sprUsers.ActiveSheet, 1, code))
@@ -55,10 +55,10 @@ Public Class EMRUsersFormTests
                     ' Opened anew, the registered users list both, each with what was saved.
                     Dim again As New FrmEMRUsersForm
                     again.Show()
-                    For Each user In Users
-                        DoubleClick(again.sprUsers, FindRow(again.sprUsers.ActiveSheet, 0, user))
+                    For Each uid As String In Users
+                        DoubleClick(again.sprUsers, FindRow(again.sprUsers.ActiveSheet, 0, uid))
                         Dim listed = Enumerable.Range(0, again.sprList.ActiveSheet.RowCount).Select(Function(r) again.sprList.ActiveSheet.GetText(r, 1)).ToArray()
-                        Assert.Equal(If(user = "L11a", Codes, {Codes(1)}), listed)
+                        Assert.Equal(If(uid = "L11a", Codes, {Codes(1)}), listed)
                     Next
                     again.Close()
 
