@@ -49,6 +49,15 @@ Public Class ServerEMRLibraryTests
                                 End With
                                 f.cmdUpload.PerformClick()
                                 seen.AddRange(ui.Seen)
+                                ' The same name in the same class again is refused before anything is sent.
+                                Raise(f.sprLocalList, "CellDoubleClick", New CellClickEventArgs(f.sprLocalList.GetRootWorkbook(), row, 1, 0, 0, MouseButtons.Left, False, False))
+                                With f.sprUploadlist.Sheets(0)
+                                    .Cells(0, .Columns("대분류").Index).Value = LClass
+                                    .Cells(0, .Columns("중분류").Index).Value = MClass
+                                End With
+                                ui.Seen.Clear()
+                                f.cmdUpload.PerformClick()
+                                Assert.Equal({"서버에 동일한 분류로 서식이름이 (" & FormName & ")인 서식이 있습니다. 이름을 변경해주세요."}, ui.Seen)
                             End Using
                         End Sub)
                     Assert.Contains("서식이 정상적으로 업로드되었습니다.", seen)
