@@ -138,6 +138,7 @@ Namespace FarPoint.Win.Spread
             Dim x = 2
             For i = 0 To Sheets.Count - 1
                 Dim w = TabWidth(i)
+                If w = 0 Then Continue For
                 Dim rc = New Rectangle(x, y, w, TabStripHeight - 2)
                 g.FillRectangle(If(i = ActiveSheetIndex, Brushes.White, SystemBrushes.ControlLight), rc)
                 g.DrawRectangle(SystemPens.ControlDark, rc)
@@ -536,7 +537,7 @@ Namespace FarPoint.Win.Spread
             If TypeOf ct Is ComboBoxCellType Then
                 Dim cct = DirectCast(ct, ComboBoxCellType)
                 Dim cb As New ComboBox With {.DropDownStyle = If(cct.Editable, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)}
-                If cct.Items IsNot Nothing Then cb.Items.AddRange(cct.Items.Cast(Of Object).ToArray())
+                If cct.Items IsNot Nothing Then cb.Items.AddRange(cct.Items.Cast(Of Object).Select(Function(x) If(x, "")).ToArray())
                 If cct.ListWidth > 0 Then cb.DropDownWidth = cct.ListWidth
                 cb.MaxDropDownItems = Math.Max(1, cct.MaxDrop)
                 Dim cur = cell.Text
@@ -624,7 +625,13 @@ Namespace FarPoint.Win.Spread
             FinishEdit(False)
         End Sub
 
-        Private Sub FinishEdit(commit As Boolean)
+        ''' <summary>Focus going to a control outside the spread ends the edit and keeps its text.</summary>
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            If _editor IsNot Nothing Then FinishEdit(True, False)
+            MyBase.OnLeave(e)
+        End Sub
+
+        Private Sub FinishEdit(commit As Boolean, Optional refocus As Boolean = True)
             Dim ed = _editor
             If ed Is Nothing Then Return
             _editor = Nothing
@@ -643,7 +650,7 @@ Namespace FarPoint.Win.Spread
             RemoveHandler ed.KeyDown, AddressOf EditorKeyDown
             Controls.Remove(ed)
             ed.Dispose()
-            If Not Focused AndAlso Visible Then Focus()
+            If refocus AndAlso Not Focused AndAlso Visible Then Focus()
             Invalidate()
             RaiseEvent EditModeOff(Me, EventArgs.Empty)
         End Sub
