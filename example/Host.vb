@@ -23,6 +23,7 @@ Module Host
         WSREC.DBEtc = ini("db_kind")
         WSREC.JinryoDir = ini("jinryo_dir")
         WSREC.MisDir = ini("mis_dir")
+        WSREC.Setup56 = ini("image_folder")
         For i = 0 To WKSREC.Length - 1
             WKSREC(i) = New KwaSuRec
         Next
@@ -38,6 +39,7 @@ Module Host
         Dim m = pelnodexModCommon.MemberData.GetModel(user.ID, "*", "")
         user.Name = m.name : user.Bu = m.bu : user.Part = m.part : user.Jinchal = m.jinchal
         USERNAME = user.ID
+        welneLor.modEMRNewViewer.eUsrR = user
 
         ' A method that fills or reads the caller's own spread gets one of the host's, shown after the call.
         Dim spread As New FarPoint.Win.Spread.FpSpread With {.Dock = DockStyle.Fill}
