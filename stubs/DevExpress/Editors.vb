@@ -69,6 +69,7 @@ Namespace Global.DevExpress.XtraEditors
                     If other IsNot Me AndAlso other.Properties.RadioGroupIndex = Properties.RadioGroupIndex Then other.Checked = False
                 Next
             End If
+            If Properties.IsLoading Then Return
             MyBase.OnCheckedChanged(e)
             RaiseEvent EditValueChanged(Me, e)
         End Sub
@@ -258,6 +259,15 @@ Namespace Global.DevExpress.XtraEditors
             CheckSelected()
         End Sub
 
+        ''' <summary>The buttons share the width as it is now (the designer sets the size after the items).</summary>
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            Dim n = Controls.Count
+            For i = 0 To n - 1
+                Controls(i).Bounds = New Rectangle(i * Width \ n, 0, Width \ n, Height)
+            Next
+        End Sub
+
         Private Sub CheckSelected()
             mBuilding = True
             For Each rb In Controls.OfType(Of RadioButton)()
@@ -367,9 +377,13 @@ Namespace Global.DevExpress.XtraEditors.Repository
     Public Class RepositoryItem
         Implements ISupportInitialize
         Public ReadOnly Property Appearance As New AppearanceObject
+        ''' <summary>True between BeginInit and EndInit: the editor raises no change events meanwhile.</summary>
+        Public ReadOnly Property IsLoading As Boolean
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _IsLoading = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _IsLoading = False
         End Sub
     End Class
 

@@ -98,32 +98,35 @@ End Namespace
 
 Namespace Global.DevExpress.Utils
 
-    ''' <summary>A panel that pops up below its owner control when ShowBeakForm is called.</summary>
+    ''' <summary>A panel that pops up below its owner control when ShowBeakForm is called, over the other controls of
+    ''' the form, and hides again when the focus leaves it.</summary>
     Public Class FlyoutPanel
         Inherits Panel
         Implements ISupportInitialize
-        Private mDrop As ToolStripDropDown
         Public Property OwnerControl As Control
 
-        Public Sub ShowBeakForm()
-            If mDrop Is Nothing Then
-                Dim size = Me.Size
-                Parent?.Controls.Remove(Me)
-                Dim host As New ToolStripControlHost(Me) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = size}
-                mDrop = New ToolStripDropDown With {.Padding = Padding.Empty}
-                mDrop.Items.Add(host)
-            End If
-            Visible = True
-            If OwnerControl IsNot Nothing Then
-                mDrop.Show(OwnerControl, New Point(0, OwnerControl.Height))
-            Else
-                mDrop.Show(Cursor.Position)
-            End If
+        ''' <summary>Hidden where the designer placed it until ShowBeakForm pops it up.</summary>
+        Public Sub New()
+            MyBase.Visible = False
         End Sub
 
-        Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then mDrop?.Dispose()
-            MyBase.Dispose(disposing)
+        Public Sub ShowBeakForm()
+            Dim form = If(OwnerControl?.FindForm(), FindForm())
+            If form IsNot Nothing AndAlso Parent IsNot form Then
+                Parent?.Controls.Remove(Me)
+                form.Controls.Add(Me)
+            End If
+            Dim at = If(OwnerControl IsNot Nothing, OwnerControl.PointToScreen(New Point(0, OwnerControl.Height)), Cursor.Position)
+            If Parent IsNot Nothing Then Location = Parent.PointToClient(at)
+            BorderStyle = BorderStyle.FixedSingle
+            Visible = True
+            BringToFront()
+            SelectNextControl(Me, True, True, True, True)
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            Visible = False
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
