@@ -62,8 +62,8 @@ Public Class ChartingTests
         EmrFieldModel.SaveRowColOfIncomplete(FormCode, New Dictionary(Of String, Tuple(Of Integer, Integer)) From {{"증상", Tuple.Create(0, 1)}})
         Exec("emr", "REPLACE INTO emrusersform (euf_user, euf_seq, euf_mrfcode, euf_mrfname) VALUES (@u, 1, @c, @n)", "@u", UserId, "@c", FormCode, "@n", FormName)
         ' The text area's attribute (as the attribute screen stores it) with its tool buttons.
-        Exec("emr", "REPLACE INTO mrattr (mra_code, mra_name, mra_type, mra_multiline) VALUES ('I13A01', 'I13증상', 'TEXTAREA', '1')")
-        Exec("emr", "REPLACE INTO mrattrsitem (mrai_code, mrai_sequence, mrai_item) VALUES ('I13A01', 1, '약속코드조회'), ('I13A01', 2, '약속코드등록')")
+        Exec("emr", "REPLACE INTO mrattr (mra_code, mra_name, mra_type, mra_multiline) VALUES ('0000013001', 'I13증상', 'TEXTAREA', '1')")
+        Exec("emr", "REPLACE INTO mrattrsitem (mrai_code, mrai_sequence, mrai_item) VALUES ('0000013001', 1, '약속코드조회'), ('0000013001', 2, '약속코드등록')")
         Exec(WSREC.DBDir, "REPLACE INTO wj (wj_chart, wj_suname, wj_sex, wj_birthday) VALUES (@c, '김환자', 'M', '19860301')", "@c", Chart)
         Exec(WSREC.DBDir, "REPLACE INTO member (user_id, user_name, user_part) VALUES (@u, '이간호', '1')", "@u", UserId)
         Exec(WSREC.DBDir, "REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_select, auth_insert, auth_update, auth_delete, auth_print) " &
@@ -209,6 +209,7 @@ Public Class ChartingTests
         Dim el = "증상I17"
         Sta.Run(Sub()
                     Db.Open()
+                    WSREC.DBEtc = "3"   ' the host's part: the hospital database's kind (MySQL)
                     My_EXECUTE(myCon, "DELETE FROM mrso WHERE mrs_element = '" & el & "'", "emr")
                     Dim seen As New List(Of String)
                     Dim steps As New Queue(Of Action(Of welneLor.FrmEMRSo))

@@ -16,7 +16,7 @@ Namespace Global.pelnodexVarSetup
         ''' <summary>The module's environment record: database names, folders and setup values.</summary>
         Public Class SuRec
             Public DBDir As String = ""
-            Public DBEtc As String = "3"
+            Public DBEtc As String = ""
             Public MisDir As String = ""
             Public JinryoDir As String = ""
             Public Setup2 As String = ""
