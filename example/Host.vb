@@ -65,8 +65,12 @@ Module Host
                 End Function).ToArray()
             Dim result = method.Invoke(target, values)
             If result IsNot Nothing Then Console.WriteLine(result)
+            For Each p In method.GetParameters().Where(Function(x) x.ParameterType.IsByRef AndAlso Not known.ContainsKey(x.ParameterType.GetElementType()))
+                Console.WriteLine(p.Name & " = " & CStr(values(p.Position)))
+            Next
             If method.GetParameters().Any(Function(p) p.Name = "sprObj" OrElse p.ParameterType Is GetType(FarPoint.Win.Spread.FpSpread)) Then
                 Dim frm As New Form With {.Text = args(0), .Width = 1000, .Height = 700}
+                spread.Visible = True
                 frm.Controls.Add(spread)
                 frm.Show()
             End If
