@@ -15,7 +15,7 @@ Partial Public Class FrmEMRAttr
     ''' <summary>
     ''' 폼 로드 이벤트
     ''' </summary>
-    Private Sub FrmEMRBase_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmEMRBase_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         modComSpread.SpreadSetCursor(Me)
 
         SpreadClearWithItems()

@@ -153,10 +153,10 @@ Partial Public Class FrmEMRAttr
         Dim dt As DataTable = Nothing
         Dim SQL As String = ""
 
-        ' A "Y" flag reads the server table over svCon; any other value reads the local mrattr
-        ' table over myCon.
-        Dim strTable As String = If(RtnDefaultGubun.chkDefaultGubunEMR.Equals("Y"), "svmrattr", "mrattr")
-        Dim strPre As String = If(RtnDefaultGubun.chkDefaultGubunEMR.Equals("Y"), "svemrform", "emr")
+        ' The form library's screen (ServerGubun) reads the server table over svCon; the designer
+        ' reads the local mrattr table over myCon.
+        Dim strTable As String = If(ServerGubun, "svmrattr", "mrattr")
+        Dim strPre As String = If(ServerGubun, "svemrform", "emr")
 
         Clear()
 
@@ -168,7 +168,7 @@ Partial Public Class FrmEMRAttr
         ' the quote, e.g. O'Brien becomes O''Brien and a\b becomes a\\b.
         SQL = SQL & " WHERE mra_name = '" & Replace(Replace(Name, "\", "\\"), "'", "''") & "' "
 
-        dt = modCommon.My_SELECT(If(RtnDefaultGubun.chkDefaultGubunEMR.Equals("Y"), svCon, myCon), SQL, strPre)
+        dt = modCommon.My_SELECT(If(ServerGubun, svCon, myCon), SQL, strPre)
         ' With no match the form stays cleared but keeps the typed name, so a new attribute can be
         ' entered under it. pFrn is not set on this path and keeps its value from an earlier call.
         If dt.Rows.Count = 0 Then
@@ -205,9 +205,9 @@ Partial Public Class FrmEMRAttr
         mraWidth = dt.Rows(0)("mra_width")
         mraHeight = dt.Rows(0)("mra_height")
 
-        ' This block runs only when the flag is exactly "N". Otherwise mraCode stays empty and the
+        ' This block runs only for the local table. On the server mraCode stays empty and the
         ' code label, class and date fields keep their cleared values.
-        If RtnDefaultGubun.chkDefaultGubunEMR.Equals("N") Then
+        If Not ServerGubun Then
             mraCode = Trim(dt.Rows(0)("mra_code") & "")
             mrdCode = Trim(dt.Rows(0)("mra_mrdcode") & "")
 
@@ -374,7 +374,7 @@ Partial Public Class FrmEMRAttr
             SQL = ""
             ' Local items are keyed by attribute code and server items by attribute name. Both are
             ' returned in sequence order.
-            If RtnDefaultGubun.chkDefaultGubunEMR.Equals("N") Then
+            If Not ServerGubun Then
                 SQL = " SELECT mrai_item, mrai_sequence FROM mrattrsitem "
                 SQL = SQL & " WHERE mrai_code = '" & Replace(Replace(mraCode, "\", "\\"), "'", "''") & "' "
                 SQL = SQL & " ORDER BY mrai_sequence ASC "

@@ -67,7 +67,7 @@ Partial Public Class FrmEMRAttr
     ''' Releases the database connection when the window closes. If no connection was ever assigned,
     ''' svCon stays Nothing and there is nothing to release.
     ''' </summary>
-    Private Sub FrmEMRAttr_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub FrmEMRAttr_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
 
         If svCon IsNot Nothing Then
@@ -89,7 +89,7 @@ Partial Public Class FrmEMRAttr
     ''' Makes Enter and the arrow keys step through the fields. Focus follows the controls' TabIndex
     ''' order, so reordering fields means reordering tab indexes.
     ''' </summary>
-    Private Sub FrmEMRBase_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub FrmEMRBase_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         Select Case e.KeyCode
 
