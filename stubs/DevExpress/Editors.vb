@@ -25,6 +25,13 @@ Namespace Global.DevExpress.XtraEditors
         Public Sub New()
             TextAlign = ContentAlignment.MiddleLeft
         End Sub
+
+        ''' <summary>Text taller than the label is drawn clipped to it, as the real control does, instead of being left out.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            If TextRenderer.MeasureText(Text, Font).Height <= ClientSize.Height Then MyBase.OnPaint(e) : Return
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
+                                  TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.NoClipping Or TextFormatFlags.NoPadding)
+        End Sub
     End Class
 
     Public Class SimpleButton

@@ -388,6 +388,11 @@ Namespace FarPoint.Win.Spread
             Return MyBase.IsInputKey(keyData)
         End Function
 
+        ''' <summary>A typed character starts editing the active cell; it is never taken as a button's mnemonic.</summary>
+        Protected Overrides Function IsInputChar(charCode As Char) As Boolean
+            Return True
+        End Function
+
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             Dim sv = ActiveSheet
             If sv Is Nothing Then MyBase.OnKeyDown(e) : Return
