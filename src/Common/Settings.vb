@@ -77,15 +77,6 @@ Namespace Global.pelnodexModCommon
         End Property
     End Class
 
-    ''' <summary>Whether the attributes are kept in the central form library ("Y") or in the hospital's database ("N").</summary>
-    Public Class RtnDefaultGubun
-        Public Shared ReadOnly Property chkDefaultGubunEMR As String
-            Get
-                Return If(BaseListR.Flag("EMR서식", "기본서식서버"), "Y", "N")
-            End Get
-        End Property
-    End Class
-
     ''' <summary>Client settings kept in the client ini, section SETTINGS.</summary>
     Public Class SettingsBase(Of T)
         Public Shared Function GetValue(key As String) As T
