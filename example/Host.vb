@@ -59,11 +59,21 @@ Module Host
                     Dim t = If(p.ParameterType.IsByRef, p.ParameterType.GetElementType(), p.ParameterType)
                     If known.ContainsKey(t) Then Return known(t)
                     If p.Name = "sprObj" Then Return spread
+                    If t Is GetType(AxFPSpreadADO.AxfpSpread) Then
+                        Dim ax As New AxFPSpreadADO.AxfpSpread
+                        If rest.Count > 0 Then ax.LoadFromFile(rest.Dequeue())
+                        Return ax
+                    End If
+                    If t Is GetType(Drawing.Image) Then Return If(rest.Count > 0, Drawing.Image.FromFile(rest.Dequeue()), Nothing)
                     If rest.Count > 0 Then Return Convert.ChangeType(rest.Dequeue(), t)
                     If p.IsOptional Then Return p.DefaultValue
                     Return If(t.IsValueType, Activator.CreateInstance(t), Nothing)
                 End Function).ToArray()
             Dim result = method.Invoke(target, values)
+            If TypeOf result Is Drawing.Image Then
+                CType(result, Drawing.Image).Save("result.png")
+                result = "result.png"
+            End If
             If result IsNot Nothing Then Console.WriteLine(result)
             For Each p In method.GetParameters().Where(Function(x) x.ParameterType.IsByRef AndAlso Not known.ContainsKey(x.ParameterType.GetElementType()))
                 Console.WriteLine(p.Name & " = " & CStr(values(p.Position)))
