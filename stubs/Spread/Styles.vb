@@ -10,9 +10,6 @@ Namespace FarPoint.Win
             Me.Style = style
             Me.Color = color
         End Sub
-        Public Sub New(color As Color, width As Integer)
-            Me.New(If(width > 1, ComplexBorderSideStyle.MediumLine, ComplexBorderSideStyle.ThinLine), color)
-        End Sub
         Public Property Style As ComplexBorderSideStyle
         Public Property Color As Color
         Public ReadOnly Property Width As Integer
@@ -29,17 +26,11 @@ Namespace FarPoint.Win
 
     ''' <summary>Border of a cell: four sides, any of them Nothing for no line.</summary>
     Public Class ComplexBorder
-        Public Sub New(side As ComplexBorderSide)
-            Me.New(side, side, side, side)
-        End Sub
         Public Sub New(left As ComplexBorderSide, top As ComplexBorderSide, right As ComplexBorderSide, bottom As ComplexBorderSide)
             Me.Left = left
             Me.Top = top
             Me.Right = right
             Me.Bottom = bottom
-        End Sub
-        Public Sub New(left As ComplexBorderSide, top As ComplexBorderSide, right As ComplexBorderSide, bottom As ComplexBorderSide, inside As ComplexBorderSide)
-            Me.New(left, top, right, bottom)
         End Sub
         Public Sub New(left As ComplexBorderSide, top As ComplexBorderSide, right As ComplexBorderSide, bottom As ComplexBorderSide, diagonal As ComplexBorderSide, diagonalUp As Boolean, diagonalDown As Boolean)
             Me.New(left, top, right, bottom)
@@ -118,16 +109,11 @@ Namespace FarPoint.Win.Spread
         Public Sub New(name As String)
             Me.Name = name
         End Sub
-        Public Sub New(name As String, parent As String)
-            Me.Name = name
-            Me.Parent = parent
-        End Sub
         Public Property Name As String = ""
         Public Property Parent As String = ""
         Public Property BackColor As Color = Color.Empty
         Public Property ForeColor As Color = Color.Empty
         Public Property LockBackColor As Color = Color.Empty
-        Public Property LockForeColor As Color = Color.Empty
         Public Property NoteIndicatorColor As Color = Color.Red
         Public Property HorizontalAlignment As CellHorizontalAlignment = CellHorizontalAlignment.General
         Public Property VerticalAlignment As CellVerticalAlignment = CellVerticalAlignment.General
@@ -135,19 +121,12 @@ Namespace FarPoint.Win.Spread
         Public Property Font As Font
         Public Property CellType As FarPoint.Win.Spread.CellType.ICellType
         Public Property Renderer As Object
-        Public Property Border As FarPoint.Win.ComplexBorder
         Public Property VisualStyles As FarPoint.Win.VisualStyles = FarPoint.Win.VisualStyles.Auto
         Public Property NoteStyle As NoteStyle = NoteStyle.PopupNote
-        Public Property CanFocus As Boolean = True
     End Class
 
     Public Class NamedStyleCollection
         Inherits List(Of NamedStyle)
-        Default Public Overloads ReadOnly Property Item(name As String) As NamedStyle
-            Get
-                Return Find(Function(s) s.Name = name)
-            End Get
-        End Property
     End Class
 
     ''' <summary>Grid line kind and colour.</summary>
@@ -158,9 +137,6 @@ Namespace FarPoint.Win.Spread
         Public Sub New(type As GridLineType, color As Color)
             Me.Type = type
             Me.Color = color
-        End Sub
-        Public Sub New(type As GridLineType, color As Color, highlightColor As Color, shadowColor As Color, width As Integer)
-            Me.New(type, color)
         End Sub
         Public ReadOnly Property Type As GridLineType
         Public ReadOnly Property Color As Color
@@ -205,7 +181,6 @@ Namespace FarPoint.Win.Spread
 
     ''' <summary>The skins offered by name; header colour is what the stand-in draws with.</summary>
     Public NotInheritable Class DefaultSpreadSkins
-        Public Shared ReadOnly Property [Default] As New SpreadSkin("Default", SystemColors.Control)
         Public Shared ReadOnly Property Office2007 As New SpreadSkin("Office2007", Color.FromArgb(228, 236, 247))
         Public Shared ReadOnly Property Office2013 As New SpreadSkin("Office2013", Color.FromArgb(243, 243, 243))
         Public Shared ReadOnly Property Office2016White As New SpreadSkin("Office2016White", Color.FromArgb(241, 241, 241))
@@ -222,7 +197,6 @@ Namespace FarPoint.Win.Spread
 
     Public NotInheritable Class DefaultSkins
         Public Shared ReadOnly Property [Default] As New SheetSkin("Default")
-        Public Shared ReadOnly Property Classic As New SheetSkin("Classic")
     End Class
 
     Public Class StatusBarSkin
@@ -259,17 +233,6 @@ Namespace FarPoint.Win.Spread
     End Class
 
     Public Class EnhancedScrollBarRenderer
-        Public Property ArrowColor As Color
-        Public Property ArrowHoveredColor As Color
-        Public Property ArrowSelectedColor As Color
-        Public Property ButtonBackgroundColor As Color
-        Public Property ButtonBorderColor As Color
-        Public Property ButtonHoveredBackgroundColor As Color
-        Public Property ButtonHoveredBorderColor As Color
-        Public Property ButtonSelectedBackgroundColor As Color
-        Public Property ButtonSelectedBorderColor As Color
-        Public Property TrackBarBackgroundColor As Color
-        Public Property TrackBarSelectedBackgroundColor As Color
     End Class
 
     Public Class FlatScrollBarRenderer
@@ -328,9 +291,6 @@ Namespace FarPoint.Win.Spread
             Me.KeyCode = keyCode
             Me.Modifiers = modifiers
         End Sub
-        Public Sub New(keyCode As Keys, modifiers As Keys, onKeyRelease As Boolean)
-            Me.New(keyCode, modifiers)
-        End Sub
         Public Sub New(keyChar As Char)
             Me.KeyChar = keyChar
         End Sub
@@ -353,18 +313,12 @@ Namespace FarPoint.Win.Spread
         Public Sub Put(key As Keystroke, action As Object)
             If action Is Nothing Then _map.Remove(key) Else _map(key) = action
         End Sub
-        Public Sub Remove(key As Keystroke)
-            _map.Remove(key)
-        End Sub
         Public Function [Get](key As Keystroke) As Object
             Dim a As Object = Nothing
             If _map.TryGetValue(key, a) Then Return a
             If Parent IsNot Nothing Then Return Parent.Get(key)
             Return Nothing
         End Function
-        Public Sub Clear()
-            _map.Clear()
-        End Sub
     End Class
 
 End Namespace
