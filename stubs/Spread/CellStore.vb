@@ -339,16 +339,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property Note As String
-            Get
-                Dim d = Data
-                Return If(d Is Nothing OrElse d.Note Is Nothing, "", d.Note)
-            End Get
-            Set(v As String)
-                Apply(Sub(d) d.Note = v)
-            End Set
-        End Property
-
         Public Property CellType As ICellType
             Get
                 Dim d = Data
@@ -365,15 +355,6 @@ Namespace FarPoint.Win.Spread
             End Get
             Set(v As Boolean)
                 Apply(Sub(d) d.Locked = v)
-            End Set
-        End Property
-
-        Public Property CanFocus As Boolean
-            Get
-                Return Area.Resolve(Of Boolean?)(R1, C1, Function(d) d.CanFocus, Function(v) v.HasValue, True).Value
-            End Get
-            Set(v As Boolean)
-                Apply(Sub(d) d.CanFocus = v)
             End Set
         End Property
 
@@ -495,9 +476,6 @@ Namespace FarPoint.Win.Spread
         End Property
         Public Function [Get](row As Integer, column As Integer) As Cell
             Return Item(row, column)
-        End Function
-        Public Function [Get](row As Integer, column As Integer, row2 As Integer, column2 As Integer) As Cell
-            Return Item(row, column, row2, column2)
         End Function
     End Class
 
@@ -772,7 +750,6 @@ Namespace FarPoint.Win.Spread
         End Property
 
         Public Property AllowAutoFilter As Boolean
-        Public Property AllowAutoSort As Boolean
 
         ''' <summary>Width that fits the widest text of the column.</summary>
         Public Function GetPreferredWidth() As Single
@@ -790,11 +767,6 @@ Namespace FarPoint.Win.Spread
                 Return New Row(_area, index, index)
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer, index2 As Integer) As Row
-            Get
-                Return New Row(_area, index, index2)
-            End Get
-        End Property
         Public Function [Get](index As Integer) As Row
             Return Item(index)
         End Function
@@ -803,20 +775,6 @@ Namespace FarPoint.Win.Spread
                 Return New Row(_area, 0, 0, True)
             End Get
         End Property
-        Public Property Count As Integer
-            Get
-                Return _area.RowCount
-            End Get
-            Set(value As Integer)
-                _area.RowCount = value
-            End Set
-        End Property
-        Public Sub Add(index As Integer, count As Integer)
-            _area.Sheet.InsertLines(_area, True, index, count)
-        End Sub
-        Public Sub Remove(index As Integer, count As Integer)
-            _area.Sheet.RemoveLines(_area, True, index, count)
-        End Sub
     End Class
 
     Public Class Columns
@@ -854,20 +812,6 @@ Namespace FarPoint.Win.Spread
                 Return New Column(_area, 0, 0, True)
             End Get
         End Property
-        Public Property Count As Integer
-            Get
-                Return _area.ColumnCount
-            End Get
-            Set(value As Integer)
-                _area.ColumnCount = value
-            End Set
-        End Property
-        Public Sub Add(index As Integer, count As Integer)
-            _area.Sheet.InsertLines(_area, False, index, count)
-        End Sub
-        Public Sub Remove(index As Integer, count As Integer)
-            _area.Sheet.RemoveLines(_area, False, index, count)
-        End Sub
     End Class
 
     ''' <summary>A header or footer part of a sheet.</summary>
@@ -915,7 +859,6 @@ Namespace FarPoint.Win.Spread
 
     Public Class FilterBarInfo
         Public Property DefaultStyle As New NamedStyle
-        Public Property Visible As Boolean
     End Class
 
 End Namespace

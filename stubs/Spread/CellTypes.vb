@@ -112,7 +112,6 @@ Namespace FarPoint.Win.Spread.CellType
     Public Class ComboBoxCellType
         Inherits CellTypeBase
         Public Property Items As String() = New String() {}
-        Public Property ItemData As String()
         Public Property Editable As Boolean
         Public Property ListWidth As Integer
         Public Property MaxDrop As Integer = 8
@@ -125,7 +124,6 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property Caption As String = ""
         Public Property TextTrue As String = ""
         Public Property TextFalse As String = ""
-        Public Property ThreeState As Boolean
         Public Property Picture As New FarPoint.Win.CheckBoxPicture
         Public Property FocusRectangle As FarPoint.Win.FocusRectangle
 
@@ -153,14 +151,12 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property Text As String = ""
         Public Property ButtonColor As Color = SystemColors.Control
         Public Property ButtonColor2 As Color = SystemColors.Control
-        Public Property Picture As Image
     End Class
 
     ''' <summary>Shows the Image held in the cell value.</summary>
     Public Class ImageCellType
         Inherits CellTypeBase
         Public Property Style As FarPoint.Win.RenderStyle = FarPoint.Win.RenderStyle.Normal
-        Public Property TransparencyColor As Color = Color.Empty
     End Class
 
     ''' <summary>A cell with no content of its own.</summary>
@@ -216,15 +212,10 @@ Namespace FarPoint.Win.Spread.CellType
         Inherits EnhancedRowHeaderRenderer
         Public Sub New()
         End Sub
-        Public Sub New(activeColor As Color, normalColor As Color)
-            BackColor = normalColor
-            DarkColor = activeColor
-        End Sub
     End Class
 
     Public Class FlatCornerHeaderRenderer
         Inherits EnhancedRowHeaderRenderer
-        Public Property GridLineColor As Color
     End Class
 
 End Namespace
@@ -256,8 +247,6 @@ Namespace GrapeCity.Win.Spread.InputMan.CellType
     Public Class GcNumberCellType
         Inherits FarPoint.Win.Spread.CellType.NumberCellType
         Public Property ClearCollection As Boolean
-        Public Property BackgroundImage As FarPoint.Win.Picture
-        Public ReadOnly Property ShortcutKeys As New ShortcutDictionary
         Public Sub New()
             FixedPoint = False
         End Sub

@@ -7,16 +7,6 @@ Namespace FarPoint.Win.Spread
             Me.Owner = owner
         End Sub
         Public ReadOnly Property Owner As FpSpread
-        Public ReadOnly Property Sheets As SheetViewCollection
-            Get
-                Return Owner.Sheets
-            End Get
-        End Property
-        Public ReadOnly Property ActiveSheetIndex As Integer
-            Get
-                Return Owner.ActiveSheetIndex
-            End Get
-        End Property
     End Class
 
     Public Class CellClickEventArgs

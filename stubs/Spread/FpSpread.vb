@@ -146,9 +146,6 @@ Namespace FarPoint.Win.Spread
         Public Property TextTipPolicy As TextTipPolicy
         Public Property NamedStyles As New NamedStyleCollection
         Public Property BorderStyle As BorderStyle = BorderStyle.Fixed3D
-        Public Property ScrollBarTrackPolicy As Integer
-        Public Property AllowDragDrop As Boolean
-        Public Property ClipboardOptions As Integer
 
         Public Property ActiveSheetIndex As Integer
             Get
@@ -187,12 +184,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public ReadOnly Property EditingControl As Control
-            Get
-                Return _editor
-            End Get
-        End Property
-
         Public Function GetRootWorkbook() As SpreadView
             Return New SpreadView(Me)
         End Function
@@ -224,9 +215,6 @@ Namespace FarPoint.Win.Spread
 #Region "Viewport"
         Public Function GetViewportTopRow(viewportIndex As Integer) As Integer
             Return _top
-        End Function
-        Public Function GetViewportLeftColumn(viewportIndex As Integer) As Integer
-            Return _left
         End Function
         Public Function GetViewportBottomRow(viewportIndex As Integer) As Integer
             Dim sv = ActiveSheet
@@ -264,9 +252,6 @@ Namespace FarPoint.Win.Spread
             If _editor IsNot Nothing Then PlaceEditor()
             Invalidate()
             RaiseEvent LeftChange(Me, New LeftChangeEventArgs(old, column))
-        End Sub
-
-        Public Sub SetActiveViewport(rowViewport As Integer, columnViewport As Integer)
         End Sub
 
         Public Sub SetActiveViewport(sheetIndex As Integer, rowViewport As Integer, columnViewport As Integer)

@@ -259,10 +259,6 @@ Namespace FarPoint.Win.Spread
             Next
         End Sub
 
-        Public Sub PrintSheet(sheet As SheetView)
-            PrintSheet(Sheets.IndexOf(sheet))
-        End Sub
-
         ''' <summary>Prints a sheet of the given spread, reporting a print failure in a message instead of throwing.</summary>
         Public Sub SafePrint(spread As FpSpread, sheetIndex As Integer)
             Try

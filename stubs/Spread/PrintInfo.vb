@@ -20,8 +20,6 @@ Namespace FarPoint.Win.Spread
         Public Property Right As Integer = 50
         Public Property Top As Integer = 50
         Public Property Bottom As Integer = 50
-        Public Property Header As Integer
-        Public Property Footer As Integer
     End Class
 
     ''' <summary>A smart-print rule: try scale factors from StartFactor down to EndFactor by Interval until the sheet fits.</summary>
@@ -64,8 +62,6 @@ Namespace FarPoint.Win.Spread
         Public Property Printer As String = ""
         Public Property Header As String = ""
         Public Property Footer As String = ""
-        Public Property AbortMessage As String = ""
-        Public Property UseMax As Boolean = True
     End Class
 
 End Namespace

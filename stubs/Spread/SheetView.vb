@@ -182,8 +182,6 @@ Namespace FarPoint.Win.Spread
         Public Property VerticalGridLine As New GridLine(GridLineType.Flat)
         Public Property PrintInfo As New PrintInfo
         Public Property FrozenRowCount As Integer
-        Public Property FrozenColumnCount As Integer
-        Public Property AutoCalculation As Boolean = True
 #End Region
 
 #Region "Active cell and selection"
@@ -437,15 +435,6 @@ Namespace FarPoint.Win.Spread
         Public Function GetText(row As Integer, column As Integer) As String
             Return DataArea.TextAt(row, column)
         End Function
-        Public Sub SetText(row As Integer, column As Integer, value As String)
-            Cells(row, column).Text = value
-        End Sub
-        Public Function GetValue(row As Integer, column As Integer) As Object
-            Return Cells(row, column).Value
-        End Function
-        Public Sub SetValue(row As Integer, column As Integer, value As Object)
-            Cells(row, column).Value = value
-        End Sub
 
         ''' <summary>Empties a block: values and formulas only, or every setting of its cells too.</summary>
         Public Sub ClearRange(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer, dataOnly As Boolean)
@@ -544,10 +533,6 @@ Namespace FarPoint.Win.Spread
 
         Public Sub ClipboardCopy()
             ClipboardCopy(SelectionOrActive(), ClipboardCopyOptions.All)
-        End Sub
-
-        Public Sub ClipboardCopy(options As ClipboardCopyOptions)
-            ClipboardCopy(SelectionOrActive(), options)
         End Sub
 
         ''' <summary>Copies a block: its text, tab separated, to the clipboard and the cells themselves for a paste here.</summary>

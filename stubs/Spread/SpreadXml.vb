@@ -380,24 +380,12 @@ Namespace FarPoint.Win.Spread
             End Using
         End Sub
 
-        Public Sub Save(stream As Stream, dataOnly As Boolean)
-            StopCellEditing()
-            SpreadXml.Save(Me, stream, dataOnly)
-        End Sub
-
         ''' <summary>Replaces all sheets with those of a file written by Save.</summary>
         Public Sub Open(fileName As String)
             StopCellEditing()
             Using fs As New FileStream(fileName, FileMode.Open, FileAccess.Read)
                 SpreadXml.Open(Me, fs)
             End Using
-            _top = 0 : _left = 0
-            ModelChanged()
-        End Sub
-
-        Public Sub Open(stream As Stream)
-            StopCellEditing()
-            SpreadXml.Open(Me, stream)
             _top = 0 : _left = 0
             ModelChanged()
         End Sub
