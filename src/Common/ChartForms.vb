@@ -209,21 +209,12 @@ Namespace Global.pelnodexModCommon
 
     ''' <summary>One page of a written chart form (a row of emrf&lt;code&gt;).</summary>
     Public Class EMRF_Model
-        Public Property ecfauto As Double
         Public Property dup As String = ""
-        Public Property chart As String = ""
-        Public Property ymd As String = ""
-        Public Property saup As String = ""
         ''' <summary>Serial number text of the page.</summary>
         Public Property etc1 As String = ""
-        Public Property etc2 As String = ""
-        Public Property etc3 As String = ""
         Public Property file As Byte()
         Public Property image As Byte()
         Public Property xml As String = ""
-        Public Property html As String = ""
-        Public Property username As String = ""
-        Public Property insertdate As String = ""
         Public Property hasData As Boolean
     End Class
 

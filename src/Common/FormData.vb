@@ -9,7 +9,6 @@ Namespace Global.pelnodexModCommon
     Public Class MRFormModel
         Public Property code As String = ""
         Public Property name As String = ""
-        Public Property formname As String = ""
         Public Property lClass As String = ""
         Public Property mClass As String = ""
         Public Property sClass As String = ""
@@ -69,10 +68,6 @@ Namespace Global.pelnodexModCommon
         Public Property code As String = ""
         Public Property name As String = ""
         Public Property type As String = ""
-        Public Property mrdcode As String = ""
-        Public Property mrdname As String = ""
-        Public Property multiline As String = ""
-        Public Property length As Integer
     End Class
 
     Public Class MrAttrData
@@ -94,9 +89,7 @@ Namespace Global.pelnodexModCommon
 
     ''' <summary>A pick-list item of an attribute (a row of mrattrsitem).</summary>
     Public Class MrattrsitemModel
-        Public Property code As String = ""
         Public Property item As String = ""
-        Public Property sequence As Integer
     End Class
 
     Public Class MrattrsitemData

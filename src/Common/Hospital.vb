@@ -142,7 +142,6 @@ Namespace Global.pelnodexModCommon
 
     ''' <summary>A patient of the register (a row of wj).</summary>
     Public Class WjModel
-        Public Property chart As String = ""
         Public Property suname As String = ""
         Public Property sex As String = ""
         Public Property birthday As String = ""
@@ -177,7 +176,6 @@ Namespace Global.pelnodexModCommon
     ''' <summary>An admission of a patient (it, with its room from bsh).</summary>
     Public Class IbwonModel
         Public Property auto As Long
-        Public Property chart As String = ""
         Public Property ibYmd As String = ""
         Public Property teYmd As String = ""
         Public Property ibTime As String = ""
@@ -248,7 +246,6 @@ Namespace Global.pelnodexModCommon
     Public Class BshModel
         Public Property chart As String = ""
         Public Property ymd As String = ""
-        Public Property ibymd As String = ""
         Public Property bscode As String = ""
         Public Property jinchal As String = ""
     End Class
@@ -298,12 +295,10 @@ Namespace Global.pelnodexModCommon
 
     ''' <summary>A user of the hospital system (a row of member).</summary>
     Public Class MemberModel
-        Public Property id As String = ""
         Public Property name As String = ""
         Public Property bu As String = ""
         Public Property part As String = ""
         Public Property jinchal As String = ""
-        Public Property jungji As String = ""
     End Class
 
     Public Class MemberData
@@ -326,9 +321,6 @@ Namespace Global.pelnodexModCommon
 
     ''' <summary>A patient state note of an admission (a row of patientstate).</summary>
     Public Class PatientstateModel
-        Public Property chart As String = ""
-        Public Property ibymd As String = ""
-        Public Property ymd As String = ""
         ''' <summary>One "1"/"0" mark per patient-state label (BaseListR.PStateArr), by position.</summary>
         Public Property value As String = ""
         Public Property hasData As Boolean
@@ -345,11 +337,9 @@ Namespace Global.pelnodexModCommon
 
     ''' <summary>A diagnosis code (a row of sk / hsk).</summary>
     Public Class SkModel
-        Public Property code As String = ""
         Public Property kormyung As String = ""
         ''' <summary>The other (English) name.</summary>
         Public Property myung As String = ""
-        Public Property ymd As String = ""
     End Class
 
     Public Class SkData
@@ -415,9 +405,6 @@ Namespace Global.pelnodexModCommon
     End Class
 
     Public Class TabletPatientData
-        Public Shared Function GetList(columns As String, condition As String) As List(Of TabletPatientModel)
-            Return GetListOf(Of TabletPatientModel)(columns, condition)
-        End Function
 
         Friend Shared Function GetListOf(Of T As {TabletPatientModel, New})(columns As String, condition As String) As List(Of T)
             Return ModelDb.MapList(Of T)(ModelDb.Query(modCommon.WSREC.DBDir, "SELECT " & ModelDb.Cols(columns) & " FROM tabletpatient WHERE 1 = 1 " & If(condition, "") & " ORDER BY tp_ymd DESC, tp_auto"))

@@ -84,9 +84,6 @@ Namespace Global.pelnodexModCommon
 End Namespace
 
 Namespace Global.Utils
-    Public Class DateUtils
-        Inherits pelnodexModCommon.DateUtils
-    End Class
 
     Public Class ImageUtils
         Inherits ConvenientLib.Utils.ImageUtils

@@ -137,12 +137,6 @@ Namespace Global.ConvenientLib.Common
             pelnodexModCommon.ModelDb.Fill(target, rec)
         End Sub
 
-        ''' <summary>Fills the object's properties from a row.</summary>
-        <Extension>
-        Public Sub SetProperties(Of T)(target As T, row As DataRow)
-            pelnodexModCommon.ModelDb.Fill(target, row)
-        End Sub
-
     End Module
 
 End Namespace

@@ -51,10 +51,6 @@ Namespace Global.cspModCommon
             Return PM.modCommon.AgeCalculate2(ymd, birthday)
         End Function
 
-        Public Function clientSetupRead(section As String, key As String) As String
-            Return PM.modCommon.clientSetupRead(section, key)
-        End Function
-
         Public Sub clientSetupSave(section As String, key As String, value As String)
             PM.modCommon.clientSetupSave(section, key, value)
         End Sub

@@ -213,48 +213,6 @@ Namespace Global.pelnodexModCommon
             txtChart.Text = found.Chart & " (" & found.Name & ")"
         End Sub
 
-        ''' <summary>
-        ''' Refills a combo from Rows as "code name" items with the code as value, after an optional
-        ''' "00 전체" item whose value is "". The selection made before is kept when its code is still
-        ''' there.
-        ''' </summary>
-        Private Sub FillCodeCombo(ByVal cmb As ComboBox, ByVal Rows As IEnumerable(Of (Code As String, Name As String)), ByVal AllItem As Boolean)
-            Dim before As String = If(cmb.SelectedIndex >= 0, CStr(csCombo.SelectedValue(cmb, 0)), Nothing)
-            cmb.BeginUpdate()
-            Try
-                cmb.Items.Clear()
-                If AllItem Then csCombo.ItemsAdd(cmb, "00 전체", {""})
-                Dim seen As New HashSet(Of String)
-                For Each r In Rows
-                    If seen.Add(r.Code) Then csCombo.ItemsAdd(cmb, Trim(r.Code & " " & r.Name), {r.Code})
-                Next
-            Finally
-                cmb.EndUpdate()
-            End Try
-            If before IsNot Nothing Then csCombo.SelectedValue(cmb, 0) = before
-        End Sub
-
-        Private Function ReadCodes(ByVal Sql As String, ByVal ParamArray Values As (Name As String, Value As Object)()) As List(Of (Code As String, Name As String))
-            Dim list As New List(Of (Code As String, Name As String))
-            Dim con As MySql.Data.MySqlClient.MySqlConnection = myCon
-            If con Is Nothing Then Return list
-            If con.State <> ConnectionState.Open Then con.Open()
-            If Not String.IsNullOrEmpty(WSREC.DBDir) AndAlso Not String.Equals(con.Database, WSREC.DBDir, StringComparison.OrdinalIgnoreCase) Then
-                con.ChangeDatabase(WSREC.DBDir)
-            End If
-            Using cmd As New MySql.Data.MySqlClient.MySqlCommand(Sql, con)
-                For Each v In Values
-                    cmd.Parameters.AddWithValue(v.Name, v.Value)
-                Next
-                Using rd = cmd.ExecuteReader()
-                    While rd.Read()
-                        list.Add((Trim(rd(0) & ""), Trim(rd(1) & "")))
-                    End While
-                End Using
-            End Using
-            Return list
-        End Function
-
 
 
 
