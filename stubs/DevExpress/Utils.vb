@@ -71,12 +71,6 @@ Namespace Global.DevExpress.Utils.Svg
     ''' <summary>An SVG picture kept as its bytes; not drawn here.</summary>
     Public Class SvgImage
         Public ReadOnly Property Data As Byte()
-        Public Sub New(stream As IO.Stream)
-            Using ms As New IO.MemoryStream
-                stream.CopyTo(ms)
-                Data = ms.ToArray()
-            End Using
-        End Sub
     End Class
 
 End Namespace

@@ -213,11 +213,6 @@ Namespace Global.DevComponents.DotNetBar
                 Return mList.Count
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer) As Object
-            Get
-                Return mList(index)
-            End Get
-        End Property
         Public Function GetEnumerator() As IEnumerator(Of Object) Implements IEnumerable(Of Object).GetEnumerator
             Return mList.Cast(Of Object).GetEnumerator()
         End Function
