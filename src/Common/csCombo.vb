@@ -19,13 +19,6 @@ Namespace Global.pelnodexModCommon
                 Me.Values = Values
             End Sub
 
-            ''' <summary>The values of the item, as a combo's value member reads them.</summary>
-            Public ReadOnly Property Value As Object
-                Get
-                    Return Values
-                End Get
-            End Property
-
             Public Overrides Function ToString() As String
                 Return Text
             End Function

@@ -68,9 +68,8 @@ End Namespace
 
 Namespace Global.DevExpress.Utils.Svg
 
-    ''' <summary>An SVG picture kept as its bytes; not drawn here.</summary>
+    ''' <summary>An SVG picture; not drawn here.</summary>
     Public Class SvgImage
-        Public ReadOnly Property Data As Byte()
     End Class
 
 End Namespace
