@@ -23,7 +23,6 @@ Namespace Global.pelnodexControls
         Private ReadOnly sprAttr As FpSpread
         Private ReadOnly sprAttr_Sheet1 As SheetView
 
-        Private _mrfName As String = ""
         Private _xml As String = ""
         Private _etc3 As String = ""
         Private ReadOnly _tempFiles As New List(Of String)
@@ -97,7 +96,6 @@ Namespace Global.pelnodexControls
                 sprForm.ActiveSheet.RowCount = 0
                 sprForm.ActiveSheet.ColumnCount = 0
             End If
-            _mrfName = ""
             _xml = ""
             _etc3 = ""
             For Each f In _tempFiles
@@ -116,7 +114,6 @@ Namespace Global.pelnodexControls
         Public Sub OneFormLoad(ByVal XmlFile As String, ByVal SsFile As String, ByVal FileData As Object, ByVal XmlStr As String,
                                ByVal MrfName As String, ByVal Etc3 As String)
             FormClear()
-            _mrfName = Trim(MrfName & "")
             _xml = If(XmlStr, "")
             _etc3 = Trim(Etc3 & "")
 
