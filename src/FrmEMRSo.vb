@@ -62,7 +62,7 @@ Public Class FrmEMRSo
     End Sub
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
@@ -144,12 +144,12 @@ Public Class FrmEMRSo
             sName = Trim(.GetText(e.Row, 1))
             sText = RTrim(.GetText(e.Row, 2))
         End With
-        ' In pick mode the code and text are stored before the form is closed, so the caller
+        ' In pick mode the code and text are stored before the form is disposed, so the caller
         ' reads them after it closes. The name is not handed back.
         If Me.inSeek = True Then
             Me.soCode = sCode
             Me.soText = sText
-            Me.Close()
+            Me.Dispose()
             Exit Sub
         End If
         Call MRSoLoad(sCode)
