@@ -57,14 +57,17 @@ Partial Public Class FrmEMRScan
             End With
 
             ' The current pages are cleared before the key is looked up, so a lookup that returns
-            ' 0 leaves the screen empty.
+            ' 0 leaves the screen empty, and the key of the form shown before is dropped.
             ImagesClear(False)
             ' LSet pads the code to 10 characters. For example, "123" becomes "123" plus 7 spaces,
             ' followed by a space and the name.
             cmbForms.Text = LSet(tmpForm, 10) & " " & tmpName
 
             Dim setFormKey = EMRChartFormsData.GetAuto(ecfkey.Saup, ecfkey.Chart, ymd, tmpForm, ecfkey.Yuhyung, ecfkey.Jinchal)
-            If setFormKey = 0 Then Return
+            If setFormKey = 0 Then
+                ecfkey.Auto = 0
+                Return
+            End If
             scanLoad(setFormKey)
         End If
     End Sub

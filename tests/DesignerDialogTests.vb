@@ -98,9 +98,10 @@ Public Class DesignerDialogTests
                 End Sub)
     End Sub
 
-    ' 필드지정: the fields of group D are saved in order; a repeated name is refused with the code's
-    ' message; a rename is carried into the form field list and the values written under the old name;
-    ' the designer's field combo lists the fields.
+    ' 필드지정: the designer's 서식구분 lists the shipped groups A to D; through its 필드 등록 the fields of
+    ' group D are saved in order; a repeated name is refused with the code's message; a rename is carried
+    ' into the form field list and the values written under the old name; the designer's field combo lists
+    ' the fields.
     <Fact>
     Public Sub EMRField_SavesRefusesADuplicateAndRenames()
         Sta.Run(Sub()
@@ -126,17 +127,21 @@ Public Class DesignerDialogTests
                                       f.btnSave.PerformClick()
                                   End Sub)
                     steps.Enqueue(Sub(f) f.btnExit.PerformClick())
-                    Using t = DriveDialog(steps, seen), f As New welneLor.FrmEMRField
-                        f.FormSetting("", "D")
+                    Call New welneLor.clsEMRNewViewer().EMRFormEdit(WSREC, WKSREC, myCon, New pelnodexVarSetup.clsVarSetup.userRecord With {.ID = "admin"})
+                    Dim designer = Application.OpenForms.OfType(Of welneLor.FrmEMRFormMake)().Single()
+                    Dim groups = designer.cmbFormGubun.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToList()
+                    Assert.Equal({"A  필드그룹 A", "B  필드그룹 B", "C  필드그룹 C", "D  필드그룹 D"}, groups.Where(Function(x) x.Contains("필드그룹")))
+                    designer.cmbFormGubun.SelectedIndex = groups.IndexOf("D  필드그룹 D")
+                    Using t = DriveDialog(steps, seen)
+                        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(designer.btnField, {EventArgs.Empty})
                     End Using
                     Assert.Contains("필드명칭 중복오류: `HF1`가 중복되었습니다. 확인해주세요.", seen)
                     Assert.Equal({"HF1", "HF2X", "HF3"}, Column("SELECT ef_fieldname FROM emrfield WHERE ef_index = 1 AND ef_gubun = 'D' AND ef_fieldname LIKE 'HF%' ORDER BY ef_dup"))
                     Assert.Equal({"HF2X"}, Column("SELECT efl_fieldname FROM emrfieldlist WHERE efl_chart = 'H0000001' AND efl_efgubun = 'D'"))
-                    Dim cmb As New DevComponents.DotNetBar.Controls.ComboBoxEx
-                    welneLor.modEMRNewViewer.FieldComboSet(cmb, 1, "D")
-                    Assert.Equal({"HF1", "HF2X", "HF3"}, cmb.Items.Cast(Of Object).Select(Function(x) CStr(x)).Where(Function(x) x.StartsWith("HF")).ToArray())
+                    Assert.Equal({"HF1", "HF2X", "HF3"}, designer.cmbField.Items.Cast(Of Object).Select(Function(x) CStr(x)).Where(Function(x) x.StartsWith("HF")).ToArray())
                     My_EXECUTE(myCon, "DELETE FROM emrfield WHERE ef_gubun = 'D' AND ef_fieldname LIKE 'HF%'", "emr")
                     My_EXECUTE(myCon, "DELETE FROM emrfieldlist WHERE efl_efgubun = 'D' AND efl_fieldname LIKE 'HF%'", "emr")
+                    designer.Close()
                 End Sub)
     End Sub
 

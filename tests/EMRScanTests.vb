@@ -10,11 +10,12 @@ Public Class EMRScanTests
     Private Const FormCode As String = "K16SCAN001"
     Private Const Chart As String = "K1600001"
     Private Const Ymd As String = "20261214"
+    Private Const OtherForm As String = "K16SCAN002"
 
     ''' <summary>A scan form (PNG pages), the user's scan rights, no earlier scans of the chart, no scanner chosen yet.</summary>
     Private Shared Function Prepare() As userRecord
         Db.Open()
-        My_EXECUTE(myCon, "REPLACE INTO mrform (mrf_code, mrf_name, mrf_kind, mrf_symd, mrf_eymd, mrf_etc2) VALUES ('" & FormCode & "', 'K스캔동의서', 'SCAN', '20000101', '99991231', 'PNG')", "emr")
+        My_EXECUTE(myCon, "REPLACE INTO mrform (mrf_code, mrf_name, mrf_kind, mrf_symd, mrf_eymd, mrf_etc2) VALUES ('" & FormCode & "', 'K스캔동의서', 'SCAN', '20000101', '99991231', 'PNG'), ('" & OtherForm & "', 'K스캔기록', 'SCAN', '20000101', '99991231', 'PNG')", "emr")
         My_EXECUTE(myCon, "REPLACE INTO authnew (auth_index, auth_user, auth_procode, auth_promyung, auth_select, auth_insert, auth_update, auth_delete, auth_print) VALUES ('1', 'tK16', 'K16', '기록지스캔', '1', '1', '1', '1', '1')", WSREC.DBDir)
         welneLor.modEMRNewViewer.EmrfTableCreate(FormCode)
         My_EXECUTE(myCon, "DELETE FROM emrf" & FormCode & " WHERE emrf_chart = '" & Chart & "'", "emr")
@@ -63,19 +64,20 @@ Public Class EMRScanTests
         GetType(Control).GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(pic, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
     End Sub
 
-    Private Shared Function FormRow(f As welneLor.FrmEMRScan) As Integer
+    Private Shared Function FormRow(f As welneLor.FrmEMRScan, Optional code As String = FormCode) As Integer
         With f.sprFormList.ActiveSheet
             For r = 0 To .RowCount - 1
-                If .GetText(r, 1) = FormCode Then Return r
+                If .GetText(r, 1) = code Then Return r
             Next
         End With
-        Throw New Exception(FormCode & " is not in the form list")
+        Throw New Exception(code & " is not in the form list")
     End Function
 
     ' Two pages from the scanner (the device is chosen in its selection dialog on the first scan) and one file
     ' dropped into the watched scan folder are moved onto the chosen form, the first page is rotated, and all
     ' are saved: one chart form row, three page rows holding the images (the first one turned); the history
-    ' lists the scan and a double-click on it loads the three pages back.
+    ' lists the scan and a double-click on it loads the three pages back. A delete after choosing another form that
+    ' has no scan removes nothing.
     <Fact>
     Public Sub ScannedAndDroppedPages_SavedRotated_ListedAndReloaded()
         Sta.Run(
@@ -129,6 +131,14 @@ Public Class EMRScanTests
                     DoubleClick(f.sprHistory, 0, 1)
                     Dim shown = f.pnlForms.Controls.OfType(Of PictureBox)().Select(Function(p) p.Image.Size).ToArray()
                     Assert.Equal({New Size(400, 300), New Size(300, 400), New Size(300, 400)}, shown)
+
+                    DoubleClick(f.sprFormList, FormRow(f, OtherForm), 0)
+                    Using ui As New Ui With {.Answer = DialogResult.Yes}
+                        f.cmdDelete.PerformClick()
+                        Assert.Single(ui.Seen)
+                    End Using
+                    Assert.Equal(1, Db.Rows("SELECT ecf_auto FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr").Rows.Count)
+                    Assert.Equal(3, Db.Rows("SELECT emrf_dup FROM emrf" & FormCode & " WHERE emrf_chart = '" & Chart & "'", "emr").Rows.Count)
                 Finally
                     SettingsBool.스캔폴더사용 = False
                     f.Close()

@@ -85,6 +85,17 @@ Public Class IncompleteTests
                                 Dim info = frm.IncompleteInfo1.FpSpread1.Sheets(0)
                                 Assert.Equal(True, info.Cells("M20기록^|M20서명").Value)
                                 Assert.NotEqual(True, info.Cells("M20기록^|M20진단").Value)
+                                ' The done item shows its mark; the open one shows none.
+                                Dim spr = frm.IncompleteInfo1.FpSpread1
+                                Using bmp As New Bitmap(spr.Width, spr.Height)
+                                    spr.DrawToBitmap(bmp, New Rectangle(Point.Empty, spr.Size))
+                                    Dim ink = Function(tag As String)
+                                                  Dim c = info.Cells(tag)
+                                                  Dim r = CType(GetType(FarPoint.Win.Spread.FpSpread).GetMethod("CellBounds", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(spr, {info, c.Row.Index, c.Column.Index}), Rectangle)
+                                                  Return Enumerable.Range(r.X + 1, r.Width - 2).Sum(Function(x) Enumerable.Range(r.Y + 1, r.Height - 2).Count(Function(y) bmp.GetPixel(x, y).GetBrightness() < 0.6))
+                                              End Function
+                                    Assert.True(ink("M20기록^|M20서명") > 10 AndAlso ink("M20기록^|M20진단") = 0)
+                                End Using
 
                                 frm.btnComplete.PerformClick()
                                 Assert.Equal(-1, rowOf())

@@ -273,6 +273,12 @@ CREATE TABLE IF NOT EXISTS `emrfield` (
   KEY `ef_gubun` (`ef_gubun`, `ef_index`, `ef_dup`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+-- The field groups (ef_index 0) that the designer's 서식구분 and 필드 등록 accept: A to D.
+INSERT INTO `emrfield` (`ef_index`, `ef_gubun`, `ef_dup`, `ef_fieldname`)
+SELECT 0, g.c, g.d, g.n FROM (SELECT 'A' c, 1 d, '필드그룹 A' n UNION ALL SELECT 'B', 2, '필드그룹 B'
+  UNION ALL SELECT 'C', 3, '필드그룹 C' UNION ALL SELECT 'D', 4, '필드그룹 D') g
+WHERE NOT EXISTS (SELECT 1 FROM `emrfield` e WHERE e.`ef_index` = 0 AND e.`ef_gubun` = g.c);
+
 CREATE TABLE IF NOT EXISTS `emrfieldlist` (
   `efl_chart` varchar(20) NOT NULL DEFAULT '',
   `efl_efgubun` varchar(20) NOT NULL DEFAULT '',
