@@ -397,6 +397,7 @@ Namespace FarPoint.Win.Spread
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             Dim sv = ActiveSheet
             If sv Is Nothing Then MyBase.OnKeyDown(e) : Return
+            Dim r0 = sv.ActiveRowIndex, c0 = sv.ActiveColumnIndex
             Select Case e.KeyCode
                 Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Tab, Keys.Enter, Keys.Escape
                     Dim dk = New DialogKeyEventArgs(e.KeyData)
@@ -407,7 +408,8 @@ Namespace FarPoint.Win.Spread
             If e.Handled Then Return
             Dim action = GetInputMap(InputMapMode.WhenFocused).Get(New Keystroke(e.KeyCode, e.Modifiers))
             If action Is Nothing Then action = GetInputMap(InputMapMode.WhenAncestorOfFocused).Get(New Keystroke(e.KeyCode, e.Modifiers))
-            If action Is Nothing Then action = DefaultAction(e)
+            ' The default move does not follow where a handler has already moved the active cell.
+            If action Is Nothing AndAlso sv.ActiveRowIndex = r0 AndAlso sv.ActiveColumnIndex = c0 Then action = DefaultAction(e)
             If action IsNot Nothing AndAlso TypeOf action Is SpreadActions Then
                 If DoAction(sv, CType(action, SpreadActions)) Then e.Handled = True
             End If

@@ -204,6 +204,9 @@ Namespace FarPoint.Win.Spread
         Private _layoutDirty As Boolean = True
         Friend Sub ModelChanged()
             _layoutDirty = True
+            ' Rows taken away below the top row bring the top row back to the last one left.
+            Dim sv = ActiveSheet
+            If sv IsNot Nothing AndAlso _top >= sv.RowCount Then _top = Math.Max(0, sv.RowCount - 1)
             Invalidate()
         End Sub
 
