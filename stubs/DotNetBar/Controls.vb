@@ -285,6 +285,37 @@ Namespace Global.DevComponents.DotNetBar.Controls
             e.DrawFocusRectangle()
             MyBase.OnDrawItem(e)
         End Sub
+
+        Private mChosen As Boolean
+
+        ''' <summary>A choice from the list shows in the edit part, also when a SelectedIndexChanged handler has cleared the text meanwhile.</summary>
+        Protected Overrides Sub OnSelectionChangeCommitted(e As EventArgs)
+            mChosen = True
+            MyBase.OnSelectionChangeCommitted(e)
+            If SelectedIndex >= 0 AndAlso DropDownStyle <> ComboBoxStyle.DropDownList Then Text = GetItemText(SelectedItem)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If DroppedDown Then mChosen = True
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        ''' <summary>A click outside the open list closes it and gives the focus to the control under the mouse.</summary>
+        Protected Overrides Sub OnDropDownClosed(e As EventArgs)
+            MyBase.OnDropDownClosed(e)
+            Dim byClickOutside = Not mChosen
+            mChosen = False
+            If Not byClickOutside Then Return
+            Dim c As Control = Nothing, child As Control = FindForm()
+            While child IsNot Nothing
+                c = child
+                child = c.GetChildAtPoint(c.PointToClient(Cursor.Position), GetChildAtPointSkip.Invisible Or GetChildAtPointSkip.Disabled)
+            End While
+            While c IsNot Nothing AndAlso Not c.CanSelect
+                c = c.Parent
+            End While
+            If c IsNot Nothing AndAlso c IsNot Me AndAlso Not Contains(c) Then c.Select()
+        End Sub
     End Class
 
     Public Class CheckBoxX
