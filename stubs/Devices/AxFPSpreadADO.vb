@@ -88,9 +88,6 @@ Namespace Global.AxFPSpreadADO
 
         Public Const DefaultColWidth As Single = 9.0!
         Public Const DefaultRowHeight As Single = 12.0!
-        ''' <summary>Pixels per width unit and per height unit, as the conversion form scales them.</summary>
-        Friend Const WidthPx As Single = 8.6!
-        Friend Const HeightPx As Single = 1 / 0.7!
 
         Private Shared ReadOnly _handles As New Dictionary(Of Integer, WeakReference)
 
@@ -526,12 +523,13 @@ Namespace Global.AxFPSpreadADO
 #End Region
 
 #Region "Drawing and paging"
+        ''' <summary>A width unit is 9.495 - 0.015 x MaxCols pixels, a height unit 1 / (0.77 - MaxRows / 600): the scale the picture form sizes the grid by.</summary>
         Friend Function ColPx(c As Integer) As Single
-            Return ColWidth(c) * WidthPx
+            Return ColWidth(c) * CSng(9.495 - 0.015 * _maxCols)
         End Function
 
         Friend Function RowPx(r As Integer) As Single
-            Return RowHeight(r) * HeightPx
+            Return RowHeight(r) / CSng(0.77 - _maxRows / 600)
         End Function
 
         ''' <summary>Last used row and column (PrintUseDataMax) or the whole grid.</summary>
