@@ -408,8 +408,9 @@ Namespace FarPoint.Win.Spread
             If e.Handled Then Return
             Dim action = GetInputMap(InputMapMode.WhenFocused).Get(New Keystroke(e.KeyCode, e.Modifiers))
             If action Is Nothing Then action = GetInputMap(InputMapMode.WhenAncestorOfFocused).Get(New Keystroke(e.KeyCode, e.Modifiers))
-            ' The default move does not follow where a handler has already moved the active cell.
-            If action Is Nothing AndAlso sv.ActiveRowIndex = r0 AndAlso sv.ActiveColumnIndex = c0 Then action = DefaultAction(e)
+            ' Where a handler has already moved the active cell, the default move does not follow; the cell is brought into view.
+            If action Is Nothing AndAlso (sv.ActiveRowIndex <> r0 OrElse sv.ActiveColumnIndex <> c0) Then EnsureVisible() : e.Handled = True : Return
+            If action Is Nothing Then action = DefaultAction(e)
             If action IsNot Nothing AndAlso TypeOf action Is SpreadActions Then
                 If DoAction(sv, CType(action, SpreadActions)) Then e.Handled = True
             End If
