@@ -13,7 +13,8 @@ Public Class AttrTests
         Return Db.Rows(sql, database).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
     End Function
 
-    ' From the designer: a combo attribute with three items is saved, found by search with its items,
+    ' From the designer: a combo attribute with three items typed into the item grid (Enter goes one row
+    ' down) is saved, found by search with its items (the scrolled item grid shows its first row again),
     ' changed and saved under the same code, refused without a name, and deleted with its items.
     <Fact>
     Public Sub DesignerAttribute_SavedFoundChangedRefusedAndDeleted()
@@ -29,15 +30,21 @@ Public Class AttrTests
                         f.txtName.Text = Name
                         f.txtMrdName.Text = "H용어"
                         f.cmbType.SelectedIndex = 3   ' COMBO
-                        For i = 0 To 2 : f.sprItems3.ActiveSheet.Cells(i, 0).Value = "항목" & i : Next
+                        For i = 0 To 2
+                            f.sprItems3.ActiveSheet.ActiveCell.Value = "항목" & i
+                            PressEnter(f.sprItems3)
+                        Next
+                        Assert.Equal(3, f.sprItems3.ActiveSheet.ActiveRowIndex)
                         f.btnSave.PerformClick()
                         Dim code = Column($"SELECT mra_code FROM mrattr WHERE mra_name = '{Name}' AND mra_type = 'COMBO'", "emr").Single()
                         Dim items = Function() Column($"SELECT mrai_item FROM mrattrsitem WHERE mrai_code = '{code}' ORDER BY mrai_sequence", "emr")
                         Assert.Equal({"항목0", "항목1", "항목2"}, items())
 
+                        f.sprItems3.SetViewportTopRow(0, 5)
                         f.txtSeek.Text = Name
                         PressEnter(f.txtSeek)
                         Assert.Equal(code, f.lblCode.Text)
+                        Assert.Equal(0, f.sprItems3.GetViewportTopRow(0))
                         Assert.Equal("COMBO", f.cmbType.Text)
                         Assert.Equal("항목2", f.sprItems3.ActiveSheet.Cells(2, 0).Value)
                         f.sprItems3.ActiveSheet.Cells(3, 0).Value = "항목3"

@@ -36,12 +36,12 @@ Public Class AxSpreadTests
             End Sub)
     End Sub
 
-    ' The picture of a grid has the size the grid is laid out to (two columns of 10, two rows of 12) and shows
-    ' its cells: the first blue, the last red.
+    ' The picture of a grid has the size the grid is laid out to (two columns of 10, ten rows of 12) and shows
+    ' all its cells: the first blue, the last red to the picture's far corner.
     <Fact>
     Public Sub AxSpreadGetImage_IsThePictureOfTheGrid()
-        Dim file = GridFile("k23image.axg", "MAXROWS|2", "MAXCOLS|2", "COLWIDTH|1|10", "COLWIDTH|2|10",
-                            "CELL|1|1|BackColor|#0000FF", "CELL|2|2|BackColor|#FF0000")
+        Dim file = GridFile("k23image.axg", "MAXROWS|10", "MAXCOLS|2", "COLWIDTH|1|10", "COLWIDTH|2|10",
+                            "CELL|1|1|BackColor|#0000FF", "CELL|2|10|BackColor|#FF0000")
         Sta.Run(
             Sub()
                 Dim img As Image
@@ -49,10 +49,11 @@ Public Class AxSpreadTests
                     img = New welneLor.clsEMRNewViewer().axSpread_GetImage(file)
                     Assert.Empty(ui.Seen)
                 End Using
-                Assert.Equal(New Size(189, 31), img.Size)
+                Assert.Equal(New Size(189, 159), img.Size)
                 Dim bmp = CType(img, Bitmap)
                 Assert.Equal(Color.Blue.ToArgb(), bmp.GetPixel(5, 5).ToArgb())
-                Assert.Equal(Color.Red.ToArgb(), bmp.GetPixel(160, 25).ToArgb())
+                Assert.Equal(Color.Red.ToArgb(), bmp.GetPixel(100, 146).ToArgb())
+                Assert.Equal(Color.Red.ToArgb(), bmp.GetPixel(186, 157).ToArgb())
             End Sub)
     End Sub
 

@@ -73,8 +73,9 @@ Public Class BaseTests
     End Sub
 
     ' The tree screen saves a large, middle and small form class in one go; they show in the tree and
-    ' in the form classes' combos (clsMrfBase, as the designer and the charting screen fill them);
-    ' an empty large is refused; a node picked in the tree is deleted, a large with all under it.
+    ' in the form classes' combos (clsMrfBase, as the designer and the charting screen fill them); a
+    ' click on the middle while the large's list is open goes to the middle; an empty large is refused;
+    ' a node picked in the tree is deleted, a large with all under it.
     <Fact>
     Public Sub FrmEMRBases_SavesTheTreeAndDeletesFromIt()
         Sta.Run(Sub()
@@ -93,6 +94,11 @@ Public Class BaseTests
                         welneLor.clsMrfBase.BaseComboSet(cmbS, "서식분류", "H서식대", "H서식중")
                         Assert.Contains("H서식대", Listed(cmbL))
                         Assert.Contains("H서식소", Listed(cmbS))
+                        f.cmbL.Focus()
+                        f.cmbL.DroppedDown = True
+                        Cursor.Position = f.cmbM.PointToScreen(New Point(5, 5))
+                        f.cmbL.DroppedDown = False
+                        Assert.True(f.cmbM.ContainsFocus)
 
                         f.cmbL.Text = ""
                         f.btnSave.PerformClick()

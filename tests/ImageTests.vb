@@ -102,7 +102,8 @@ Public Class ImageTests
             End Sub)
     End Sub
 
-    ' The image folder of the settings: the doctor's images are listed, one is shown, two are saved as a bundle
+    ' The image folder of the settings: the room chosen from the list stays shown, the doctor's images are listed,
+    ' one is shown, two are saved as a bundle
     ' (imc rows); a bundle image is shown, enlarged and turned.
     <Fact>
     Public Sub ImageListShow_ListsShowsAndSavesABundle()
@@ -127,6 +128,8 @@ Public Class ImageTests
                     Try
                         f.btnRegToggle.PerformClick()
                         f.cmbDoctor.SelectedItem = f.cmbDoctor.Items.Cast(Of String)().First(Function(s) s.StartsWith("87"))
+                        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.cmbDoctor, {EventArgs.Empty})
+                        Assert.Equal(f.cmbDoctor.SelectedItem, f.cmbDoctor.Text)
                         With f.sprImageChoice.ActiveSheet
                             Assert.Equal({"a.jpg", "b.png"}, Enumerable.Range(0, .RowCount).Select(Function(r) .GetText(r, 1)).ToArray())
                             Raise(f.sprImageChoice, "CellClick", New CellClickEventArgs(Nothing, 1, 1, 0, 0, MouseButtons.Left, False, False))
