@@ -64,7 +64,7 @@ Namespace FarPoint.Win.Spread
         Public Property Cancel As Boolean
     End Class
 
-    ''' <summary>A dialog key (Tab, Enter, Escape, arrows) pressed on the spread; Handled stops the spread's own move.</summary>
+    ''' <summary>A key pressed on the spread (Tab, Enter, arrows, Delete …), before its own action; Handled stops that action.</summary>
     Public Class DialogKeyEventArgs
         Inherits KeyEventArgs
         Public Sub New(keyData As Keys)

@@ -397,19 +397,18 @@ Namespace FarPoint.Win.Spread
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             Dim sv = ActiveSheet
             If sv Is Nothing Then MyBase.OnKeyDown(e) : Return
-            Dim r0 = sv.ActiveRowIndex, c0 = sv.ActiveColumnIndex
-            Select Case e.KeyCode
-                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Tab, Keys.Enter, Keys.Escape
-                    Dim dk = New DialogKeyEventArgs(e.KeyData)
-                    RaiseEvent DialogKey(Me, dk)
-                    If dk.Handled Then e.Handled = True : Return
-            End Select
+            Dim r0 = sv.ActiveRowIndex, c0 = sv.ActiveColumnIndex, n0 = _changes
+            Dim dk = New DialogKeyEventArgs(e.KeyData)
+            RaiseEvent DialogKey(Me, dk)
+            If dk.Handled Then e.Handled = True : Return
+            Dim sheetChanged = _changes <> n0
             MyBase.OnKeyDown(e)
             If e.Handled Then Return
             Dim action = GetInputMap(InputMapMode.WhenFocused).Get(New Keystroke(e.KeyCode, e.Modifiers))
             If action Is Nothing Then action = GetInputMap(InputMapMode.WhenAncestorOfFocused).Get(New Keystroke(e.KeyCode, e.Modifiers))
-            ' Where a handler has already moved the active cell, the default move does not follow; the cell is brought into view.
-            If action Is Nothing AndAlso (sv.ActiveRowIndex <> r0 OrElse sv.ActiveColumnIndex <> c0) Then EnsureVisible() : e.Handled = True : Return
+            ' Where a handler has already moved the active cell, or a DialogKey handler changed the sheet (a row removed on
+            ' Delete), the default action does not follow; the cell is brought into view.
+            If action Is Nothing AndAlso (sheetChanged OrElse sv.ActiveRowIndex <> r0 OrElse sv.ActiveColumnIndex <> c0) Then EnsureVisible() : e.Handled = True : Return
             If action Is Nothing Then action = DefaultAction(e)
             If action IsNot Nothing AndAlso TypeOf action Is SpreadActions Then
                 If DoAction(sv, CType(action, SpreadActions)) Then e.Handled = True

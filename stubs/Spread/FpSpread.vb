@@ -202,8 +202,10 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private _layoutDirty As Boolean = True
+        Private _changes As Integer
         Friend Sub ModelChanged()
             _layoutDirty = True
+            _changes += 1
             ' Rows taken away below the top row bring the top row back to the last one left.
             Dim sv = ActiveSheet
             If sv IsNot Nothing AndAlso _top >= sv.RowCount Then _top = Math.Max(0, sv.RowCount - 1)
