@@ -19,8 +19,8 @@ Public Class InputSkTests
     End Function
 
     ' Two of the patient's codes chosen in turn go into the two code cells and come back through
-    ' the callback in order; the clipboard holds what it held before. A patient without diagnoses
-    ' gets an empty list.
+    ' the callback in order; the clipboard holds what it held before. A patient whose chart has no
+    ' order-history table yet gets an empty list.
     <Fact>
     Public Sub ShowInputSk_HandsBackTheChosenCodesInOrder()
         Db.Open()
@@ -42,8 +42,9 @@ Public Class InputSkTests
                     Assert.Equal({("SKCODE1", "MI10"), ("SKCODE2", "MJ45")}, got)
                     Assert.Equal("before M21", Clipboard.GetText())
 
+                    Exec("DROP TABLE IF EXISTS hospital.d98024000")
                     Dim rows = -1
-                    got = Input("98021002", Sub(f)
+                    got = Input("98023001", Sub(f)
                                                 rows = f.SkSearchControl1.sprDataList.Sheets(0).RowCount
                                                 f.btnClose.PerformClick()
                                             End Sub)

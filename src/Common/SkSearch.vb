@@ -42,6 +42,8 @@ Namespace Global.welneLor
         End Function
 
         Private Shared Function GetPatients(info As InfoDto) As List(Of SkSearchModel)
+            ' A chart with no orders yet has no history table: it is made from its template, so the list is empty.
+            pelnodexModCommon.modCommon.TableExist(pelnodexModCommon.modCommon.myCon, "dd", Db(), info.DdTable, create:=True)
             Dim sql = "SELECT dd_code, dd_myung, dd_ymd FROM " & info.DdTable &
                       " WHERE dd_saup = @saup AND dd_weibgu = @weibgu AND dd_chart = @chart AND dd_jinchal <> '' AND dd_gubun = 'C' AND dd_ymd <= @ymd "
             If info.Weibgu = "1" AndAlso Not String.IsNullOrEmpty(info.IbYmd) Then sql &= "AND dd_ymd >= @ibymd "
