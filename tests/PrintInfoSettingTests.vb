@@ -29,6 +29,10 @@ Public Class PrintInfoSettingTests
         Dim v As New welneLor.clsEMRNewViewer
         v.PrintInfoSetting(fp, 0, code, False, False, pdf, False)
         fp.SafePrint(fp, 0)
+        Return Pages(pdf)
+    End Function
+
+    Private Shared Function Pages(pdf As String) As Integer
         Return Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(pdf), "/Type\s*/Page[^s]").Count
     End Function
 
@@ -46,5 +50,21 @@ Public Class PrintInfoSettingTests
                     Assert.Equal(6, PdfPages("J24N", own))
                     Assert.False(own.Sheets(0).PrintInfo.UseSmartPrint)
                 End Sub)
+    End Sub
+
+    ' Issue 29: the example host does the caller's part: it opens the stored form in its spread, makes the
+    ' call, then prints the sheet to the PDF file given (smart print: 3 pages) and ends.
+    <Fact>
+    Public Sub Host_PrintsTheStoredFormToThePdfFile()
+        Sta.Run(Sub() SavedForm("J29H", "0").Dispose())
+        Dim pdf = IO.Path.Combine(IO.Path.GetTempPath(), "J29H-host.pdf")
+        If IO.File.Exists(pdf) Then IO.File.Delete(pdf)
+        Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", $"Host.exe PrintInfoSetting 0 J29H False False ""{pdf}""") With {
+                                                .UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
+            Dim ended = p.WaitForExit(60000)
+            If Not ended Then p.Kill()
+            Assert.True(ended)
+        End Using
+        Assert.Equal(3, Pages(pdf))
     End Sub
 End Class
