@@ -5,10 +5,6 @@ Imports pelnodexModCommon.modCommon
 ''' library's Attribute등록 open it.</summary>
 Public Class AttrTests
 
-    Private Shared Sub Press(c As Control, Optional key As Keys = Keys.Enter)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New KeyEventArgs(key)})
-    End Sub
-
     Private Shared Function Column(sql As String, database As String) As String()
         Return Db.Rows(sql, database).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
     End Function
@@ -33,7 +29,7 @@ Public Class AttrTests
                         f.cmbType.SelectedIndex = 3   ' COMBO
                         For i = 0 To 2
                             f.sprItems3.ActiveSheet.ActiveCell.Value = "항목" & i
-                            Press(f.sprItems3)
+                            Ui.Press(f.sprItems3)
                         Next
                         Assert.Equal(3, f.sprItems3.ActiveSheet.ActiveRowIndex)
                         f.btnSave.PerformClick()
@@ -43,14 +39,14 @@ Public Class AttrTests
 
                         f.sprItems3.SetViewportTopRow(0, 5)
                         f.txtSeek.Text = Name
-                        Press(f.txtSeek)
+                        Ui.Press(f.txtSeek)
                         Assert.Equal(code, f.lblCode.Text)
                         Assert.Equal(0, f.sprItems3.GetViewportTopRow(0))
                         Assert.Equal("COMBO", f.cmbType.Text)
                         Assert.Equal("항목2", f.sprItems3.ActiveSheet.Cells(2, 0).Value)
                         f.sprItems3.ActiveSheet.Cells(3, 0).Value = "항목3"
                         f.sprItems3.ActiveSheet.SetActiveCell(1, 0)
-                        Press(f.sprItems3, Keys.Delete)
+                        Ui.Press(f.sprItems3, Keys.Delete)
                         Assert.Equal({"항목0", "항목2", "항목3"}, Enumerable.Range(0, 3).Select(Function(r) f.sprItems3.ActiveSheet.GetText(r, 0)))
                         f.chkEssentiality.Checked = True
                         f.btnSave.PerformClick()
@@ -62,7 +58,7 @@ Public Class AttrTests
                         Assert.Contains("구분명칭을 입력하세요.!!", ui.Seen)
 
                         f.txtSeek.Text = Name
-                        Press(f.txtSeek)
+                        Ui.Press(f.txtSeek)
                         f.btnDelete.PerformClick()
                         Assert.Empty(Column($"SELECT mra_code FROM mrattr WHERE mra_name = '{Name}'", "emr"))
                         Assert.Empty(items())
@@ -92,7 +88,7 @@ Public Class AttrTests
                         Assert.Equal({"RADIO"}, Column($"SELECT mra_type FROM svmrattr WHERE mra_name = '{Name}'", "svemrform"))
 
                         f.txtSeek.Text = Name
-                        Press(f.txtSeek)
+                        Ui.Press(f.txtSeek)
                         Assert.Equal("RADIO", f.cmbType.Text)
                         Assert.Equal("아니오", f.sprItems4.ActiveSheet.Cells(1, 0).Value)
 

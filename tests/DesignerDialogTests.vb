@@ -5,10 +5,6 @@ Imports pelnodexModCommon.modCommon
 ''' <summary>Issue 12: the form designer's dialogs, opened as the designer opens them.</summary>
 Public Class DesignerDialogTests
 
-    Private Shared Sub Press(c As Control, key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New KeyEventArgs(key)})
-    End Sub
-
     Private Shared Function Column(sql As String) As String()
         Return Db.Rows(sql, "emr").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
     End Function
@@ -62,9 +58,9 @@ Public Class DesignerDialogTests
                     Using f As New welneLor.frmComboboxSetting(spr.ActiveSheet.Cells(1, 1).CellType, alwaysVisible)
                         f.Show()
                         f.txt항목추가.Text = "다"
-                        Press(f.txt항목추가, Keys.Enter)
+                        Ui.Press(f.txt항목추가, Keys.Enter)
                         f.lbx항목추가.SelectedIndex = 0
-                        Press(f.lbx항목추가, Keys.Delete)
+                        Ui.Press(f.lbx항목추가, Keys.Delete)
                         f.ii항목너비.Value = 120
                         f.chk수정가능.Checked = True
                         f.chk항상보이게.Checked = True
@@ -91,7 +87,7 @@ Public Class DesignerDialogTests
                         Dim search = Application.OpenForms.Cast(Of Form).Single(Function(x) x.Text.StartsWith("검색"))
                         Dim box = search.Controls.OfType(Of TextBox).Single()
                         box.Text = "csJumin"
-                        Press(box, Keys.Enter)
+                        Ui.Press(box, Keys.Enter)
                         Assert.Equal("주민번호(000000-0000000)", sheet.GetText(sheet.ActiveRowIndex, 1))
                         search.Close()
                     End Using
@@ -133,7 +129,7 @@ Public Class DesignerDialogTests
                     Assert.Equal({"A  필드그룹 A", "B  필드그룹 B", "C  필드그룹 C", "D  필드그룹 D"}, groups.Where(Function(x) x.Contains("필드그룹")))
                     designer.cmbFormGubun.SelectedIndex = groups.IndexOf("D  필드그룹 D")
                     Using t = DriveDialog(steps, seen)
-                        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(designer.btnField, {EventArgs.Empty})
+                        Ui.Click(designer.btnField)
                     End Using
                     Assert.Contains("필드명칭 중복오류: `HF1`가 중복되었습니다. 확인해주세요.", seen)
                     Assert.Equal({"HF1", "HF2X", "HF3"}, Column("SELECT ef_fieldname FROM emrfield WHERE ef_index = 1 AND ef_gubun = 'D' AND ef_fieldname LIKE 'HF%' ORDER BY ef_dup"))

@@ -129,7 +129,7 @@ Public Class EMRFormListTests
 
                             ' the patient's details looked up from the chart number (Enter in its box)
                             f.txtSuname.Text = ""
-                            GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.txtChart, {New KeyEventArgs(Keys.Enter)})
+                            Ui.Press(f.txtChart)
                             Assert.Equal("제이환자", f.txtSuname.Text)
                             Assert.Equal("010302", f.txtBsCode.Text)
 

@@ -54,11 +54,6 @@ Public Class EMRScanTests
         ImageTests.Raise(spr, "CellDoubleClick", New CellClickEventArgs(Nothing, row, col, 0, 0, MouseButtons.Left, False, False))
     End Sub
 
-    ''' <summary>Clicks a menu item of the screen's context menus.</summary>
-    Private Shared Sub ClickItem(item As DevComponents.DotNetBar.BaseItem)
-        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(item, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>A right click on a page, which makes it the page the context menu acts on.</summary>
     Private Shared Sub RightClick(pic As Control)
         GetType(Control).GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(pic, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
@@ -110,10 +105,10 @@ Public Class EMRScanTests
                     Assert.Equal(3, f.pnlScans.Controls.Count)
 
                     DoubleClick(f.sprFormList, FormRow(f), 0)
-                    ClickItem(f.전체이동)
+                    Ui.Click(f.전체이동)
                     Assert.Equal(3, f.pnlForms.Controls.Count)
                     RightClick(f.pnlForms.Controls(0))
-                    ClickItem(f.RotateRight2)
+                    Ui.Click(f.RotateRight2)
                     f.cmdSave.PerformClick()
 
                     Dim ecf = Db.Rows("SELECT ecf_auto, ecf_mrfcode, ecf_etc2, ecf_etc3 FROM emrchartforms WHERE ecf_chart = '" & Chart & "'", "emr")
@@ -161,7 +156,7 @@ Public Class EMRScanTests
                     Using ui As New Ui With {.Answer = DialogResult.OK}
                         f.cmdScan.PerformClick()
                         ui.Seen.Clear()
-                        ClickItem(f.전체이동)
+                        Ui.Click(f.전체이동)
                         f.cmdSave.PerformClick()
                         Assert.Equal({"서식을 선택하시고 이동하세요.!!!"}, ui.Seen.ToArray())
                         Assert.Equal(0, f.pnlForms.Controls.Count)

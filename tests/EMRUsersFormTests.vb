@@ -48,7 +48,7 @@ Public Class EMRUsersFormTests
                     f.tabUser.SelectedTabIndex = 0
                     DoubleClick(f.sprUsers, FindRow(f.sprUsers.ActiveSheet, 0, "L11b"))
                     f.sprList.ActiveSheet.SetActiveCell(FindRow(f.sprList.ActiveSheet, 1, Codes(0)), 0)
-                    GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.sprList, {New KeyEventArgs(Keys.Delete)})
+                    Ui.Press(f.sprList, Keys.Delete)
                     f.cmdSave.PerformClick()
                     f.Close()
 

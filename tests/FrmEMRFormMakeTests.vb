@@ -14,15 +14,10 @@ Public Class FrmEMRFormMakeTests
         Return Application.OpenForms.OfType(Of welneLor.FrmEMRFormMake)().Single()
     End Function
 
-    ''' <summary>A click on a toolbar or menu item, raised where the item raises it.</summary>
-    Private Shared Sub Click(item As DevComponents.DotNetBar.BaseItem)
-        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(item, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>A left double click on a data cell of a spread, through the spread's own mouse handling.</summary>
     Private Shared Sub DoubleClick(spr As FpSpread, row As Integer, col As Integer)
         spr.SetViewportTopRow(0, row)
-        Dim r = CType(GetType(FpSpread).GetMethod("CellBounds", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(spr, {spr.ActiveSheet, row, col}), Rectangle)
+        Dim r = Ui.CellBounds(spr, spr.ActiveSheet, row, col)
         Dim e As New MouseEventArgs(MouseButtons.Left, 2, r.X + 3, r.Y + 3, 0)
         GetType(FpSpread).GetMethod("OnMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(spr, {e})
     End Sub
@@ -50,16 +45,16 @@ Public Class FrmEMRFormMakeTests
                         Dim sv = f.sprForm.ActiveSheet
                         sv.Cells(0, 0).Text = "시험 제목"
                         sv.ClearSelection() : sv.AddSelection(0, 0, 1, 4)
-                        Click(f.btMerge)
+                        Ui.Click(f.btMerge)
                         sv.ClearSelection() : sv.AddSelection(1, 0, 3, 4)
-                        Click(f.btOutLine)
+                        Ui.Click(f.btOutLine)
                         sv.ClearSelection()
                         sv.SetActiveCell(1, 1)
                         f.sprForm.ContextMenuStrip.Items("mnuText").PerformClick()
                         sv.SetActiveCell(2, 1)
-                        Click(f.btCheckBox)
+                        Ui.Click(f.btCheckBox)
                         sv.SetActiveCell(3, 1)
-                        Click(f.btnComboBox)
+                        Ui.Click(f.btnComboBox)
                         f.cmdSave.PerformClick()
                         Ui.Pump()
 
@@ -133,10 +128,10 @@ Public Class FrmEMRFormMakeTests
                         f.txtMRFCode.Text = "NTEST3"
                         For Each r In {0, 1}
                             f.sprForm.ActiveSheet.SetActiveCell(r, 0)
-                            Click(f.btCheckBox)
+                            Ui.Click(f.btCheckBox)
                         Next
                         f.sprAttribute.ActiveSheet.SetActiveCell(0, 0)
-                        GetType(FpSpread).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.sprAttribute, {New KeyEventArgs(Keys.Delete)})
+                        Ui.Press(f.sprAttribute, Keys.Delete)
                         Assert.Equal("Check2", f.sprAttribute.ActiveSheet.GetText(0, 0))
                         Assert.Null(f.sprForm.ActiveSheet.Cells(0, 0).CellType)
                         f.cmdExit.PerformClick()

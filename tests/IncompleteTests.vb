@@ -91,7 +91,7 @@ Public Class IncompleteTests
                                     spr.DrawToBitmap(bmp, New Rectangle(Point.Empty, spr.Size))
                                     Dim ink = Function(tag As String)
                                                   Dim c = info.Cells(tag)
-                                                  Dim r = CType(GetType(FarPoint.Win.Spread.FpSpread).GetMethod("CellBounds", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(spr, {info, c.Row.Index, c.Column.Index}), Rectangle)
+                                                  Dim r = Ui.CellBounds(spr, info, c.Row.Index, c.Column.Index)
                                                   Return Enumerable.Range(r.X + 1, r.Width - 2).Sum(Function(x) Enumerable.Range(r.Y + 1, r.Height - 2).Count(Function(y) bmp.GetPixel(x, y).GetBrightness() < 0.6))
                                               End Function
                                     Assert.True(ink("M20기록^|M20서명") > 10 AndAlso ink("M20기록^|M20진단") = 0)

@@ -34,6 +34,21 @@ Public Class Ui
         Loop
     End Sub
 
+    ''' <summary>A click on a toolbar or menu item, raised where the item raises it.</summary>
+    Public Shared Sub Click(item As DevComponents.DotNetBar.BaseItem)
+        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(item, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A key pressed on the control, through its own key handling.</summary>
+    Public Shared Sub Press(c As Control, Optional key As Keys = Keys.Enter)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>Where the spread draws a cell of the sheet.</summary>
+    Public Shared Function CellBounds(spr As FarPoint.Win.Spread.FpSpread, sheet As FarPoint.Win.Spread.SheetView, row As Integer, col As Integer) As Rectangle
+        Return CType(GetType(FarPoint.Win.Spread.FpSpread).GetMethod("CellBounds", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(spr, {sheet, row, col}), Rectangle)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Dispose()
     End Sub
