@@ -178,16 +178,26 @@ Namespace FarPoint.Win.Spread
             Dim doc As New PrintDocument
             doc.DocumentName = If(_info.JobName <> "", _info.JobName, _sheet.SheetName)
             If _info.Printer <> "" Then doc.PrinterSettings.PrinterName = _info.Printer
-            doc.DefaultPageSettings.Landscape = Landscape
+            ' A landscape page is asked for as the paper turned on its side: Mono's printing turns only the first
+            ' page of a landscape document, and its preview draws every page on paper of the portrait size.
+            Dim paper = doc.DefaultPageSettings.PaperSize
+            If Landscape Then doc.DefaultPageSettings.PaperSize = New PaperSize(paper.PaperName, Math.Max(paper.Width, paper.Height), Math.Min(paper.Width, paper.Height))
             doc.DefaultPageSettings.Margins = Margins()
             AddHandler doc.BeginPrint, Sub()
                                            _pageIndex = 0
                                            Dim ps = doc.DefaultPageSettings
-                                           Dim size = If(ps.Landscape, New SizeF(ps.PaperSize.Height, ps.PaperSize.Width), New SizeF(ps.PaperSize.Width, ps.PaperSize.Height))
-                                           Layout(New SizeF(size.Width - ps.Margins.Left - ps.Margins.Right, size.Height - ps.Margins.Top - ps.Margins.Bottom))
+                                           Layout(New SizeF(ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right, ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom))
                                        End Sub
             AddHandler doc.PrintPage, Sub(s, e)
-                                          e.Graphics.PageUnit = GraphicsUnit.Display
+                                          ' The preview draws on a bitmap of a pixel a hundredth of an inch. Mono's printer graphics, kept from
+                                          ' page to page, places text laid out in a rectangle wrongly in that unit: there hundredths are drawn as points.
+                                          e.Graphics.ResetTransform()
+                                          If doc.PrintController IsNot Nothing AndAlso doc.PrintController.IsPreview Then
+                                              e.Graphics.PageUnit = GraphicsUnit.Display
+                                          Else
+                                              e.Graphics.PageUnit = GraphicsUnit.Point
+                                              e.Graphics.ScaleTransform(0.72F, 0.72F)
+                                          End If
                                           ' Laid out again on the page the printer gives (its margin bounds may differ from the paper size asked for, e.g. a landscape request).
                                           If _pageIndex = 0 Then Layout(New SizeF(e.MarginBounds.Width, e.MarginBounds.Height))
                                           DrawPage(e.Graphics, _pageIndex, e.MarginBounds)
