@@ -84,4 +84,26 @@ Public Class AxSpreadTests
                 Assert.Equal(FPSpreadADO.PrintOrientationConstants.PrintOrientationLandscape, ax.PrintOrientation)
             End Sub)
     End Sub
+    ' Issue 34: 출력 in the preview sends the grid to the printer, every text at its place, on a landscape page
+    ' when 가로 is chosen.
+    <Fact>
+    Public Sub AxSpreadPrintPreview_PrintsTheGrid()
+        Dim file = GridFile("k34print.axg", "MAXROWS|30", "MAXCOLS|4", "CELL|1|1|Text|AAA", "CELL|4|1|Text|BBB", "CELL|4|16|Text|CCC", "CELL|1|30|Text|DDD")
+        Dim printed = Ui.Printed(
+            Sub() Sta.Run(
+                Sub()
+                    Dim ax As New AxFPSpreadADO.AxfpSpread
+                    Assert.True(ax.LoadFromFile(file))
+                    Using New WhenOpen(Of welneLor.frmEMRHtmlPreview)(
+                        Sub(f)
+                            f.optL.Checked = True
+                            f.btnPrint.PerformClick()
+                        End Sub)
+                        Call New welneLor.clsEMRNewViewer().axSpread_PrintPreview(ax)
+                    End Using
+                End Sub))
+        Assert.Matches("Page +1 size: +841(\.\d+)? x 595", printed.Info)
+        Assert.DoesNotMatch("rot:\s+[1-9]", printed.Info)
+        Assert.Matches("AAA +BBB\s+CCC\s+DDD", printed.Text)
+    End Sub
 End Class

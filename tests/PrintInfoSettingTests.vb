@@ -67,61 +67,37 @@ Public Class PrintInfoSettingTests
         End Using
         Assert.Equal(3, Pages(pdf))
     End Sub
-    ' Issue 34: the printer (README: cups-pdf as the default printer) gets the wide form on landscape
-    ' pages, every text on them; the preview shows it on landscape pages.
+    ' Issue 34: the printer gets the wide form on landscape pages, every text on them; the preview shows it on
+    ' landscape pages.
     <Fact>
     Public Sub PrintInfoSetting_PrintsAWideFormOnLandscapePages()
-        Dim outDir = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        IO.Directory.CreateDirectory(outDir)
-        Dim before = IO.Directory.GetFiles(outDir)
         Dim previewPages As New List(Of Drawing.Size)
-        Sta.Run(Sub()
+        Dim printed = Ui.Printed(
+            Sub() Sta.Run(
+                Sub()
                     Db.Open()
                     Dim fp = SavedForm("J34L", "0")
                     Dim v As New welneLor.clsEMRNewViewer
                     v.PrintInfoSetting(fp, 0, "J34L", False)
                     fp.SafePrint(fp, 0)
                     v.PrintInfoSetting(fp, 0, "J34L", True)
-                    Using t As New Timer With {.Interval = 200}
-                        AddHandler t.Tick, Sub()
-                                               Dim dlg = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()
-                                               If dlg Is Nothing Then Return
-                                               t.Stop()
-                                               Dim pc As New Drawing.Printing.PreviewPrintController
-                                               dlg.Document.PrintController = pc
-                                               dlg.Document.Print()
-                                               previewPages.AddRange(pc.GetPreviewPageInfo().Select(Function(p) p.Image.Size))
-                                               dlg.DialogResult = DialogResult.OK
-                                           End Sub
-                        t.Start()
+                    Using New WhenOpen(Of PrintPreviewDialog)(
+                        Sub(dlg)
+                            Dim pc As New Drawing.Printing.PreviewPrintController
+                            dlg.Document.PrintController = pc
+                            dlg.Document.Print()
+                            previewPages.AddRange(pc.GetPreviewPageInfo().Select(Function(p) p.Image.Size))
+                            dlg.Close()
+                        End Sub)
                         fp.SafePrint(fp, 0)
                     End Using
-                End Sub)
+                End Sub))
         Assert.Equal(3, previewPages.Count)
         Assert.All(previewPages, Sub(s) Assert.True(s.Width > s.Height))
-
-        Dim printed As String = Nothing
-        Dim until = Now.AddSeconds(60)
-        Do While printed Is Nothing AndAlso Now < until
-            Threading.Thread.Sleep(500)
-            printed = IO.Directory.GetFiles(outDir).Except(before).FirstOrDefault()
-        Loop
-        Assert.NotNull(printed)
-        Threading.Thread.Sleep(1000)
-        Dim info = Tool("pdfinfo", $"-f 1 -l 9 ""{printed}""")
-        Assert.Equal(3, Text.RegularExpressions.Regex.Matches(info, "size:\s+841(\.\d+)? x 595").Count)
-        Assert.DoesNotMatch("rot:\s+[1-9]", info)
-        Dim words = Tool("pdftotext", $"""{printed}"" -")
+        Assert.Equal(3, Text.RegularExpressions.Regex.Matches(printed.Info, "size:\s+841(\.\d+)? x 595").Count)
+        Assert.DoesNotMatch("rot:\s+[1-9]", printed.Info)
         For Each w In {"첫째 쪽", "둘째 쪽", "셋째 쪽", "오른쪽 끝"}
-            Assert.Contains(w, words)
+            Assert.Contains(w, printed.Text)
         Next
     End Sub
-
-    Private Shared Function Tool(name As String, args As String) As String
-        Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(name, args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
-            Dim out = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return out
-        End Using
-    End Function
 End Class

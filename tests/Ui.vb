@@ -34,6 +34,32 @@ Public Class Ui
         Loop
     End Sub
 
+    ''' <summary>The file the default printer (README: cups-pdf, output in ~/PDF) makes of what <paramref name="print"/>
+    ''' prints: its pages' sizes and turns (pdfinfo) and its text (pdftotext).</summary>
+    Public Shared Function Printed(print As Action) As (Info As String, Text As String)
+        Dim outDir = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        IO.Directory.CreateDirectory(outDir)
+        Dim before = IO.Directory.GetFiles(outDir)
+        print()
+        Dim file As String = Nothing
+        Dim until = Now.AddSeconds(60)
+        Do While file Is Nothing AndAlso Now < until
+            Threading.Thread.Sleep(500)
+            file = IO.Directory.GetFiles(outDir).Except(before).FirstOrDefault()
+        Loop
+        Assert.NotNull(file)
+        Threading.Thread.Sleep(1000)
+        Dim tool = Function(name As String, args As String)
+                       Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(name, args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
+                           Dim out = p.StandardOutput.ReadToEnd()
+                           p.WaitForExit()
+                           Return out
+                       End Using
+                   End Function
+        Dim quoted = ChrW(34) & file & ChrW(34)
+        Return (tool("pdfinfo", "-f 1 -l 99 " & quoted), tool("pdftotext", "-layout " & quoted & " -"))
+    End Function
+
     ''' <summary>A click on a toolbar or menu item, raised where the item raises it.</summary>
     Public Shared Sub Click(item As DevComponents.DotNetBar.BaseItem)
         GetType(DevComponents.DotNetBar.BaseItem).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(item, {EventArgs.Empty})

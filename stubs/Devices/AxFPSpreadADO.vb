@@ -603,12 +603,15 @@ Namespace Global.AxFPSpreadADO
             If pageList.Count = 0 Then Return
             Dim index = 0
             Using doc As New PrintDocument
-                doc.DefaultPageSettings.Landscape = (PrintOrientation = FPSpreadADO.PrintOrientationConstants.PrintOrientationLandscape)
+                ' Landscape is asked for as the paper on its side (Mono's printing turns only the first page of a landscape document).
+                Dim paper = doc.DefaultPageSettings.PaperSize
+                If PrintOrientation = FPSpreadADO.PrintOrientationConstants.PrintOrientationLandscape Then doc.DefaultPageSettings.PaperSize = New PaperSize(paper.PaperName, Math.Max(paper.Width, paper.Height), Math.Min(paper.Width, paper.Height))
                 AddHandler doc.PrintPage,
                     Sub(s, e)
                         Dim st = e.Graphics.Save()
-                        e.Graphics.PageUnit = GraphicsUnit.Pixel
-                        e.Graphics.ScaleTransform(e.Graphics.DpiX / 96.0!, e.Graphics.DpiY / 96.0!)
+                        ' Pixels at 96 dpi drawn as points: Mono's printer graphics places text wrongly in pixel units.
+                        e.Graphics.PageUnit = GraphicsUnit.Point
+                        e.Graphics.ScaleTransform(0.75!, 0.75!)
                         RenderPage(e.Graphics, pageList(index), PrintableRectPx.Location, PrintGrid)
                         e.Graphics.Restore(st)
                         index += 1
