@@ -603,15 +603,11 @@ Namespace Global.AxFPSpreadADO
             If pageList.Count = 0 Then Return
             Dim index = 0
             Using doc As New PrintDocument
-                ' Landscape is asked for as the paper on its side (Mono's printing turns only the first page of a landscape document).
-                Dim paper = doc.DefaultPageSettings.PaperSize
-                If PrintOrientation = FPSpreadADO.PrintOrientationConstants.PrintOrientationLandscape Then doc.DefaultPageSettings.PaperSize = New PaperSize(paper.PaperName, Math.Max(paper.Width, paper.Height), Math.Min(paper.Width, paper.Height))
+                If PrintOrientation = FPSpreadADO.PrintOrientationConstants.PrintOrientationLandscape Then FarPoint.Win.Spread.MonoPrinting.TurnPaper(doc.DefaultPageSettings)
                 AddHandler doc.PrintPage,
                     Sub(s, e)
                         Dim st = e.Graphics.Save()
-                        ' Pixels at 96 dpi drawn as points: Mono's printer graphics places text wrongly in pixel units.
-                        e.Graphics.PageUnit = GraphicsUnit.Point
-                        e.Graphics.ScaleTransform(0.75!, 0.75!)
+                        FarPoint.Win.Spread.MonoPrinting.DrawInUnitsOf(e.Graphics, 96)
                         RenderPage(e.Graphics, pageList(index), PrintableRectPx.Location, PrintGrid)
                         e.Graphics.Restore(st)
                         index += 1

@@ -178,27 +178,18 @@ Namespace FarPoint.Win.Spread
             Dim doc As New PrintDocument
             doc.DocumentName = If(_info.JobName <> "", _info.JobName, _sheet.SheetName)
             If _info.Printer <> "" Then doc.PrinterSettings.PrinterName = _info.Printer
-            ' A landscape page is asked for as the paper turned on its side: Mono's printing turns only the first
-            ' page of a landscape document, and its preview draws every page on paper of the portrait size.
-            Dim paper = doc.DefaultPageSettings.PaperSize
-            If Landscape Then doc.DefaultPageSettings.PaperSize = New PaperSize(paper.PaperName, Math.Max(paper.Width, paper.Height), Math.Min(paper.Width, paper.Height))
+            If Landscape Then MonoPrinting.TurnPaper(doc.DefaultPageSettings)
             doc.DefaultPageSettings.Margins = Margins()
-            AddHandler doc.BeginPrint, Sub()
-                                           _pageIndex = 0
-                                           Dim ps = doc.DefaultPageSettings
-                                           Layout(New SizeF(ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right, ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom))
-                                       End Sub
+            AddHandler doc.BeginPrint, Sub() _pageIndex = 0
             AddHandler doc.PrintPage, Sub(s, e)
-                                          ' The preview draws on a bitmap of a pixel a hundredth of an inch. Mono's printer graphics, kept from
-                                          ' page to page, places text laid out in a rectangle wrongly in that unit: there hundredths are drawn as points.
+                                          ' The preview draws on a bitmap of a pixel a hundredth of an inch; the printer's graphics is kept from page to page.
                                           e.Graphics.ResetTransform()
-                                          If doc.PrintController IsNot Nothing AndAlso doc.PrintController.IsPreview Then
+                                          If doc.PrintController.IsPreview Then
                                               e.Graphics.PageUnit = GraphicsUnit.Display
                                           Else
-                                              e.Graphics.PageUnit = GraphicsUnit.Point
-                                              e.Graphics.ScaleTransform(0.72F, 0.72F)
+                                              MonoPrinting.DrawInUnitsOf(e.Graphics, 100)
                                           End If
-                                          ' Laid out again on the page the printer gives (its margin bounds may differ from the paper size asked for, e.g. a landscape request).
+                                          ' Laid out on the page the printer gives.
                                           If _pageIndex = 0 Then Layout(New SizeF(e.MarginBounds.Width, e.MarginBounds.Height))
                                           DrawPage(e.Graphics, _pageIndex, e.MarginBounds)
                                           _pageIndex += 1
@@ -244,6 +235,23 @@ Namespace FarPoint.Win.Spread
             End Using
         End Sub
     End Class
+
+    ''' <summary>Printing under Mono, for both spread stand-ins.</summary>
+    Friend Module MonoPrinting
+        ''' <summary>Asks for a landscape page as the paper turned on its side: Mono's printing turns only the first page of a
+        ''' landscape document, and its preview draws every page on paper of the portrait size.</summary>
+        Sub TurnPaper(ps As PageSettings)
+            Dim paper = ps.PaperSize
+            ps.PaperSize = New PaperSize(paper.PaperName, Math.Max(paper.Width, paper.Height), Math.Min(paper.Width, paper.Height))
+        End Sub
+
+        ''' <summary>Draws on the printer's graphics in units of 1/<paramref name="perInch"/> inch, as points scaled: Mono's printer
+        ''' graphics places text laid out in a rectangle wrongly in display and pixel units.</summary>
+        Sub DrawInUnitsOf(g As Graphics, perInch As Single)
+            g.PageUnit = GraphicsUnit.Point
+            g.ScaleTransform(72 / perInch, 72 / perInch)
+        End Sub
+    End Module
 
     Partial Public Class FpSpread
         ''' <summary>Prints a sheet (or every sheet for -1) as its PrintInfo says: to a PDF file, to a preview, or to the printer.</summary>
