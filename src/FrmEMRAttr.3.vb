@@ -488,8 +488,9 @@ Partial Public Class FrmEMRAttr
             strMaxSql = " SELECT IFNULL(MAX(mra_code), 0) AS maxcode FROM mrattr "
             strMaxData = My_SELECT(myCon, strMaxSql, "emr")
         Catch ex As Exception
-            ' A failed query is logged with its SQL text, and strMaxData stays Nothing.
+            ' A failed query is logged with its SQL text, and the error is passed on to the caller.
             ErrLog2(strMaxSql, True)
+            Throw
         End Try
 
         If strMaxData.Rows.Count = 0 Then
