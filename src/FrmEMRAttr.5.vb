@@ -123,7 +123,7 @@ Partial Public Class FrmEMRAttr
         End Select
     End Sub
 
-    Private Sub txtWidth_DragOver(sender As Object, e As DragEventArgs) Handles txtWidth.DragOver
+    Private Sub txtWidth_GotFocus(sender As Object, e As EventArgs) Handles txtWidth.GotFocus
         TextGotFocus(txtWidth, True)
     End Sub
 
