@@ -301,8 +301,8 @@ Public Class FrmEMRBase
         End If
 
         If tabiS.IsSelected Then
-            cmbLClass.SelectedIndex = -1
-            Call ClassLoad(cmblClass1, Get_BaseIndex, "M", "")
+            cmbmClass.SelectedIndex = -1
+            Call ClassLoad(cmbmClass, Get_BaseIndex, "M", "")
         End If
     End Sub
 
@@ -365,6 +365,8 @@ Public Class FrmEMRBase
     End Sub
 
     Private Sub txtCode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCode0.KeyDown
+        If e.KeyCode <> Keys.Enter Then Return
+
         Dim Code As DevComponents.DotNetBar.Controls.TextBoxX = sender
         Dim sCode As String = Trim(Code.Text)
 
@@ -375,8 +377,8 @@ Public Class FrmEMRBase
             Code.Text = sCode
         End If
 
-        ' KeyDown reads the text before the pressed key is applied, and a lookup runs on every key
-        ' press.
+        ' KeyDown reads the text before the pressed key is applied, and a lookup runs when Enter
+        ' is pressed.
         Call DataLoad(sCode)
     End Sub
 
