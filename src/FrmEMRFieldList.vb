@@ -224,6 +224,8 @@ Public Class FrmEMRFieldList
         If cmbWard.SelectedValue <> "" Then Sql = Sql & " AND LEFT(it_bscode, 3) IN (SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = '" & MySqlHelper.EscapeString(CStr(cmbWard.SelectedValue)) & "') "
         If Jinchal <> "" Then Sql = Sql & " AND it_jinchal = '" & Jinchal & "' "
         If Chart <> "" Then Sql = Sql & " AND it_chart = '" & MySqlHelper.EscapeString(Chart) & "' "
+        ' The stay with the latest start date among those in effect on the reference day is used.
+        Sql = Sql & " AND ch_startymd = (SELECT MAX(c2.ch_startymd) FROM ich c2 WHERE c2.ch_itauto = it_auto AND c2.ch_startymd <= '" & Ymd & "' AND ( c2.ch_endymd = '' OR ( c2.ch_endymd <> '' AND c2.ch_endymd >= '" & Ymd & "' )) AND c2.ch_jabo < '1') "
         ' One row per admission.
         Sql = Sql & " GROUP BY it_auto, it_chart, it_ibymd "
         Sql = Sql & " ORDER BY it_chart ASC, it_ibymd ASC, ch_startymd DESC "
@@ -338,7 +340,7 @@ Public Class FrmEMRFieldList
                 ' Codes 2, 3 and 4 add mrf_yuhyovalue years, months or days to the last write
                 ' date. Any other code leaves eDate at 0001-01-01, which equals Nothing, so the
                 ' caller never marks it red.
-                Select Case FormYUhyoGubun
+                Select Case Val(FormYUhyoGubun)
                     Case 2
                         eDate = sDate.AddYears(FormYUhyoValue)
                     Case 3
