@@ -99,7 +99,7 @@ Partial Public Class FrmEMRFormMake
                 Case "NUMERIC"
                     Dim NewCellType As CellType.NumberCellType = New CellType.NumberCellType
                     NewCellType.FixedPoint = False
-                    .Cells(Row, Col).CellType = New CellType.NumberCellType
+                    .Cells(Row, Col).CellType = NewCellType
                 Case "DATE/TIME"
                     Dim cell As CellType.DateTimeCellType = New CellType.DateTimeCellType
                     .Cells(Row, Col).CellType = cell
