@@ -53,7 +53,6 @@ Partial Public Class FrmEMRFormMake
         Dim strCareClick As String
         Dim strCellEdge As String
         Dim strNotSmartPrint As String
-        Dim strFileNameYMD As String
         Dim strScanType As String
 
         Dim strUl As String
@@ -149,8 +148,6 @@ Partial Public Class FrmEMRFormMake
         End Select
         strNotSmartPrint = If(chkNotSmartPrint.Checked = True, "1", "0")
 
-        strFileNameYMD = Format(dtpYmd.Value, "yyyyMMdd")
-
         ' Any old XML file is deleted first. XmlPropertySave returns the path it actually wrote,
         ' and that path is later loaded into rtxtXml and finally deleted.
         strFileName = BasePath + "\temp\" + "F" + strFormCode + ".xml"
@@ -210,9 +207,9 @@ Partial Public Class FrmEMRFormMake
             strSQL = strSQL & " VALUES ( "
             strSQL = strSQL & " '" & MySqlHelper.EscapeString(strFormCode) & "', '" & MySqlHelper.EscapeString(strFormName) & "', '" & MySqlHelper.EscapeString(strFormName) & "', '" & MySqlHelper.EscapeString(strLClass) & "', '" & MySqlHelper.EscapeString(strMClass) & "', '" & MySqlHelper.EscapeString(strSClass) & "', '" & MySqlHelper.EscapeString(strKind) & "', '" & MySqlHelper.EscapeString(strPart) & "', "
             strSQL = strSQL & " '" & strESign & "', '" & strEssentiality & "', '" & strDeficiency & "', '" & strFidelity & "', '" & strAllUse & "', '" & strNotInquire & "', '" & strInput & "', "
-            ' On the first save, mrf_symd takes the dtpYmd date, while the UPDATE path stores the
-            ' dtpSymd date. The values must stay in the same order as the column list above.
-            strSQL = strSQL & " '" & MySqlHelper.EscapeString(strInscribeAuth) & "', '" & MySqlHelper.EscapeString(strInquireAuth) & "', '" & strFileNameYMD & "', '" & strEymd & "', NULL, " & Blob_To_Str(strByte) & ", '', '" & MySqlHelper.EscapeString(rtxtXml.Text) & "', '', '', '', '', '', 0, 0, "
+            ' On the first save, mrf_symd takes the dtpSymd date, as the UPDATE path does. The
+            ' values must stay in the same order as the column list above.
+            strSQL = strSQL & " '" & MySqlHelper.EscapeString(strInscribeAuth) & "', '" & MySqlHelper.EscapeString(strInquireAuth) & "', '" & strSymd & "', '" & strEymd & "', NULL, " & Blob_To_Str(strByte) & ", '', '" & MySqlHelper.EscapeString(rtxtXml.Text) & "', '', '', '', '', '', 0, 0, "
             ' The mrf_etc columns in order: etc1 border flag, etc2 scan type, etc3 always '2',
             ' etc4 not-auto flag, etc5 care-click flag, etc6 two-character cell-edge flag, etc7
             ' the cmbUl value.
@@ -433,6 +430,7 @@ Partial Public Class FrmEMRFormMake
             xCell = New CellType.ImageCellType()
             With sprForm.ActiveSheet
                 xCell.Style = FarPoint.Win.RenderStyle.Stretch
+                .Cells(Row, Col).CellType = xCell
                 .Cells(Row, Col).Value = bmp
             End With
         End If
@@ -524,6 +522,7 @@ Partial Public Class FrmEMRFormMake
             xDt = My_SELECT(myCon, strSQL, "emr")
         Catch ex As Exception
             ErrLog2(strSQL, True)
+            Return False
         End Try
 
         If xDt.Rows.Count = 0 Then
@@ -583,7 +582,7 @@ Partial Public Class FrmEMRFormMake
 AND (mrf_eymd = '' OR mrf_eymd >= '{strYmd}')"
             Case "중지"
                 strUseDate = $"
-AND (mrf_eymd < '{strYmd}')"
+AND (mrf_eymd <> '' AND mrf_eymd < '{strYmd}')"
         End Select
 
         strWhere = $"{strUseDate} ORDER BY mrf_code ASC "
