@@ -255,11 +255,10 @@ Partial Public Class FrmEMRFormMake
     End Sub
 
     Private Sub cmdSummit_Click(sender As Object, e As EventArgs) Handles cmdSummit.Click
-        Dim nRow As Integer = 0
+        Dim nRow As Integer = -1
         Dim mAttr As New FormAttribute
 
-        ' A non-numeric lblRow leaves nRow at 0, so row 0 of the attribute list receives the
-        ' values.
+        ' A non-numeric lblRow leaves nRow at -1, so no attribute row receives the values.
         If IsNumeric(lblRow.Text) = True Then
             nRow = lblRow.Text
         End If
