@@ -46,10 +46,10 @@ Partial Public Class FrmEMRHtml
             End If
 
             ' set form
-            If Val(ecfKey.Etc3) = 0 Then
+            If Val(ecfKey.Etc3) = 0 AndAlso IO.File.Exists(fssFile) Then
                 Dim viewer As New clsEMRNewViewer
                 Dim sheet As SheetView = viewer.axSpreadConvert(fssFile)
-                If sheet Is Nothing Then Return False
+                If sheet Is Nothing Then DeleteFiles(fssFile) : Return False
                 sprForm.Sheets(0) = sheet
 
                 sprForm.GetInputMap(InputMapMode.WhenFocused).Put(New Keystroke(Keys.C, Keys.Control), SpreadActions.ClipboardCopy)
@@ -75,8 +75,8 @@ Partial Public Class FrmEMRHtml
             emrFormsLoad = False
         End Try
 
-        ' Reached after normal completion and after caught errors; the early Returns inside the
-        ' Try skip it.
+        ' Reached after normal completion and after caught errors; the early Return for an empty
+        ' list skips it.
         DeleteFiles(fssFile)
     End Function
 
