@@ -111,6 +111,7 @@ Partial Public Class FrmEMRHtml
 
         Dim frm = New FrmEMRFormMake
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 
@@ -370,7 +371,7 @@ Partial Public Class FrmEMRHtml
                     ecfModel = CType(sp.Cells(e.Row, 1).Tag, EMRChartFormsModel)
                 End If
                 ' An Auto of 0 is ignored, so nothing is loaded for that row.
-                If ecfModel.Auto = 0 Then Exit Sub
+                If ecfModel Is Nothing OrElse ecfModel.Auto = 0 Then Exit Sub
 
                 ' The list is disabled while loading so further double-clicks are not handled
                 ' mid-load.
