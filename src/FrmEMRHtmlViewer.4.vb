@@ -18,10 +18,10 @@ Partial Public Class FrmEMRHtmlViewer
     Private Function EMRFormLoad(ecfAuto As Double, readLog As Boolean, logAuto As Double) As Boolean
         FormClear()
         modEMRNewViewer.ecfReadFromAuto(ecfAuto, ecfkey, readLog, logAuto)
-        Me.emrFormsLoad(ecfAuto, ecfkey.mrfCode, ecfkey.mrfName, readLog, ecfkey.LogDatetime)
+        Dim loaded = Me.emrFormsLoad(ecfAuto, ecfkey.mrfCode, ecfkey.mrfName, readLog, ecfkey.LogDatetime)
         lblPrev.Visible = False : lblNext.Visible = False
-        ' This returns True even when emrFormsLoad found no rows.
-        Return True
+        ' This returns False when emrFormsLoad found no rows.
+        Return loaded
     End Function
 
     Private Function emrFormsLoad(ecfAuto As Double, mrfCode As String, mrfName As String, readLog As Boolean, logDatetime As Date) As Boolean
@@ -97,10 +97,10 @@ FROM {emrfTable}
 WHERE emrf_ecfauto = {ecfAuto} 
 AND emrf_dup = {dup} "
             ' In the log branch, only log rows stamped at or after the chart's log time count; the
-            ' time is written as a yyyyMMddHHmmss number, and LIMIT 1 keeps the first row the
-            ' server returns.
+            ' time is written as a yyyyMMddHHmmss number, and LIMIT 1 keeps the earliest of those
+            ' rows.
             If readLog Then sqlText &= $"
-AND emrf_logdatetime >= {ecfkey.LogDatetime.ToString("yyyyMMddHHmmss")} LIMIT 1" 'EMRA-471 
+AND emrf_logdatetime >= {ecfkey.LogDatetime.ToString("yyyyMMddHHmmss")} ORDER BY emrf_logdatetime LIMIT 1" 'EMRA-471 
         Else
             sqlText = $" 
 SELECT emrf_etc1, emrf_image, emrf_file,
@@ -162,11 +162,11 @@ AND emrf_dup = {dup} "
                     If Val(ecfkey.Etc3) > 0 Then
                         sprForm.Visible = True
                         LoadFssFile(fss, sprForm, 0, emrfTuple.storeCellOverflow)
-                    Else
+                    ElseIf File.Exists(fss) Then
                         Dim formW As clsEMRNewViewer = New clsEMRNewViewer
                         Dim vspd2View = formW.axSpreadConvert(fss)
 
-                        If vspd2View Is Nothing Then Return False
+                        If vspd2View Is Nothing Then DeleteFiles(fss) : Return False
                         sprForm.Sheets.Item(0) = vspd2View
                         Me.sprForm.AllowCellOverflow = emrfTuple.storeCellOverflow
                     End If
@@ -387,13 +387,16 @@ SELECT emrf_image FROM emrf{ecfkey.mrfCode}
 WHERE emrf_ecfauto = {ecfkey.Auto} 
 ORDER BY emrf_dup "
                     Dim mReader = MyReader(myCon, selectSQL, "emr")
-                    If mReader.HasRows Then
-                        Do While mReader.Read
-                            Dim img = GetImage(mReader("emrf_image"), ecfkey.Etc3)
-                            images.Add(img)
-                        Loop
-                    End If
-                    mReader.Close() : mReader.Dispose()
+                    Try
+                        If mReader.HasRows Then
+                            Do While mReader.Read
+                                Dim img = GetImage(mReader("emrf_image"), ecfkey.Etc3)
+                                images.Add(img)
+                            Loop
+                        End If
+                    Finally
+                        mReader.Close() : mReader.Dispose()
+                    End Try
                 Else
                     Dim sheet = sprForm.ActiveSheet
                     ' Otherwise only an image held in cell (0,0) is printed; if that cell has no
@@ -670,7 +673,7 @@ ORDER BY emrf_dup "
             For i As Integer = 0 To .RowCount - 1
                 ' The cell text is upper-cased before a contains match; an empty search matches
                 ' every row, and ? # [ in the search text act as Like patterns.
-                If UCase(Trim(.Cells(i, Col).Value)) Like $"*{SearchText}*" Then
+                If UCase(Trim(.Cells(i, Col).Value)) Like $"*{UCase(SearchText)}*" Then
                     .Rows(i).Visible = True
                 Else
                     .Rows(i).Visible = False
