@@ -62,14 +62,14 @@ Partial Public Class FrmEMRHtmlViewer
     End Sub
 
     ''' <summary>
-    ''' If the log query returns no rows, the sheet is left as it was, so rows from the previous
-    ''' form stay visible.
+    ''' If the log query returns no rows, the sheet is cleared and left empty.
     ''' </summary>
     Private Sub GetLogListByModel(ecfR As EMRChartFormsModel)
 
         With Me.sprLogList.ActiveSheet
             Dim r As Integer = 0
             Dim logList As List(Of EMRChartFormsModel) = GetEcfRLogList(ecfR)
+            .RowCount = 0
             If logList.Count > 0 Then
                 With Me.sprLogList.ActiveSheet
                     .RowCount = 0
@@ -168,9 +168,11 @@ ORDER BY ecf_logdatetime "
         Sub Print()
             For i As Integer = 0 To imageList.Count - 1
                 image = imageList(i)
-                ' Once set, landscape stays on for every later image in the list.
+                ' Orientation is chosen per image from its own width and height.
                 If image.Height < image.Width Then
                     Doc.DefaultPageSettings.Landscape = True
+                Else
+                    Doc.DefaultPageSettings.Landscape = False
                 End If
                 ' Each image becomes its own print job or preview.
                 If Preview Then
@@ -178,6 +180,7 @@ ORDER BY ecf_logdatetime "
                     Dim dlgPreview As New PrintPreviewDialog
                     dlgPreview.Document = Doc
                     dlgPreview.ShowDialog()
+                    dlgPreview.Dispose()
                 Else
                     Doc.Print()
                 End If
