@@ -337,7 +337,7 @@ Partial Public Class FrmEMRScan
         EmrfTableCreate(mrfCode)
         MakeFormsDirectory(As2)
         ' This folder is emptied before the pages are reloaded.
-        as3 = BasePath & "\scanimage\" & As2 & "\"
+        as3 = BasePath & "\EMRDocument\ScanImage\" & As2 & "\"
         directoryClear(as3)
         as1 = " SELECT emrf_dup, emrf_image FROM " & As2 & " "
         as1 = as1 & " WHERE emrf_ecfauto = " & ecfAuto & " "
@@ -481,6 +481,8 @@ Partial Public Class FrmEMRScan
 
     End Function
 
+    Private scansResizeHooked As Boolean
+
     Public Sub TransferImage(Pics As List(Of Bitmap))
         Dim tranferScanImageCount As Integer
         tranferScanImageCount = 0
@@ -507,13 +509,16 @@ Partial Public Class FrmEMRScan
             Pic.Visible = True
             Pic.BackColor = Color.White
 
-            AddHandler pnlScans.Resize, Sub(pnl As FlowLayoutPanel, e As EventArgs)
-                                            Dim scanPics = pnl.Controls.Cast(Of Object)().Where(Function(s) TypeOf s Is PictureBox).ToArray
-                                            For Each scanPic As PictureBox In scanPics
-                                                scanPic.Width = modCommon.Clamp(pnl.Width - 2, 1, 9999)
-                                                scanPic.Height = modCommon.Clamp(scanPic.Width + 12, 1, 9999)
-                                            Next
-                                        End Sub
+            If Not scansResizeHooked Then
+                scansResizeHooked = True
+                AddHandler pnlScans.Resize, Sub(pnl As FlowLayoutPanel, e As EventArgs)
+                                                Dim scanPics = pnl.Controls.Cast(Of Object)().Where(Function(s) TypeOf s Is PictureBox).ToArray
+                                                For Each scanPic As PictureBox In scanPics
+                                                    scanPic.Width = modCommon.Clamp(pnl.Width - 2, 1, 9999)
+                                                    scanPic.Height = modCommon.Clamp(scanPic.Width + 12, 1, 9999)
+                                                Next
+                                            End Sub
+            End If
             AddHandler Pic.DoubleClick, AddressOf PictureBox_DoubleClick
             AddHandler Pic.MouseClick, AddressOf PictureBox_MouseClick
             ScansPanelAdd(Pic)
