@@ -392,6 +392,7 @@ Partial Public Class FrmEMRScan
         FSW.Path = watchFolder
         FSW.Filter = "*.*"
         FSW.NotifyFilter = NotifyFilters.LastWrite Or NotifyFilters.FileName
+        FSW.SynchronizingObject = Me
         FSW.EnableRaisingEvents = True
     End Sub
     Private Sub watchEnd()
@@ -424,17 +425,23 @@ Partial Public Class FrmEMRScan
     Private Function getBitmapFromFile(listBmp As List(Of Bitmap), imageFile As String) As Boolean
         Try
             Dim fs As FileStream = New FileStream(imageFile, FileMode.Open, FileAccess.Read)
-            Dim bp As Bitmap = New Bitmap(fs)
+            Try
+                Dim bp As Bitmap
+                Using src As New Bitmap(fs)
+                    bp = New Bitmap(src)
+                End Using
 
-            ' The limit applies to each side separately. For example, a 1200x1600 image is resized
-            ' because its height is over 1500.
-            If bp.Width > 1500 OrElse bp.Height > 1500 Then
-                bp = Utils.ImageUtils.Resize(bp, 1500, 1500, True, True)
-            End If
+                ' The limit applies to each side separately. For example, a 1200x1600 image is resized
+                ' because its height is over 1500.
+                If bp.Width > 1500 OrElse bp.Height > 1500 Then
+                    bp = Utils.ImageUtils.Resize(bp, 1500, 1500, True, True)
+                End If
 
-            listBmp.Add(bp)
-            fs.Close()
-            fs.Dispose()
+                listBmp.Add(bp)
+            Finally
+                fs.Close()
+                fs.Dispose()
+            End Try
             fs = Nothing
             Return True
         Catch ex As Exception
@@ -453,7 +460,10 @@ Partial Public Class FrmEMRScan
         System.IO.File.Copy(scanFile, newTmpName)
 
         Dim listBmp As New List(Of Bitmap)
-        getBitmapFromFile(listBmp, newTmpName)
+        If Not getBitmapFromFile(listBmp, newTmpName) Then
+            Msg("스캔 이미지를 읽을 수 없습니다.!! " & themdFile, MessageBoxButtons.OK, 1, "")
+            Return
+        End If
         TransferImage(listBmp)
         System.IO.File.Delete(scanFile)
     End Sub
@@ -486,8 +496,8 @@ Partial Public Class FrmEMRScan
             watchStart(scanFolder)
         End If
 
+        Dim currentDir = Directory.GetCurrentDirectory
         Try
-            Dim currentDir = Directory.GetCurrentDirectory
             ' The scan program is started from its own folder so that relative paths inside it
             ' resolve there. The previous current directory is restored afterwards.
             Directory.SetCurrentDirectory(Path.GetDirectoryName(exeFile))
@@ -501,9 +511,10 @@ Partial Public Class FrmEMRScan
             ' its files through the watcher.
             res.Close()
             res.Dispose()
-
-            Directory.SetCurrentDirectory(currentDir)
         Catch ex As Exception
+            Msg(ex.Message, MessageBoxButtons.OK, 1, "")
+        Finally
+            Directory.SetCurrentDirectory(currentDir)
         End Try
 
     End Sub
@@ -518,8 +529,9 @@ Partial Public Class FrmEMRScan
         If sdlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The image is copied into a new Bitmap before saving, and the copy is what gets
             ' written.
-            Dim bp = New Bitmap(Picture.Image)
-            bp.Save(sdlg.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+            Using bp = New Bitmap(Picture.Image)
+                bp.Save(sdlg.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
         End If
     End Sub
 #End Region
