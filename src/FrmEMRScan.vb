@@ -148,7 +148,14 @@ Partial Public Class FrmEMRScan
     Private Sub AddFormsImage(ByVal ImageFile As String)
         Dim fs As New System.IO.FileStream(ImageFile, IO.FileMode.Open, IO.FileAccess.Read)
 
-        Dim bitmap As New Bitmap(fs)
+        Dim bitmap As Bitmap = Nothing
+        Try
+            Using src As New Bitmap(fs)
+                bitmap = New Bitmap(src)
+            End Using
+        Finally
+            fs.Close()
+        End Try
 
         Dim piczzz As New PictureBox
 
@@ -371,6 +378,7 @@ Partial Public Class FrmEMRScan
             mTable = My_SELECT(myCon, sql, "emr")
         Catch ex As Exception
             ErrLog2(sql, True)
+            Exit Sub
         End Try
 
         ' When no form is valid for the date, the user is told and the grid stays empty.
