@@ -102,7 +102,8 @@ Public Class FrmEMRSo
             End Select
             Call My_EXECUTE(myCon, SQL, "emr")
         Catch ex As Exception
-            Call ErrLog2(SQL, True)
+            Call ErrLog2(ex.Message & vbCrLf & SQL, True)
+            Exit Sub
         End Try
         clear()
     End Sub
