@@ -48,7 +48,7 @@ Partial Public Class FrmEMRUsersForm
         Catch ex As Exception
             ErrLog2(sSql, True)
         End Try
-        If rs.Rows.Count = 0 Then
+        If rs Is Nothing OrElse rs.Rows.Count = 0 Then
             maxSeq = 0
         Else
             maxSeq = rs.Rows(0)("maxseq")
