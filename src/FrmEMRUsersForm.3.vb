@@ -94,7 +94,7 @@ Partial Public Class FrmEMRUsersForm
     Private Sub sprUsers_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprUsers.CellClick
         If e.Button = MouseButtons.Left Then
             If e.ColumnHeader = True Then
-                If sprUsers.ActiveSheetIndex = 2 And sprUsers.ActiveSheetIndex = 3 Then
+                If sprUsers.ActiveSheetIndex = 2 Or sprUsers.ActiveSheetIndex = 3 Then
 
                 Else
                     SpreadSort(sprUsers, e)
@@ -102,7 +102,7 @@ Partial Public Class FrmEMRUsersForm
             End If
         Else
             If e.ColumnHeader = True Then
-                If sprUsers.ActiveSheetIndex = 2 And sprUsers.ActiveSheetIndex = 3 Then
+                If sprUsers.ActiveSheetIndex = 2 Or sprUsers.ActiveSheetIndex = 3 Then
 
                 Else
                     SprSearchShow(sprUsers, sprUsers.ActiveSheetIndex, e.Column, sprUsers.ActiveSheet.ColumnHeader.Cells(0, e.Column).Text)
@@ -312,6 +312,7 @@ Partial Public Class FrmEMRUsersForm
     Private Sub btn부서별서식기초_Click(sender As Object, e As EventArgs) Handles btn부서별서식기초.Click
         Dim popup As New frmEMRUserBase
         popup.ShowDialog()
+        popup.Dispose()
     End Sub
 
     Private Sub btn부서별서식불러오기_Click(sender As Object, e As EventArgs) Handles btn부서별서식불러오기.Click
