@@ -60,6 +60,14 @@ Public Class FrmResizeImage
         FormLoadChk = True
     End Sub
 
+    Private Sub FrmResizeImage_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If Not Accept AndAlso pic.Image IsNot Nothing Then
+            Dim img As Image = pic.Image
+            pic.Image = Nothing
+            img.Dispose()
+        End If
+    End Sub
+
     Private Sub GoodOrBad()
         If AutoSizeChange Then
             ' Values at or below the recommended percent count as Good; btnAccept asks for
