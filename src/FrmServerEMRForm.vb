@@ -326,10 +326,11 @@ Public Class FrmServerEMRForm
             Msg(mrfName & " 서식이 정상적으로 저장되었습니다.", MessageBoxButtons.OK, 1, "")
         Else
             Msg(mrfName & " 서식이 정상적으로 저장되지 않았습니다. 확인하여 다시 저장을 진행해주세요.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
         End If
 
 
-        ' The editor, the name box and the list are reset whether or not the save reported
+        ' The editor, the name box and the list are reset only when the save reported
         ' success.
         Me.UserFormMake.FormClear()
         modEMRNewViewer.ServerMRFormListLoad(sprServerlist, svCon, "", False)
@@ -494,20 +495,32 @@ Public Class FrmServerEMRForm
             Dim MClassName2 As String = Trim(Me.cmbMClass2.Text & "")
             Dim SClassName2 As String = Trim(Me.cmbSClass2.Text & "")
             If mrfName2 = "" Then Exit Sub
-            ' When the target key already exists, the editor's current content is saved under the
-            ' target key and the source row is then deleted. The source row's own stored data is
-            ' not copied.
+            ' When the target key already exists, the target row is deleted unless it is the source
+            ' row itself, and the source row is then rekeyed to the target, keeping its stored data.
             If DupFormChk(mrfName2, lClassName2, MClassName2, SClassName2) Then
                 Dim DupFormMsg As DialogResult = Msg("기존 분류에 " & mrfName2 & " 서식이 있습니다. 덮어쓰겠습니까?", MessageBoxButtons.YesNo, 1, "")
                 If DupFormMsg = DialogResult.No Then Exit Sub
-                Me.UserFormMake.ServerEMRFormSave(mrfName2, lClassName2, MClassName2, SClassName2)
 
                 Dim Query = String.Format(" DELETE FROM svmrform
                  WHERE mrf_formname = '{0}'
                  AND mrf_lclass = '{1}' 
                  AND mrf_mclass = '{2}'
-                 AND mrf_sclass = '{3}' ", MySqlHelper.EscapeString(mrfName), MySqlHelper.EscapeString(lClassName), MySqlHelper.EscapeString(MClassName), MySqlHelper.EscapeString(SClassName))
+                 AND mrf_sclass = '{3}'
+                 AND NOT (mrf_formname = '{4}'
+                 AND mrf_lclass = '{5}'
+                 AND mrf_mclass = '{6}'
+                 AND mrf_sclass = '{7}') ", MySqlHelper.EscapeString(mrfName2), MySqlHelper.EscapeString(lClassName2), MySqlHelper.EscapeString(MClassName2), MySqlHelper.EscapeString(SClassName2), MySqlHelper.EscapeString(mrfName), MySqlHelper.EscapeString(lClassName), MySqlHelper.EscapeString(MClassName), MySqlHelper.EscapeString(SClassName))
 
+                My_EXECUTE(svCon, Query, "svemrform")
+                Query = String.Format(" UPDATE svmrform SET
+                                       mrf_formname = '{0}',
+                                       mrf_lclass = '{1}', 
+                                       mrf_mclass = '{2}', 
+                                       mrf_sclass = '{3}' 
+                                       WHERE mrf_formname = '{4}'
+                                       AND mrf_lclass = '{5}'
+                                       AND mrf_mclass = '{6}'
+                                       AND mrf_sclass = '{7}' ", MySqlHelper.EscapeString(mrfName2), MySqlHelper.EscapeString(lClassName2), MySqlHelper.EscapeString(MClassName2), MySqlHelper.EscapeString(SClassName2), MySqlHelper.EscapeString(mrfName), MySqlHelper.EscapeString(lClassName), MySqlHelper.EscapeString(MClassName), MySqlHelper.EscapeString(SClassName))
                 My_EXECUTE(svCon, Query, "svemrform")
 
             Else
