@@ -323,8 +323,8 @@ cmdExit:
 
             For i As Integer = 0 To sSheet.RowCount - 1
                 ' The duplicate test is case-insensitive and compares name and code together,
-                ' using the current name column.
-                If UCase(mrfName) = UCase(sSheet.Cells(i, sSheet.Columns("서식명칭").Index).Value) And UCase(mrfCode) = UCase(sSheet.Cells(i, sSheet.Columns("서식코드").Index).Value) Then
+                ' using the original name column.
+                If UCase(mrfName) = UCase(sSheet.Cells(i, sSheet.Columns("기존서식명칭").Index).Value) And UCase(mrfCode) = UCase(sSheet.Cells(i, sSheet.Columns("서식코드").Index).Value) Then
                     Exit Sub
                 End If
             Next
@@ -436,7 +436,7 @@ cmdExit:
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
