@@ -510,7 +510,7 @@ Public Class clsEMRNewViewer
 
                 ' 마지막 1줄 문제해결
                 If sr >= 0 And sc >= 0 Then
-                    If .Cells(sr, sc).CellType?.GetType Is Nothing AndAlso Trim(.Cells(sr, sc).Value) <> "" Then
+                    If .Cells(sr, sc).CellType?.GetType Is Nothing AndAlso Trim(.Cells(sr, sc).Value) = "" Then
                         .Cells(sr, sc).Value = " "
                     End If
                 End If
