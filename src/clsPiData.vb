@@ -164,7 +164,7 @@ Public Class clsPiData
                                         sDt As Date, eDt As Date,
                                         Optional Chart As String = Nothing) As DataTable
         Dim strSelect As String = Nothing
-        Dim Hanbang As Boolean = WKSREC(Val(Saup)).kSetup11 = "Y"
+        Dim Hanbang As Boolean = UCase(WKSREC(Val(Saup)).kSetup11) = "Y"
 
         '실제질의 경로
         Dim hanDir As String = If(Hanbang,
