@@ -65,8 +65,9 @@ Public Class frmAxFpSpreadConvert
                 Dim sRowCnt As Integer = 0
                 Dim sColCnt As Integer = 0
                 GetCellSpan_ax(aSpr, R, C, sRow, sCol, sRowCnt, sColCnt)
-                ' Only a span with nonzero row and column counts becomes a span cell.
-                If sRowCnt <> 0 And sColCnt <> 0 Then
+                ' Only a span with nonzero row and column counts becomes a span cell, added once at
+                ' its anchor cell.
+                If sRowCnt <> 0 And sColCnt <> 0 And sRow = R And sCol = C Then
                     SheetView.AddSpanCell(R, C, sRowCnt, sColCnt)
                 End If
                 tSheet = SheetView
@@ -242,8 +243,8 @@ Public Class frmAxFpSpreadConvert
         Dim vRowSpan As Object = Nothing
         axSpread.GetCellSpan(Col, Row, vCol, vRow, vColSpan, vRowSpan)
 
-        sRow = CInt(vRow) + 1
-        sCol = CInt(vCol) + 1
+        sRow = CInt(vRow) - 1
+        sCol = CInt(vCol) - 1
         sRowCnt = CInt(vRowSpan)
         sColCnt = CInt(vColSpan)
     End Sub
