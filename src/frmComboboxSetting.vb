@@ -14,6 +14,7 @@ Public Class frmComboboxSetting
         End If
         ii항목너비.Value = comboCell.ListWidth
         chk수정가능.Checked = comboCell.Editable
+        If AlwaysVisible?.Count > 0 Then chk항상보이게.Checked = AlwaysVisible(0)
     End Sub
 
     Private Sub btn종료_Click(sender As Object, e As EventArgs) Handles btn종료.Click
