@@ -25,8 +25,8 @@ Public Class frmEMRHtmlPreview
         Me.iiRight.Value = axSpr.PrintMarginRight()
         Me.iiTop.Value = axSpr.PrintMarginTop()
         Me.iiBottom.Value = axSpr.PrintMarginBottom()
-        ' The page count is taken once here. iiPage_ValueChanged reads it back to cap the page
-        ' number.
+        ' The page count is taken here. iiPage_ValueChanged takes it again and reads it back to
+        ' cap the page number.
         iiPage.Tag = axSpr.PrintPageCount()
     End Sub
 
@@ -104,6 +104,7 @@ Public Class frmEMRHtmlPreview
 
     Private Sub iiPage_ValueChanged(sender As Object, e As EventArgs) Handles iiPage.ValueChanged
         If Formloadchk = True Then
+            iiPage.Tag = axSpr.PrintPageCount()
             Dim nMaxPage As Integer = Val(iiPage.Tag)
             ' With 3 pages, entering 5 becomes 3. That assignment raises this event once more, now
             ' in range.
