@@ -170,7 +170,7 @@ Partial Public Class frmImage
         Me.btnScaleDown.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
         Me.btnScaleDown.Size = New System.Drawing.Size(63, 25)
         Me.btnScaleDown.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.btnScaleDown.Symbol = ChrW(&HF00E)
+        Me.btnScaleDown.Symbol = ChrW(&HF010)
         Me.btnScaleDown.SymbolSize = 13.0!
         Me.btnScaleDown.TabIndex = 518
         Me.btnScaleDown.Text = "축소"
