@@ -246,6 +246,7 @@ Partial Public Class frmImage
                 For Each row As DataRow In dt.Rows
                     cmbDoctor.Items.Add(row("doctor_code") & "   " & row("doctor_myung"))
                 Next
+                cmbDoctor.SelectedIndex = 0
             End If
         End If
     End Sub
@@ -406,7 +407,7 @@ Partial Public Class frmImage
 
         dt = My_SELECT(myCon, sql, WSREC.DBDir)
 
-        If dt.Rows.Count = 0 Then
+        If dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)("MAX(imc_code)")) Then
             codeQuery = "00001"
         Else
             ' Val drops the leading zeros, so a MAX of "00012" returns "13", not "00013".
