@@ -95,9 +95,10 @@ Partial Public Class frmImage
         Dim B_jin As String
 
         Do
-            ' InputBox also returns an empty string on Cancel, so the prompt repeats until some
-            ' text is entered.
+            ' InputBox also returns an empty string on Cancel, so an empty answer ends the
+            ' rename.
             newB_myung = InputBox("묶음 명칭 변경", "Ixnenex", "변경할 명칭을 적어주세요...")
+            If newB_myung = "" Then Exit Sub
         Loop While newB_myung = ""
 
         With sprBundle01.Sheets(0)
@@ -202,10 +203,9 @@ Partial Public Class frmImage
         With sprBundle02.Sheets(0)
             Row = .ActiveRowIndex
 
-            .SetActiveCell(Row + 1, 0)
-
             ' On the last row there is no next image, so nothing is loaded.
             If Row <> .RowCount - 1 Then
+                .SetActiveCell(Row + 1, 0)
                 BD_img = Trim(.Cells(Row + 1, .Columns("BD_img").Index).Value)
                 BD_jin = .Cells(Row + 1, .Columns("BD_jin").Index).Value
 
