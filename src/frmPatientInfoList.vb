@@ -132,9 +132,10 @@ Partial Public Class frmPatientInfoList
 
     Private Sub BarShow(ByVal bool As Boolean)
 
-        ' Disables search while loading, because the loop calls DoEvents and would otherwise
-        ' accept another click.
+        ' Disables search and the business-unit combo while loading, because the loop calls
+        ' DoEvents and would otherwise accept another click or selection.
         btnSearch.Enabled = Not bool
+        cmbSaup.Enabled = Not bool
         Bar.Value = 0
 
         Bar.Text = Nothing
