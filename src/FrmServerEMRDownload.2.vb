@@ -42,7 +42,7 @@ Partial Public Class FrmServerEMRDownload
     End Sub
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 #Region "서버 EMR 리스트 목록"

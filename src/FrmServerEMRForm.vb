@@ -52,7 +52,7 @@ Public Class FrmServerEMRForm
     End Sub
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cmdServerLoad_Click(sender As Object, e As EventArgs) Handles cmdServerLoad.Click
