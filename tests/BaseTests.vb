@@ -19,7 +19,8 @@ Public Class BaseTests
 
     ' A large, a middle under it and a small under that are saved with their parents and the next
     ' free code, listed, read by the attribute screen's class combos, renamed under the same code
-    ' from a double-click on the list, refused without a name, and deleted.
+    ' from a double-click on the list, refused without a name, and deleted; the large is found by
+    ' its code typed in.
     <Fact>
     Public Sub FrmEMRBase_SavesRenamesAndDeletesTheThreeClasses()
         Sta.Run(Sub()
@@ -66,6 +67,14 @@ Public Class BaseTests
                         f.txtCode2.Text = code
                         f.cmdDelete.PerformClick()
                         Assert.Empty(Column($"SELECT mrb_name FROM mrbase WHERE mrb_baseindex = 'A' AND mrb_classindex = 'S' AND mrb_code = '{code}'"))
+                        ' The large's code typed key by key, then Enter, finds it.
+                        f.tabClass.SelectedTab = f.tabiL
+                        For Each ch In "0" & CStr(Val(nextL))
+                            Ui.Press(f.txtCode0, CType(AscW(ch), Keys))
+                            f.txtCode0.SelectedText = ch
+                        Next
+                        Ui.Press(f.txtCode0)
+                        Assert.Equal("H대분류", f.txtName0.Text)
                         f.Close()
                     End Using
                     My_EXECUTE(myCon, "DELETE FROM mrbase WHERE mrb_baseindex = 'A' AND mrb_name LIKE 'H_분류%'", "emr")

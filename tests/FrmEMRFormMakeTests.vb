@@ -31,7 +31,7 @@ Public Class FrmEMRFormMakeTests
         Return -1
     End Function
 
-    ''' <summary>Draws a form (merged title, borders, a text, a check and a combo cell), saves it, reopens
+    ''' <summary>Draws a form (merged title, borders, a text, a check and a combo cell), saves it from the chosen start day, reopens
     ''' the screen and loads it again from the list.</summary>
     <Fact>
     Public Sub SavedForm_LoadsBackWithItsCells()
@@ -42,6 +42,7 @@ Public Class FrmEMRFormMakeTests
                         Dim f = Open()
                         f.txtMRFCode.Text = Code
                         f.txtMRFName.Text = "N 시험서식"
+                        f.dtpSymd.Value = New Date(2026, 1, 2)
                         Dim sv = f.sprForm.ActiveSheet
                         sv.Cells(0, 0).Text = "시험 제목"
                         sv.ClearSelection() : sv.AddSelection(0, 0, 1, 4)
@@ -58,9 +59,10 @@ Public Class FrmEMRFormMakeTests
                         f.cmdSave.PerformClick()
                         Ui.Pump()
 
-                        Dim row = Db.Rows("SELECT mrf_name, mrf_xml FROM mrform WHERE mrf_code = '" & Code & "'", "emr")
+                        Dim row = Db.Rows("SELECT mrf_name, mrf_xml, mrf_symd FROM mrform WHERE mrf_code = '" & Code & "'", "emr")
                         Assert.Equal(1, row.Rows.Count)
                         Assert.Equal("N 시험서식", row.Rows(0)("mrf_name"))
+                        Assert.Equal("20260102", row.Rows(0)("mrf_symd"))
                         Assert.Contains("<Check1 ", CStr(row.Rows(0)("mrf_xml")))
                         Assert.Contains("<ComboBox1 ", CStr(row.Rows(0)("mrf_xml")))
                         Assert.True(ListRow(f, Code) >= 0)

@@ -67,8 +67,8 @@ Public Class PrintInfoSettingTests
         End Using
         Assert.Equal(3, Pages(pdf))
     End Sub
-    ' Issue 34: the printer gets the wide form on landscape pages, every text on them; the preview shows it on
-    ' landscape pages.
+    ' Issue 34: the printer gets the wide form on landscape pages, every text on them, the last cell's too when
+    ' texts are not shrunk; the preview shows it on landscape pages.
     <Fact>
     Public Sub PrintInfoSetting_PrintsAWideFormOnLandscapePages()
         Dim previewPages As New List(Of Drawing.Size)
@@ -77,8 +77,9 @@ Public Class PrintInfoSettingTests
                 Sub()
                     Db.Open()
                     Dim fp = SavedForm("J34L", "0")
+                    fp.Sheets(0).Cells(29, 7).Value = "마지막칸"
                     Dim v As New welneLor.clsEMRNewViewer
-                    v.PrintInfoSetting(fp, 0, "J34L", False)
+                    v.PrintInfoSetting(fp, 0, "J34L", False, False, "", True)
                     fp.SafePrint(fp, 0)
                     v.PrintInfoSetting(fp, 0, "J34L", True)
                     Using New WhenOpen(Of PrintPreviewDialog)(
@@ -96,7 +97,7 @@ Public Class PrintInfoSettingTests
         Assert.All(previewPages, Sub(s) Assert.True(s.Width > s.Height))
         Assert.Equal(3, Text.RegularExpressions.Regex.Matches(printed.Info, "size:\s+841(\.\d+)? x 595").Count)
         Assert.DoesNotMatch("rot:\s+[1-9]", printed.Info)
-        For Each w In {"첫째 쪽", "둘째 쪽", "셋째 쪽", "오른쪽 끝"}
+        For Each w In {"첫째 쪽", "둘째 쪽", "셋째 쪽", "오른쪽 끝", "마지막칸"}
             Assert.Contains(w, printed.Text)
         Next
     End Sub

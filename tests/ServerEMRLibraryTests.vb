@@ -71,6 +71,15 @@ Public Class ServerEMRLibraryTests
                     Assert.Equal("L18 제목", libForm.UserFormMake.Controls.OfType(Of FpSpread)().First().ActiveSheet.GetText(0, 0))
                     Assert.Equal(LClass, libForm.cmbLClass.Text)
 
+                    ' 서식 분류 이동 onto its own name and class, confirmed: the form stays.
+                    libForm.sprServerlist.Sheets(0).SetActiveCell(listRow, 3)
+                    libForm.tsmListMove.PerformClick()
+                    Using ui As New Ui With {.Answer = DialogResult.Yes}
+                        libForm.cmdMove.PerformClick()
+                        Assert.Equal({"기존 분류에 " & FormName & " 서식이 있습니다. 덮어쓰겠습니까?"}, ui.Seen)
+                    End Using
+                    Assert.Equal(1, Library($"SELECT 1 FROM svmrform WHERE mrf_formname = '{FormName}' AND mrf_lclass = '{LClass}' AND mrf_mclass = '{MClass}'").Rows.Count)
+
                     ' A hospital without the attribute: the download brings form and attribute.
                     My_EXECUTE(myCon, $"DELETE FROM mrattr WHERE mra_name = '{AttrName}'", "emr")
                     Dim newCode As String = ""
