@@ -81,9 +81,7 @@ defaultCase:
         End Select
     End Sub
     Private Function GetTupleEMRF(mrfCode As String, ecfAuto As Long, dup As Integer) As (text As String, image As Byte(), file As Byte(), storeCellOverflow As Boolean)
-        ' Despite its name, this holds the live table name emrf{mrfCode}, which the non-log query
-        ' reads.
-        Dim mrfLogTable = $"emrf{mrfCode}"
+        Dim liveTable = $"emrf{mrfCode}"
         Dim emrfTable = If(readLog, "emrlog." & $"emrflog{mrfCode}", $"emrf{mrfCode}")
         Dim ecfTable = If(readLog, "emrlog.emrchartformslog", "emrchartforms")
         Dim sqlText = ""
@@ -107,7 +105,7 @@ SELECT emrf_etc1, emrf_image, emrf_file,
 (SELECT SUBSTRING(mrf_etc6, 1, 1) FROM mrform 
 WHERE mrf_code = (SELECT ecf_mrfcode FROM emrchartforms WHERE ecf_auto = {ecfAuto})
 ) allowcelloverflow
-FROM {mrfLogTable}
+FROM {liveTable}
 WHERE emrf_ecfauto = {ecfAuto} 
 AND emrf_dup = {dup} "
         End If

@@ -454,14 +454,14 @@ Partial Public Class FrmEMRScan
     ''' </summary>
     Private Sub getScanFileOne(scanFile As String)
         Dim toPath = BasePath & "\scanimage"
-        Dim themdFile = Path.GetFileName(scanFile)
-        Dim newTmpName = toPath & "\" & themdFile
+        Dim scanFileName = Path.GetFileName(scanFile)
+        Dim newTmpName = toPath & "\" & scanFileName
 
         System.IO.File.Copy(scanFile, newTmpName)
 
         Dim listBmp As New List(Of Bitmap)
         If Not getBitmapFromFile(listBmp, newTmpName) Then
-            Msg("스캔 이미지를 읽을 수 없습니다.!! " & themdFile, MessageBoxButtons.OK, 1, "")
+            Msg("스캔 이미지를 읽을 수 없습니다.!! " & scanFileName, MessageBoxButtons.OK, 1, "")
             Return
         End If
         TransferImage(listBmp)

@@ -133,13 +133,13 @@ Partial Public Class FrmEMRScan
     End Sub
 
     Private Sub AddFormsImage(ByVal Img As Image)
-        Dim piczzz As New PictureBox
+        Dim pic As New PictureBox
 
-        piczzz.Image = Img
-        piczzz.SizeMode = PictureBoxSizeMode.Zoom
-        piczzz.BackColor = Color.White
+        pic.Image = Img
+        pic.SizeMode = PictureBoxSizeMode.Zoom
+        pic.BackColor = Color.White
 
-        AddPanel(piczzz)
+        AddPanel(pic)
 
         pnlForms.AutoScroll = True
         pnlForms.VerticalScroll.Visible = True
@@ -157,7 +157,7 @@ Partial Public Class FrmEMRScan
             fs.Close()
         End Try
 
-        Dim piczzz As New PictureBox
+        Dim pic As New PictureBox
 
 
         ' The image is resized only when either side exceeds 1500 pixels. Smaller images keep
@@ -166,13 +166,13 @@ Partial Public Class FrmEMRScan
             bitmap = ConvenientLib.Utils.ImageUtils.Resize(bitmap, 1500, 1500, True, True)
         End If
 
-        piczzz.Image = bitmap
-        piczzz.SizeMode = PictureBoxSizeMode.Zoom
-        piczzz.BackColor = Color.White
+        pic.Image = bitmap
+        pic.SizeMode = PictureBoxSizeMode.Zoom
+        pic.BackColor = Color.White
 
         fs.Close()
 
-        AddPanel(piczzz)
+        AddPanel(pic)
 
         pnlForms.AutoScroll = True
         pnlForms.VerticalScroll.Visible = True
