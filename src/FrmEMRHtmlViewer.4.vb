@@ -98,7 +98,7 @@ AND emrf_dup = {dup} "
             ' time is written as a yyyyMMddHHmmss number, and LIMIT 1 keeps the earliest of those
             ' rows.
             If readLog Then sqlText &= $"
-AND emrf_logdatetime >= {ecfkey.LogDatetime.ToString("yyyyMMddHHmmss")} ORDER BY emrf_logdatetime LIMIT 1" 'EMRA-471 
+AND emrf_logdatetime >= {ecfkey.LogDatetime.ToString("yyyyMMddHHmmss")} ORDER BY emrf_logdatetime LIMIT 1"
         Else
             sqlText = $" 
 SELECT emrf_etc1, emrf_image, emrf_file,

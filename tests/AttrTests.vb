@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports pelnodexModCommon.modCommon
 
-''' <summary>Issue 9: attributes of form cells (FrmEMRAttr), opened as the designer's 속성등록 and the form
+''' <summary>Attributes of form cells (FrmEMRAttr), opened as the designer's 속성등록 and the form
 ''' library's Attribute등록 open it.</summary>
 Public Class AttrTests
 

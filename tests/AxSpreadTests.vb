@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Issue 23: forms saved by the old spread (clsEMRNewViewer.axSpreadConvert, axSpread_GetImage,
+''' <summary>Forms saved by the old spread (clsEMRNewViewer.axSpreadConvert, axSpread_GetImage,
 ''' axSpread_PrintPreview).</summary>
 Public Class AxSpreadTests
     ''' <summary>Writes a grid file of the old spread's format (records of tab-separated fields).</summary>
@@ -84,7 +84,7 @@ Public Class AxSpreadTests
                 Assert.Equal(FPSpreadADO.PrintOrientationConstants.PrintOrientationLandscape, ax.PrintOrientation)
             End Sub)
     End Sub
-    ' Issue 34: 출력 in the preview sends the grid to the printer, every text at its place, on a landscape page
+    ' 출력 in the preview sends the grid to the printer, every text at its place, on a landscape page
     ' when 가로 is chosen.
     <Fact>
     Public Sub AxSpreadPrintPreview_PrintsTheGrid()

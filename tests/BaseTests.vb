@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports FarPoint.Win.Spread
 Imports pelnodexModCommon.modCommon
 
-''' <summary>Issue 10: classification codes, in FrmEMRBase (기초등록, mrbase) and in the tree of frmEMRBases (mrfbase).</summary>
+''' <summary>Classification codes, in FrmEMRBase (기초등록, mrbase) and in the tree of frmEMRBases (mrfbase).</summary>
 Public Class BaseTests
 
     Private Shared Function Column(sql As String) As String()

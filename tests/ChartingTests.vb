@@ -115,7 +115,7 @@ Public Class ChartingTests
         Return f.sprForm.ActiveSheet
     End Function
 
-    ' Issue 13: a designed form is loaded for one patient, three cells of different types are filled and saved;
+    ' A designed form is loaded for one patient, three cells of different types are filled and saved;
     ' the list shows it; reopened, the record reloads with its values; changed and saved again it stays one
     ' record; it is deleted; saving with no form loaded is refused.
     <Fact>
@@ -170,7 +170,7 @@ Public Class ChartingTests
                 End Sub)
     End Sub
 
-    ' Issue 15: a record written on the charting screen is loaded with its form and values into the caller's
+    ' A record written on the charting screen is loaded with its form and values into the caller's
     ' spread; an unknown number answers False.
     <Fact>
     Public Sub EMRFormLoadFromAuto_FillsTheCallersSheetWithTheSavedRecord()
@@ -202,7 +202,7 @@ Public Class ChartingTests
         ClearRecords()
     End Sub
 
-    ' Issue 17: promise texts of a form's element are added, changed and deleted in the dialog, an empty code is
+    ' Promise texts of a form's element are added, changed and deleted in the dialog, an empty code is
     ' refused; in seek mode a double-click on the list hands the code and text back to the caller.
     <Fact>
     Public Sub MRSoApp_SavesChangesDeletesAndHandsBackThePickedText()

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports FarPoint.Win.Spread
 Imports pelnodexModCommon.modCommon
 
-''' <summary>Issue 12: the form designer's dialogs, opened as the designer opens them.</summary>
+''' <summary>The form designer's dialogs, opened as the designer opens them.</summary>
 Public Class DesignerDialogTests
 
     Private Shared Function Column(sql As String) As String()

@@ -5,9 +5,9 @@ Imports pelnodexModCommon
 Imports pelnodexModCommon.modCommon
 Imports pelnodexVarSetup.clsVarSetup
 
-''' <summary>Helper J's data: a user allowed the form list, templates stored as the designer stores them
+''' <summary>The form list's data: a user allowed the form list, templates stored as the designer stores them
 ''' (mrform row, compressed spread file), records saved through the module's own save, one scanned page.</summary>
-Public Module J14Data
+Public Module FormListData
     Public Const Chart As String = "77001400"
 
     Public Function User() As userRecord
@@ -105,7 +105,7 @@ Public Module J14Data
     End Sub
 End Module
 
-<Collection("J14Data")>
+<Collection("FormListData")>
 Public Class EMRFormListTests
 
     Private Shared Function Codes(sv As SheetView) As String()
@@ -117,10 +117,10 @@ Public Class EMRFormListTests
     <Fact>
     Public Sub EMRFormList_ListsShowsNarrowsAndLogs()
         Sta.Run(Sub()
-                    Dim recs = J14Data.Seed()
+                    Dim recs = FormListData.Seed()
                     Using ui As New Ui
                         Dim v As New welneLor.clsEMRNewViewer
-                        v.EMRFormList(WSREC, WKSREC, myCon, J14Data.User(), J14Data.Chart, "20261214", "제이환자", "M", "40", "")
+                        v.EMRFormList(WSREC, WKSREC, myCon, FormListData.User(), FormListData.Chart, "20261214", "제이환자", "M", "40", "")
                         Dim f = CType(Application.OpenForms("FrmEMRHtmlViewer"), welneLor.FrmEMRHtmlViewer)
                         Try
                             Ui.Pump()
@@ -134,17 +134,17 @@ Public Class EMRFormListTests
                             Assert.Equal("010302", f.txtBsCode.Text)
 
                             ' a saved record: its value in the form spread
-                            J14Data.Raise(f.sprList1, "CellDoubleClick", New CellClickEventArgs(Nothing, 2, 1, 0, 0, MouseButtons.Left, False, False))
+                            FormListData.Raise(f.sprList1, "CellDoubleClick", New CellClickEventArgs(Nothing, 2, 1, 0, 0, MouseButtons.Left, False, False))
                             Assert.Equal("J14A", f.txtMrfCode.Text)
                             Assert.Equal("36.5", f.sprForm.Sheets(0).GetText(0, 1))
                             ' the scanned page: an image cell
-                            J14Data.Raise(f.sprList1, "CellDoubleClick", New CellClickEventArgs(Nothing, 0, 1, 0, 0, MouseButtons.Left, False, False))
+                            FormListData.Raise(f.sprList1, "CellDoubleClick", New CellClickEventArgs(Nothing, 0, 1, 0, 0, MouseButtons.Left, False, False))
                             Assert.IsAssignableFrom(Of Image)(f.sprForm.Sheets(0).Cells(0, 0).Value)
 
                             ' by form (a double-click in the form list), then by period (all forms searched again)
                             Dim forms = f.sprFormList.Sheets(0)
                             Dim rowB = Enumerable.Range(0, forms.RowCount).First(Function(r) forms.GetText(r, forms.Columns("서식코드").Index) = "J14B")
-                            J14Data.Raise(f.sprFormList, "CellDoubleClick", New CellClickEventArgs(Nothing, rowB, 1, 0, 0, MouseButtons.Left, False, False))
+                            FormListData.Raise(f.sprFormList, "CellDoubleClick", New CellClickEventArgs(Nothing, rowB, 1, 0, 0, MouseButtons.Left, False, False))
                             Assert.Equal({"J14B"}, Codes(list))
                             f.dtpSymd.Value = New Date(2026, 12, 3)
                             f.btnAllSearch.PerformClick()
@@ -154,7 +154,7 @@ Public Class EMRFormListTests
                             Assert.Equal(0, list.RowCount)
 
                             ' change record A, then its log from the list's menu
-                            J14Data.Record("J14A", "20261201", "37.2", recs(0).Auto)
+                            FormListData.Record("J14A", "20261201", "37.2", recs(0).Auto)
                             f.dtpSymd.Value = New Date(2026, 12, 1) : f.dtpEymd.Value = New Date(2026, 12, 14)
                             f.btnAllSearch.PerformClick()
                             list.ActiveRowIndex = Array.IndexOf(Codes(list), "J14A")
@@ -165,7 +165,7 @@ Public Class EMRFormListTests
                             Assert.All(Enumerable.Range(0, logs.RowCount), Sub(r) Assert.Equal(CStr(recs(0).Auto), logs.GetText(r, logs.Columns("Auto").Index)))
 
                             ' a second call closes the first viewer
-                            v.EMRFormList(WSREC, WKSREC, myCon, J14Data.User(), J14Data.Chart, "20261214", "제이환자", "M", "40", "")
+                            v.EMRFormList(WSREC, WKSREC, myCon, FormListData.User(), FormListData.Chart, "20261214", "제이환자", "M", "40", "")
                             Assert.True(f.IsDisposed)
                             f = CType(Application.OpenForms("FrmEMRHtmlViewer"), welneLor.FrmEMRHtmlViewer)
                         Finally

@@ -5,7 +5,7 @@ Imports pelnodexModCommon
 Imports pelnodexModCommon.modCommon
 Imports pelnodexVarSetup.clsVarSetup
 
-''' <summary>Issue 16: scanning paper records (clsEMRNewViewer.EMRScan → FrmEMRScan).</summary>
+''' <summary>Scanning paper records (clsEMRNewViewer.EMRScan → FrmEMRScan).</summary>
 Public Class EMRScanTests
     Private Const FormCode As String = "K16SCAN001"
     Private Const Chart As String = "K1600001"

@@ -4,7 +4,7 @@ Imports MySql.Data.MySqlClient
 Imports pelnodexModCommon.modCommon
 Imports welneLor
 
-''' <summary>Forms assigned to each user (issue 11): two users each get two forms through the
+''' <summary>Forms assigned to each user: two users each get two forms through the
 ''' screen, one is removed again, the lists show it when the screen is opened anew, and every save
 ''' is written to emrusersform, authnew and the authorisation log.</summary>
 Public Class EMRUsersFormTests

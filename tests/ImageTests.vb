@@ -25,7 +25,7 @@ Friend Class WhenOpen(Of T As Form)
     End Sub
 End Class
 
-''' <summary>Issue 22: images (clsEMRNewViewer.ImageEdit, ImageListShow, ImgViewer; ImageEditor).</summary>
+''' <summary>Images (clsEMRNewViewer.ImageEdit, ImageListShow, ImgViewer; ImageEditor).</summary>
 Public Class ImageTests
     ''' <summary>The user drags the pen across the middle of the canvas and presses 적용.</summary>
     Private Shared Sub DrawLineAndApply(f As welneLor.FrmEMRImageEditing)

@@ -2,12 +2,12 @@ Imports FarPoint.Win.Spread
 Imports pelnodexModCommon
 Imports pelnodexModCommon.modCommon
 
-<Collection("J14Data")>
+<Collection("FormListData")>
 Public Class PrintInfoSettingTests
 
     ''' <summary>A wide saved form (two pages wide at full size) with page breaks before rows 10 and 20.</summary>
     Private Shared Function SavedForm(code As String, notSmartPrint As String) As FpSpread
-        Dim t = J14Data.Sheet(30, "첫째 쪽", "둘째 쪽", "셋째 쪽")
+        Dim t = FormListData.Sheet(30, "첫째 쪽", "둘째 쪽", "셋째 쪽")
         With t.Sheets(0)
             .ColumnCount = 8
             For c = 0 To 7
@@ -17,7 +17,7 @@ Public Class PrintInfoSettingTests
             .Rows(10).PageBreak = True
             .Rows(20).PageBreak = True
         End With
-        J14Data.Template(code, "J 인쇄서식", "", t, notSmartPrint)
+        FormListData.Template(code, "J 인쇄서식", "", t, notSmartPrint)
         Dim fp As New FpSpread
         fp.Open(EMRFormData.FssFileCreate(MRFormData.GetModel(code, "mrf_file", Nothing).file, code, "2"))
         Return fp
@@ -52,7 +52,7 @@ Public Class PrintInfoSettingTests
                 End Sub)
     End Sub
 
-    ' Issue 29: the example host does the caller's part: it opens the stored form in its spread, makes the
+    ' The example host does the caller's part: it opens the stored form in its spread, makes the
     ' call, then prints the sheet to the PDF file given (smart print: 3 pages) and ends.
     <Fact>
     Public Sub Host_PrintsTheStoredFormToThePdfFile()
@@ -67,7 +67,7 @@ Public Class PrintInfoSettingTests
         End Using
         Assert.Equal(3, Pages(pdf))
     End Sub
-    ' Issue 34: the printer gets the wide form on landscape pages, every text on them, the last cell's too when
+    ' The printer gets the wide form on landscape pages, every text on them, the last cell's too when
     ' texts are not shrunk; the preview shows it on landscape pages.
     <Fact>
     Public Sub PrintInfoSetting_PrintsAWideFormOnLandscapePages()

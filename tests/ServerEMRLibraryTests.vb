@@ -4,7 +4,7 @@ Imports MySql.Data.MySqlClient
 Imports pelnodexModCommon.modCommon
 Imports welneLor
 
-''' <summary>The central form library (issue 18): a hospital form goes up to the library, is listed
+''' <summary>The central form library: a hospital form goes up to the library, is listed
 ''' and previewed there, comes back down under a new code with its attribute, a second download
 ''' under a code that exists is refused, and a library class is added and deleted.</summary>
 Public Class ServerEMRLibraryTests
