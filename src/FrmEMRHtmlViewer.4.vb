@@ -384,17 +384,14 @@ AND emrf_dup = {dup} "
 SELECT emrf_image FROM emrf{ecfkey.mrfCode} 
 WHERE emrf_ecfauto = {ecfkey.Auto} 
 ORDER BY emrf_dup "
-                    Dim mReader = MyReader(myCon, selectSQL, "emr")
-                    Try
+                    Using mReader = MyReader(myCon, selectSQL, "emr")
                         If mReader.HasRows Then
                             Do While mReader.Read
                                 Dim img = GetImage(mReader("emrf_image"), ecfkey.Etc3)
                                 images.Add(img)
                             Loop
                         End If
-                    Finally
-                        mReader.Close() : mReader.Dispose()
-                    End Try
+                    End Using
                 Else
                     Dim sheet = sprForm.ActiveSheet
                     ' Otherwise only an image held in cell (0,0) is printed; if that cell has no

@@ -72,7 +72,6 @@ Partial Public Class FrmEMRHtmlViewer
             .RowCount = 0
             If logList.Count > 0 Then
                 With Me.sprLogList.ActiveSheet
-                    .RowCount = 0
                     .RowCount = logList.Count
                     ' This sort is stable. Rows with equal Ymd, mrfCode, Saup and Weibgu keep the
                     ' query's ascending ecf_logdatetime order. Ymd is compared as a string,

@@ -170,8 +170,6 @@ Partial Public Class FrmEMRScan
         pic.SizeMode = PictureBoxSizeMode.Zoom
         pic.BackColor = Color.White
 
-        fs.Close()
-
         AddPanel(pic)
 
         pnlForms.AutoScroll = True
