@@ -495,13 +495,14 @@ Public Class FrmServerEMRForm
             Dim MClassName2 As String = Trim(Me.cmbMClass2.Text & "")
             Dim SClassName2 As String = Trim(Me.cmbSClass2.Text & "")
             If mrfName2 = "" Then Exit Sub
+            Dim Query As String
             ' When the target key already exists, the target row is deleted unless it is the source
             ' row itself, and the source row is then rekeyed to the target, keeping its stored data.
             If DupFormChk(mrfName2, lClassName2, MClassName2, SClassName2) Then
                 Dim DupFormMsg As DialogResult = Msg("기존 분류에 " & mrfName2 & " 서식이 있습니다. 덮어쓰겠습니까?", MessageBoxButtons.YesNo, 1, "")
                 If DupFormMsg = DialogResult.No Then Exit Sub
 
-                Dim Query = String.Format(" DELETE FROM svmrform
+                Query = String.Format(" DELETE FROM svmrform
                  WHERE mrf_formname = '{0}'
                  AND mrf_lclass = '{1}' 
                  AND mrf_mclass = '{2}'
@@ -512,23 +513,15 @@ Public Class FrmServerEMRForm
                  AND mrf_sclass = '{7}') ", MySqlHelper.EscapeString(mrfName2), MySqlHelper.EscapeString(lClassName2), MySqlHelper.EscapeString(MClassName2), MySqlHelper.EscapeString(SClassName2), MySqlHelper.EscapeString(mrfName), MySqlHelper.EscapeString(lClassName), MySqlHelper.EscapeString(MClassName), MySqlHelper.EscapeString(SClassName))
 
                 My_EXECUTE(svCon, Query, "svemrform")
-                Query = String.Format(" UPDATE svmrform SET
-                                       mrf_formname = '{0}',
-                                       mrf_lclass = '{1}', 
-                                       mrf_mclass = '{2}', 
-                                       mrf_sclass = '{3}' 
-                                       WHERE mrf_formname = '{4}'
-                                       AND mrf_lclass = '{5}'
-                                       AND mrf_mclass = '{6}'
-                                       AND mrf_sclass = '{7}' ", MySqlHelper.EscapeString(mrfName2), MySqlHelper.EscapeString(lClassName2), MySqlHelper.EscapeString(MClassName2), MySqlHelper.EscapeString(SClassName2), MySqlHelper.EscapeString(mrfName), MySqlHelper.EscapeString(lClassName), MySqlHelper.EscapeString(MClassName), MySqlHelper.EscapeString(SClassName))
-                My_EXECUTE(svCon, Query, "svemrform")
 
             Else
-                ' When the target key is free, one UPDATE rewrites all four key columns in place,
-                ' so the stored file and XML stay with the row unchanged.
                 Dim movechkMsg As DialogResult = Msg(mrfName2 & " 서식을 이동하시겠습니까?", MessageBoxButtons.OKCancel, 1, "")
                 If movechkMsg = DialogResult.Cancel Then Exit Sub
-                Dim Query = String.Format(" UPDATE svmrform SET
+            End If
+
+            ' One UPDATE then rewrites all four key columns in place, so the stored file and XML
+            ' stay with the row unchanged.
+            Query = String.Format(" UPDATE svmrform SET
                                        mrf_formname = '{0}',
                                        mrf_lclass = '{1}', 
                                        mrf_mclass = '{2}', 
@@ -538,9 +531,7 @@ Public Class FrmServerEMRForm
                                        AND mrf_mclass = '{6}'
                                        AND mrf_sclass = '{7}' ", MySqlHelper.EscapeString(mrfName2), MySqlHelper.EscapeString(lClassName2), MySqlHelper.EscapeString(MClassName2), MySqlHelper.EscapeString(SClassName2), MySqlHelper.EscapeString(mrfName), MySqlHelper.EscapeString(lClassName), MySqlHelper.EscapeString(MClassName), MySqlHelper.EscapeString(SClassName))
 
-                My_EXECUTE(svCon, Query, "svemrform")
-
-            End If
+            My_EXECUTE(svCon, Query, "svemrform")
 
             ' This is reached after either branch. A cancelled prompt returns earlier and leaves
             ' the panel open.
