@@ -162,14 +162,18 @@ Partial Public Class FrmEMRFormMake
 
             iiYuhyo.Value = .yuhyoValue
 
-            ' This only sets the box. Any other value leaves it as it was.
+            ' Any other value clears the box, so a form loaded after another does not keep its tick.
             If UCase(.oneDayOverlab) = "Y" Then
                 chkOneDayOk.Checked = True
+            Else
+                chkOneDayOk.Checked = False
             End If
 
-            ' As above, this only ever sets the box and never clears it.
+            ' As above, any other kind clears the box.
             If s_kind = "1" Then
                 chkNotAuto.Checked = True
+            Else
+                chkNotAuto.Checked = False
             End If
 
             '스마트 출력 사용안함
@@ -379,7 +383,7 @@ Partial Public Class FrmEMRFormMake
 
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
                     er = vSheet.GetSelection(SelectCell)
-                    If er.RowCount > 0 Then
+                    If er IsNot Nothing AndAlso er.RowCount > 0 Then
                         ' Every selection range gets the colour, not only the first.
                         For SelectCell = 0 To vSheet.SelectionCount - 1
                             er = vSheet.GetSelection(SelectCell)
@@ -397,6 +401,14 @@ Partial Public Class FrmEMRFormMake
 
                             Next
                         Next
+                    Else
+                        ' With no selection only the active cell gets the colour.
+                        Select Case ColorIdx
+                            Case 1
+                                vSheet.Cells(vSheet.ActiveRowIndex, vSheet.ActiveColumnIndex).ForeColor = objColor.Color
+                            Case 2
+                                vSheet.Cells(vSheet.ActiveRowIndex, vSheet.ActiveColumnIndex).BackColor = objColor.Color
+                        End Select
                     End If
                 End If
             End With
@@ -552,8 +564,8 @@ Partial Public Class FrmEMRFormMake
 
                 er = .GetSelection(SelCell)
                 ' The width goes to every column of the first selection range. Only the active
-                ' column is changed when that range has no columns.
-                If er.ColumnCount > 0 Then
+                ' column is changed when there is no selection or that range has no columns.
+                If er IsNot Nothing AndAlso er.ColumnCount > 0 Then
                     For Col = er.Column To er.Column + er.ColumnCount - 1
                         .SetColumnWidth(Col, ColWidth)
                     Next
@@ -637,7 +649,7 @@ Partial Public Class FrmEMRFormMake
                 SelCell = 0
                 er = .GetSelection(SelCell)
                 '선택영역이 있을 경우와 없을 경우 조건에 따라 분리
-                If er.RowCount > 0 Then
+                If er IsNot Nothing AndAlso er.RowCount > 0 Then
                     ' The height goes to each row of the first selection range only.
                     For Row = er.Row To er.Row + er.RowCount - 1
                         .SetRowHeight(Row, RowHeight)
@@ -770,10 +782,11 @@ Partial Public Class FrmEMRFormMake
         xDoc.AppendChild(xFormMakeProErr)
 
         With sprAttribute.ActiveSheet
-            ' Every row up to the last one holding data is written, including blank rows in
+            ' Every row up to the last one holding data is written, skipping blank rows in
             ' between. Column 0 becomes the element name, so it must be a valid XML name or
             ' CreateElement throws.
             For RowIdxOrg = 0 To .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)
+                If Trim(.GetText(RowIdxOrg, 0)) = "" Then Continue For
                 'Get Attribute sets
                 xAttributeNode.Name = Trim(.GetText(RowIdxOrg, 0))
                 xAttributeNode.Type = Trim(.GetText(RowIdxOrg, 1))
@@ -871,7 +884,7 @@ Partial Public Class FrmEMRFormMake
             .AddColumns(c, 1)
             ' This resets the width of every column from the active one rightward to 20, not only
             ' the new column.
-            For c = .ActiveColumnIndex To .ColumnCount
+            For c = .ActiveColumnIndex To .ColumnCount - 1
                 .SetColumnWidth(c, 20)
             Next
 

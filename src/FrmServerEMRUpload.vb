@@ -465,9 +465,10 @@ cmdExit:
         If pelnodexModCommon.modCommon.Msg(mrfName & " 서식을 삭제하겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.No Then Exit Sub
 
         Dim sSql As String
-        ' The delete matches on name alone, so it removes every server row with this name,
-        ' whatever its classes.
+        ' The delete matches the name and the row's classes, so a form of the same name
+        ' under other classes stays.
         sSql = " DELETE FROM svmrform WHERE mrf_formname = '" & EscapeSql(mrfName) & "' "
+        sSql = sSql + " AND mrf_lclass = '" & EscapeSql(sSheet.Cells(sSheet.ActiveRowIndex, sSheet.Columns("LClass").Index).Value & "") & "' AND mrf_mclass = '" & EscapeSql(sSheet.Cells(sSheet.ActiveRowIndex, sSheet.Columns("MClass").Index).Value & "") & "' AND mrf_sclass = '" & EscapeSql(sSheet.Cells(sSheet.ActiveRowIndex, sSheet.Columns("SClass").Index).Value & "") & "' "
         pelnodexModCommon.modCommon.My_EXECUTE(svCon, sSql, "svemrform")
 
         ServerMRFormListLoad(sprServerlist, svCon, "", False)

@@ -149,9 +149,8 @@ ImageChecked:
                 For i As Integer = 0 To sprImageReg.Sheets(0).RowCount - 1
                     ' The cnt = 0 guard means only the first checked image that is already in the
                     ' bundle triggers the question; later duplicates are inserted without asking.
-                    ' Answering No (7) jumps to the end of the sub, so the remaining images, the
-                    ' uncheck loop and the screen refresh are all skipped, while rows inserted
-                    ' earlier in this loop stay.
+                    ' Answering No (7) skips this image alone; the remaining images, the uncheck
+                    ' loop and the screen refresh still run.
                     If sp1.Cells(j, sp1.Columns("basicImage").Index).Value = sprImageReg.Sheets(0).Cells(i, sprImageReg.Sheets(0).Columns("regImage").Index).Value And cnt = 0 Then
                         cnt = cnt + 1
                         If Msg("이미 등록된 이미지 입니다. 다시 등록하시겠습니까?", vbYesNo) = 7 Then
@@ -172,6 +171,7 @@ ImageChecked:
                 myQy = myQy & " '" & code & "', '" & MaxDupVal & "', '" & EscapeSql(jincode) & "', '" & EscapeSql(nm) & "', '" & EscapeSql(kwamokjincode) & "', '" & EscapeSql(imgnm) & "' ) "
                 My_EXECUTE(myCon, myQy, WSREC.DBDir)
 
+NextImageReg:
             End If
         Next
         '기초선택 체크박스 전체 체크해제
@@ -185,8 +185,6 @@ ImageChecked:
         REset(code, jincode)
         imcQuery()
         Call bundle02Reset(code, jincode)
-
-NextImageReg:
 
     End Sub
 
@@ -316,7 +314,7 @@ NextImageReg:
             If sp1.RowCount <> 0 Then
                 imgPath = Strings.Trim(sp1.Cells(e.Row, sp1.Columns("basicImage").Index).Value)
                 imgKwamok = Strings.Left(Me.cmbDoctor.SelectedItem, 2)
-                Call imageSelect(imgPath, imgKwamok)
+                If imageSelect(imgPath, imgKwamok) = False Then Exit Sub
             End If
 
 

@@ -211,8 +211,8 @@ Partial Public Class frmImage
             End If
             Dim db02 As DataTable
             If .RowCount <> 0 Then
-                Dim code1 As String = Trim(.Cells(0, .Columns("B_code").Index).Value)
-                Dim jinchal1 As String = .Cells(0, .Columns("B_jin").Index).Value
+                Dim code1 As String = Trim(.Cells(.ActiveRowIndex, .Columns("B_code").Index).Value)
+                Dim jinchal1 As String = .Cells(.ActiveRowIndex, .Columns("B_jin").Index).Value
 
                 Dim sSql As String = " SELECT * FROM imc WHERE imc_code = '" & SqlText(code1) & "' "
                 sSql = sSql & " AND imc_jinchal = '" & SqlText(jinchal1) & "' "
@@ -314,9 +314,9 @@ Partial Public Class frmImage
         sSqlD = sSqlD & " AND doctor_etc3 <> '1' AND doctor_code = '" & SqlText(jinchal) & "' "
 
         Dim db As DataTable = My_SELECT(myCon, sSqlD, WSREC.DBDir)
-        ' This needs at least one matching doctor row. With none, Rows(0) throws after the image
-        ' row has already been deleted, and nothing is shifted.
-        Dim kwamok As String = db.Rows(0)("doctor_kwamok")
+        ' A doctor who is stopped or excluded today has no row here; the department is then left
+        ' empty, as registration does.
+        Dim kwamok As String = If(db.Rows.Count > 0, db.Rows(0)("doctor_kwamok") & "", "")
 
         With sprBundle02.Sheets(0)
 

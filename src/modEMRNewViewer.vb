@@ -1568,6 +1568,8 @@ Exit_Sub:
                         Sv.RowCount += 1
                         nRow += 1
                         LClass_0 = LClass
+                        ' A new large class starts its middle and small headers afresh.
+                        MClass_0 = "" : SClass_0 = ""
                     End If
 
                     If Not MClass_0 = MClass Then
@@ -1581,6 +1583,7 @@ Exit_Sub:
                         Sv.RowCount += 1
                         nRow += 1
                         MClass_0 = MClass
+                        SClass_0 = ""
                     End If
 
                     If Not SClass_0 = SClass Then
@@ -1827,7 +1830,7 @@ Exit_Sub:
                 ' Each attribute goes to the row after the last one with data, so existing rows
                 ' are kept and new ones appended.
                 myRow = .GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
-                If myRow > .RowCount Then .RowCount = myRow
+                If myRow >= .RowCount Then .RowCount = myRow + 1
                 .Cells(myRow, 0).Value = FormAttr.Name
                 .Cells(myRow, 1).Value = FormAttr.Type
                 .Cells(myRow, 2).Value = FormAttr.inputType
@@ -1882,7 +1885,7 @@ Exit_Sub:
 
                 EMRFormData.InsertAttribute(XmlDoc, XmlProperty, "Name", FormAttr.Name)
                 EMRFormData.InsertAttribute(XmlDoc, XmlProperty, "Type", FormAttr.Type)
-                EMRFormData.InsertAttribute(XmlDoc, XmlProperty, "InputType", FormAttr.Type)
+                EMRFormData.InsertAttribute(XmlDoc, XmlProperty, "InputType", FormAttr.inputType)
 
                 EMRFormData.InsertAttribute(XmlDoc, XmlProperty, "Row", FormAttr.Row)
                 EMRFormData.InsertAttribute(XmlDoc, XmlProperty, "Col", FormAttr.Col)

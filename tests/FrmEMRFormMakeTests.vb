@@ -93,7 +93,7 @@ Public Class FrmEMRFormMakeTests
     Public Sub SaveUpdateDelete_KeepOneRowPerCode()
         Const code2 As String = "NTEST2"
         Db.Open()
-        My_EXECUTE(myCon, "DELETE FROM mrform WHERE mrf_code = '" & code2 & "'", "emr")
+        My_EXECUTE(myCon, "DELETE FROM mrform WHERE mrf_code IN ('" & code2 & "', 'NTEST2F')", "emr")
         Dim names = Function() Db.Rows("SELECT mrf_name FROM mrform WHERE mrf_code = '" & code2 & "'", "emr").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray()
         Sta.Run(Sub()
                     Using ui As New Ui With {.Answer = DialogResult.Yes}
@@ -110,7 +110,27 @@ Public Class FrmEMRFormMakeTests
                         Ui.Pump()
                         Assert.Equal("서식코드를 입력하세요.!!", ui.Seen.Last())
 
+                        ' A form with both boxes ticked and a cleared attribute row between two others saves
+                        ' the other two; loaded by its code it ticks the boxes, and the first form loaded after it clears them.
+                        f.txtMRFCode.Text = "NTEST2F"
+                        f.txtMRFName.Text = "둘째 서식"
+                        f.chkOneDayOk.Checked = True
+                        f.chkNotAuto.Checked = True
+                        For Each r In {0, 1, 2}
+                            f.sprForm.ActiveSheet.SetActiveCell(r, 0)
+                            Ui.Click(f.btCheckBox)
+                        Next
+                        f.sprAttribute.ActiveSheet.Cells(1, 0).Text = ""
+                        f.cmdSave.PerformClick()
+                        Dim xml = CStr(Db.Rows("SELECT mrf_xml FROM mrform WHERE mrf_code = 'NTEST2F'", "emr").Rows(0)(0))
+                        Assert.Contains("<Check1 ", xml)
+                        Assert.Contains("<Check3 ", xml)
+                        f.txtMRFCode.Text = "NTEST2F"
+                        Ui.Press(f.txtMRFCode)
+                        Assert.True(f.chkOneDayOk.Checked And f.chkNotAuto.Checked)
                         f.txtMRFCode.Text = code2
+                        Ui.Press(f.txtMRFCode)
+                        Assert.False(f.chkOneDayOk.Checked Or f.chkNotAuto.Checked)
                         f.txtMRFName.Text = "둘째 이름"
                         f.cmdDelete.PerformClick()
                         Assert.Empty(names())
@@ -118,6 +138,7 @@ Public Class FrmEMRFormMakeTests
                         f.cmdExit.PerformClick()
                     End Using
                 End Sub)
+        My_EXECUTE(myCon, "DELETE FROM mrform WHERE mrf_code = 'NTEST2F'", "emr")
     End Sub
 
     ' The Delete key in the attribute list takes out that attribute and its cell, and no other.
@@ -136,6 +157,27 @@ Public Class FrmEMRFormMakeTests
                         Ui.Press(f.sprAttribute, Keys.Delete)
                         Assert.Equal("Check2", f.sprAttribute.ActiveSheet.GetText(0, 0))
                         Assert.Null(f.sprForm.ActiveSheet.Cells(0, 0).CellType)
+                        f.cmdExit.PerformClick()
+                    End Using
+                End Sub)
+    End Sub
+
+    ' With only an active cell and no selection, row height, column width and colours go to that cell.
+    <Fact>
+    Public Sub SizeAndColour_WithoutASelection_GoToTheActiveCell()
+        Db.Open()
+        Sta.Run(Sub()
+                    Using ui As New Ui With {.Answer = DialogResult.OK, .Typed = "33"}
+                        Dim f = Open()
+                        Dim sv = f.sprForm.ActiveSheet
+                        sv.SetActiveCell(2, 3)
+                        Ui.Click(f.btRowHeight)
+                        Ui.Click(f.btColWidth)
+                        Ui.Click(f.btBackColor)
+                        Assert.Equal(33, CInt(sv.GetRowHeight(2)))
+                        Assert.Equal(33, CInt(sv.GetColumnWidth(3)))
+                        ' (the colour dialog, opened on the cell's unset colour, answers black)
+                        Assert.Equal(Color.Black, sv.Cells(2, 3).BackColor)
                         f.cmdExit.PerformClick()
                     End Using
                 End Sub)

@@ -151,6 +151,38 @@ Public Class ImageTests
                         Assert.Equal(New Size(220, 165), f.pic.Image.Size)
                         f.btnRight.PerformClick()
                         Assert.Equal(New Size(165, 220), f.pic.Image.Size)
+
+                        ' 묶음이미지추가 on the bundle: declining the registered a.jpg still adds the checked d.png.
+                        Dim paths = Function(code As String) Db.Rows($"SELECT imc_dup, imc_path FROM imc WHERE imc_code = '{code}' ORDER BY imc_dup", WSREC.DBDir).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
+                        White(90, 90).Save(Path.Combine(root, "87", "d.png"), Imaging.ImageFormat.Png)
+                        f.묶음이미지추가ToolStripMenuItem.PerformClick()
+                        Dim choice = Function(name As String) Enumerable.Range(0, f.sprImageChoice.ActiveSheet.RowCount).First(Function(r) f.sprImageChoice.ActiveSheet.GetText(r, 1) = name)
+                        f.sprImageChoice.ActiveSheet.Cells(choice("a.jpg"), 0).Value = True
+                        f.sprImageChoice.ActiveSheet.Cells(choice("d.png"), 0).Value = True
+                        ui.Answer = DialogResult.No
+                        f.btnReg.PerformClick()
+                        Assert.Equal({"1|a.jpg", "2|b.png", "3|d.png"}, paths("87001"))
+                        ' A second bundle stays the one shown when the room list is changed and changed back.
+                        f.txtBundleCode.Text = "87002"
+                        f.txtBundleName.Text = "K묶음2"
+                        f.sprImageChoice.ActiveSheet.Cells(choice("b.png"), 0).Value = True
+                        ui.Answer = DialogResult.Yes
+                        f.btnReg.PerformClick()
+                        f.cmbJinchal.SelectedIndex = 0
+                        f.cmbJinchal.SelectedItem = f.cmbDoctor.SelectedItem
+                        Assert.Equal({"b.png"}, Enumerable.Range(0, f.sprBundle02.ActiveSheet.RowCount).Select(Function(r) f.sprBundle02.ActiveSheet.GetText(r, f.sprBundle02.ActiveSheet.Columns("BD_img").Index)).ToArray())
+                        ' After a room change a listed file that is gone only reports it.
+                        Dim item = f.cmbDoctor.SelectedItem
+                        f.cmbDoctor.SelectedIndex = -1
+                        f.cmbDoctor.SelectedItem = item
+                        File.Delete(Path.Combine(root, "87", "d.png"))
+                        Raise(f.sprImageChoice, "CellClick", New CellClickEventArgs(Nothing, choice("d.png"), 1, 0, 0, MouseButtons.Left, False, False))
+                        Assert.Equal("이미지가 없습니다.!!", ui.Seen.Last())
+                        ' A bundle image of a doctor stopped today is deleted and the later ones move up.
+                        Raise(f.sprBundle01, "CellClick", New CellClickEventArgs(Nothing, 0, 0, 0, 0, MouseButtons.Left, False, False))
+                        My_EXECUTE(myCon, "UPDATE doctor SET doctor_jungji = '20010101' WHERE doctor_code = '87'", WSREC.DBDir)
+                        f.삭제ToolStripMenuItem.PerformClick()
+                        Assert.Equal({"1|b.png", "2|d.png"}, paths("87001"))
                     Finally
                         f.Dispose()
                         ui.Dispose()

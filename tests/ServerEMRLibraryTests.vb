@@ -21,12 +21,17 @@ Public Class ServerEMRLibraryTests
                 Db.Open()
                 Cleanup()
                 MakeHospitalForm(FormCode, FormName, AttrName)
+                Library($"INSERT INTO svmrform (mrf_formname, mrf_lclass, mrf_mclass) VALUES ('{FormName}가', 'L18가', '공통'), ('{FormName}나', 'L18나', '공통')")
                 Dim libForm As FrmServerEMRForm = Nothing
                 Dim seen As New List(Of String)
                 Try
                     Dim viewer As New clsEMRNewViewer
                     viewer.ServerEMRFormEdit(New pelnodexVarSetup.clsVarSetup.userRecord With {.ID = "admin"})
                     libForm = Application.OpenForms.OfType(Of FrmServerEMRForm)().Single()
+                    ' Two large classes whose forms share a middle class each get that middle header.
+                    With libForm.sprServerlist.Sheets(0)
+                        Assert.Equal("L18나공통", .Cells(FindRow(libForm.sprServerlist.Sheets(0), "서식명칭", FormName & "나"), .Columns("중분류").Index).Tag)
+                    End With
 
                     ' 서버서식 분류: a large class with a medium class under it.
                     OnModal(Of FrmServerEMRBases)(Sub() libForm.cmdServerBunryu.PerformClick(),
@@ -38,6 +43,7 @@ Public Class ServerEMRLibraryTests
                     Assert.Equal(2, Library($"SELECT 1 FROM svmrfbase WHERE mrf_lclass = '{LClass}'").Rows.Count)
 
                     ' 병원서식 올리기: the hospital form, put in that class, goes up with its attribute.
+                    Library($"INSERT INTO svmrform (mrf_formname) VALUES ('{FormName}')")
                     OnModal(Of FrmServerEMRUpload)(Sub() libForm.cmdServerLoad.PerformClick(),
                         Sub(f)
                             Using ui As New Ui
@@ -58,6 +64,11 @@ Public Class ServerEMRLibraryTests
                                 ui.Seen.Clear()
                                 f.cmdUpload.PerformClick()
                                 Assert.Equal({"서버에 동일한 분류로 서식이름이 (" & FormName & ")인 서식이 있습니다. 이름을 변경해주세요."}, ui.Seen)
+                                ' Deleting the unclassified form of that name leaves the classified one.
+                                ui.Answer = DialogResult.Yes
+                                f.sprServerlist.Sheets(0).SetActiveCell(FindRow(f.sprServerlist.Sheets(0), "서식명칭", FormName), 0)
+                                f.cmdDelete.PerformClick()
+                                Assert.Equal(0, Library($"SELECT 1 FROM svmrform WHERE mrf_formname = '{FormName}' AND mrf_lclass = ''").Rows.Count)
                             End Using
                         End Sub)
                     Assert.Contains("서식이 정상적으로 업로드되었습니다.", seen)

@@ -10,6 +10,8 @@ Public Class Ui
     Public ReadOnly Seen As New List(Of String)
     ''' <summary>The answer given to the next dialogs.</summary>
     Public Answer As DialogResult = DialogResult.OK
+    ''' <summary>When set, typed into the text box of each answered dialog (an input box) first.</summary>
+    Public Typed As String
     Private ReadOnly _timer As New Timer With {.Interval = 100}
 
     Public Sub New()
@@ -21,6 +23,7 @@ Public Class Ui
         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
             Dim body = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
             Seen.Add(If(body IsNot Nothing, CStr(body.GetValue(f)), f.Text))
+            If Typed IsNot Nothing Then f.Controls.OfType(Of TextBox)().ToList().ForEach(Sub(t) t.Text = Typed)
             f.DialogResult = Answer
         Next
     End Sub
